@@ -1,0 +1,4 @@
+Partial Class FrmKakaoBiz
+  Inherits System.Windows.Forms.Form
+
+End Class
