@@ -4,7 +4,6 @@ Imports DevExpress.XtraEditors.Controls
 Partial Public Class FrmKakaoBiz
     Inherits System.Windows.Forms.Form
 
-    Private WithEvents _KakaoBizController As KakaoBizController
 
     ''' <summary>
     ''' Keeps at most one template checked and loads the text of the clicked template's Tag into

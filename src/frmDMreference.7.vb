@@ -2,11 +2,6 @@ Imports pelnodexModCommon.modCommon
 Partial Public Class frmDMreference
     Inherits DevComponents.DotNetBar.OfficeForm
 
-    Private Shared Function EscapeSqlValue(ByVal value As String) As String
-        If value Is Nothing Then Return ""
-        Return MySql.Data.MySqlClient.MySqlHelper.EscapeString(value)
-    End Function
-
     ''' <summary>
     ''' Walks the range month by month over the js, jy and jr tables and puts matching charts on
     ''' dmlist. Symd and Eymd must be yyyyMMdd, and skCode and ysCode must be arrays (an empty one

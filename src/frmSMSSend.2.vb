@@ -7,9 +7,7 @@ Partial Public Class frmSMSSend
 
     Private _keys As New List(Of String)
 
-    Private Property frmcode_saerch As frmSMSCode_Saerch
 
-    Private Property frmSMSMessage As frmSMSMessage
     Private Property dT As System.Data.DataTable
 
     ''' <summary>

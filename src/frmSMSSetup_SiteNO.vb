@@ -24,7 +24,7 @@ Public Class frmSMSSetup_SiteNO
     End Sub
 
     Public Sub Saerch()
-        Dim SMSWebSrv As New gardeBex.ServiceReference1.WebServiceSoapClient
+        Dim SMSWebSrv As New kr.co.itsms.www.WebService
         Dim pdtitmp() As String
         pdtitmp = Split(WSREC.Setup223, ",")
         If UBound(pdtitmp) < 0 Then
@@ -95,7 +95,7 @@ Public Class frmSMSSetup_SiteNO
 
 
     Private Function Site_View(ByVal SiteNo As String) As Boolean
-        Dim SMSWebSrv As New gardeBex.ServiceReference1.WebServiceSoapClient
+        Dim SMSWebSrv As New kr.co.itsms.www.WebService
         Dim pdtitmp() As String
         Dim str As String
         str = SMSWebSrv.ItintSMS(SiteNo)

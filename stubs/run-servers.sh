@@ -1,0 +1,28 @@
+#!/usr/bin/env bash
+# Starts what stands in for the module's outside servers, each only if it is not running yet:
+# MariaDB (clinic database and SMS center, stubs/mariadb.sh), the SMS/Kakao gateway stand-in
+# (SQL Server over TDS, stubs/Gateway) and the itsms SOAP stand-in (stubs/ItSms).
+set -euo pipefail
+ROOT="$(cd "$(dirname "${BASH_SOURCE[0]}")/.." && pwd)"
+RUN="$ROOT/run"
+GATEWAY_PORT=14330
+ITSMS_PORT=18081
+mkdir -p "$RUN"
+
+bash "$ROOT/stubs/mariadb.sh"
+
+listening() { (exec 3<>"/dev/tcp/127.0.0.1/$1") 2>/dev/null; }
+
+start() { # port, project, exe, arguments...
+    local port=$1 proj=$2 exe=$3; shift 3
+    if listening "$port"; then return 0; fi
+    [ -f "$exe" ] || dotnet build "$proj" -nologo -v q >/dev/null
+    nohup mono "$exe" "$@" >"$RUN/$(basename "$exe" .exe).log" 2>&1 &
+    for _ in $(seq 50); do listening "$port" && return 0; sleep 0.2; done
+    echo "$(basename "$exe") did not start" >&2; return 1
+}
+
+start $GATEWAY_PORT "$ROOT/stubs/Gateway/Gateway.vbproj" "$ROOT/stubs/Gateway/bin/Debug/SmsGateway.exe" \
+    --port $GATEWAY_PORT --queue "$RUN/gateway-queue.txt"
+start $ITSMS_PORT "$ROOT/stubs/ItSms/ItSms.vbproj" "$ROOT/stubs/ItSms/bin/Debug/ItSmsService.exe" \
+    --port $ITSMS_PORT --data "$ROOT/stubs/ItSms/sites.txt"

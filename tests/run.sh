@@ -1,0 +1,9 @@
+#!/usr/bin/env bash
+# The test command: starts MariaDB and the stand-in servers if they are not running, builds, and runs
+# the xunit tests under Mono on a virtual display.
+set -euo pipefail
+cd "$(dirname "$0")/.."
+export MONO_IOMAP=all
+bash stubs/run-servers.sh
+dotnet build tests/Tests.vbproj -nologo -v q
+xvfb-run -a mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" tests/bin/Tests.dll -parallel none
