@@ -122,7 +122,7 @@ Public Class NewSendSmsPresenter
         Else
             blnSend = False
         End If
-        If sms.Reserve = "2" And sms.Click = "R" Then
+        If sms.Reserve = "2" And blnClick Then
             Msg("메시지 예약이 완료되었습니다.", MessageBoxButtons.OK, 1, "")
             _view.Message = ""
         Else
@@ -172,7 +172,7 @@ SELECT * FROM brsmslist WHERE sms_auto = {smsAuto} "
         strport = "3108" '서버다름
         strUid = "root" '권한 
         strPwd = "<DB_PASSWORD>" '암호
-        strIp = "203.0.113.10"
+        strIp = My.Settings.SmsCenterServer
         Try
             strCon = "SERVER=" & strIp & ";"
             strCon += "PORT=" & strport & ";"

@@ -95,7 +95,7 @@ Partial Public Class frmDMreference
             Exit Sub
         End If
         eYuhyung = Microsoft.VisualBasic.Left(CmbEYuhyung.Text, 2)
-        If Not IsNumeric(sYuhyung) Then
+        If Not IsNumeric(eYuhyung) Then
             MsgBox("종료유형이 잘못 입력되었습니다.!!!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "샘 플 상 사")
             CmbEYuhyung.Focus()
             Exit Sub

@@ -224,14 +224,14 @@ Partial Public Class frmDMreference
             Sql &= vbLf & "  AND w.wj_chart <= '" & EscapeSqlValue(EChart) & "' "
             Sql &= " AND s.bh_chymd <= '" & sToday & "' "
 
-            ' sName "1" matches the customer name and "2" matches bh_piboname. Equal lower and
-            ' upper bounds make each an exact match.
+            ' sName "1" matches the customer name and "2" matches bh_piboname, each between
+            ' sSuname and eSuname.
             If Trim(sName) = "1" Then
                 Sql &= vbLf & " AND w.wj_suname >= '" & EscapeSqlValue(sSuname) & "' "
-                Sql &= vbLf & " AND w.wj_suname <= '" & EscapeSqlValue(sSuname) & "' "
+                Sql &= vbLf & " AND w.wj_suname <= '" & EscapeSqlValue(eSuname) & "' "
             ElseIf Trim(sName) = "2" Then
                 Sql &= vbLf & " AND s.bh_piboname >= '" & EscapeSqlValue(sSuname) & "' "
-                Sql &= vbLf & " AND s.bh_piboname <= '" & EscapeSqlValue(sSuname) & "'   "
+                Sql &= vbLf & " AND s.bh_piboname <= '" & EscapeSqlValue(eSuname) & "'   "
             End If
 
             If Not sYuhyung = "00" Then

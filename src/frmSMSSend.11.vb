@@ -393,7 +393,7 @@ Partial Public Class frmSMSSend
         ConPort = "3108"
         ConID = "root"
         ConPWD = "YOUR_DB_PASSWORD"
-        ConIP = "203.0.113.10"
+        ConIP = My.Settings.SmsCenterServer
 
         Try
             ' 접속 시작

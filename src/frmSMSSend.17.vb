@@ -274,8 +274,8 @@ Partial Public Class frmSMSSend
     End Sub
 
     Private Sub cmdSendAdd_Click(sender As Object, e As EventArgs) Handles cmdSendAdd.Click
-        ' The reservation date and time are checked before anything is sent.
-        If modNewSMS.YmdCheck(Replace(dtpReserveYmd.Value, "-", ""), Replace(txtReserveTime.Text, ":", "")) = False Then Exit Sub
+        ' A reserved send has its date and time checked before anything is sent.
+        If optReserve.Checked AndAlso modNewSMS.YmdCheck(Replace(dtpReserveYmd.Value, "-", ""), Replace(txtReserveTime.Text, ":", "")) = False Then Exit Sub
         ' Disabled while sending so a second click cannot send twice.
         cmdSendAdd.Enabled = False
 

@@ -217,7 +217,7 @@ Partial Public Class frmSMSSend
         Me.txtMessage.SelectionStart = Me.txtMessage.Text.Length
     End Sub
 
-    Private Sub txt_code_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txt_code_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtcode.KeyDown
         ' Enter runs the same search as the field's button. Nothing is passed for sender and e, so
         ' that handler must not use them.
         If e.KeyCode = Keys.Enter Then

@@ -264,8 +264,8 @@ Public Class frmSMSSetup_AutoSend
         Term_hour = 0
 
         AutoNo = 0
-        If IsNumeric(lblAuto.Text) Then
-            AutoNo = CDbl(lblAuto.Text)
+        If IsNumeric(Aacode.Text) Then
+            AutoNo = CDbl(Aacode.Text)
         End If
 
         SendMsg = RTrim(TxtMessage.Text)

@@ -83,6 +83,15 @@ Namespace My
                 Return CType(Me("gardeBex_kr_co_itsms_www1_WebService"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("203.0.113.10")>  _
+        Public ReadOnly Property SmsCenterServer() As String
+            Get
+                Return CType(Me("SmsCenterServer"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

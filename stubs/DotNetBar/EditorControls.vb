@@ -56,7 +56,7 @@ Namespace DevComponents.DotNetBar.Controls
             Dim h As Integer = ClientSize.Height
             Dim right As Integer = ClientSize.Width
             For Each b As Button In {m_button2, m_button1}
-                If Not b.Visible AndAlso Not If(b Is m_button1, ButtonCustom, ButtonCustom2).Visible Then Continue For
+                If Not If(b Is m_button1, ButtonCustom, ButtonCustom2).Visible Then Continue For
                 Dim w As Integer = Math.Max(h, TextRenderer.MeasureText(b.Text, b.Font).Width + 6)
                 right -= w
                 b.SetBounds(right, 0, w, h)

@@ -206,7 +206,7 @@ Namespace DevComponents.DotNetBar
                     v.SetBounds(right, 2, w, StripHeight - 4)
                 Else
                     If it.BeginGroup Then x += 6
-                    v.SetBounds(x, If(TypeOf it Is SuperTabItem, 2, 2), w, StripHeight - 2)
+                    v.SetBounds(x, 2, w, StripHeight - 2)
                     x += w + If(TypeOf it Is SuperTabItem, 0, 2)
                 End If
             Next

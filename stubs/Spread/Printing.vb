@@ -324,18 +324,38 @@ Namespace FarPoint.Win.Spread
 
         ' ---- one page ----
 
+        Private Const Dpi As Integer = 200
+
+        ''' <summary>Draws the page into a bitmap (so text is measured and placed exactly) and prints the bitmap.</summary>
         Private Sub PrintPage(sender As Object, e As PrintPageEventArgs)
-            Dim g As Graphics = e.Graphics
-            g.PageUnit = GraphicsUnit.Display
-            Dim bounds As RectangleF = e.MarginBounds
+            Dim pb As Rectangle = e.PageBounds
+            Using bmp As New Bitmap(Math.Max(1, pb.Width * Dpi \ 100), Math.Max(1, pb.Height * Dpi \ 100))
+                bmp.SetResolution(Dpi, Dpi)
+                Using g As Graphics = Graphics.FromImage(bmp)
+                    g.Clear(Drawing.Color.White)
+                    g.PageUnit = GraphicsUnit.Inch
+                    g.PageScale = 0.01F                 ' one unit = 1/100 inch, as the page and margin bounds
+                    g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
+                    DrawPage(g, e.MarginBounds)
+                End Using
+                e.Graphics.DrawImage(bmp, pb)
+            End Using
+            _page += 1
+            e.HasMorePages = _page < _pageCount
+        End Sub
+
+        Private Sub DrawPage(g As Graphics, mb As Rectangle)
+            Dim bounds As RectangleF = mb
             Dim head = ParseCodes(If(_info.Header, ""))
             Dim foot = ParseCodes(If(_info.Footer, ""))
             Dim headH As Single = If(String.IsNullOrEmpty(_info.Header), 0, MeasureLines(g, head) + 8)
             Dim footH As Single = If(String.IsNullOrEmpty(_info.Footer), 0, MeasureLines(g, foot) + 8)
-            If _page = 0 Then Layout(bounds, headH, footH)
-            ' page/count codes need the current page: parse again now that the layout is known
-            head = ParseCodes(If(_info.Header, ""))
-            foot = ParseCodes(If(_info.Footer, ""))
+            If _page = 0 Then
+                Layout(bounds, headH, footH)
+                ' page/count codes need the layout: parse again
+                head = ParseCodes(If(_info.Header, ""))
+                foot = ParseCodes(If(_info.Footer, ""))
+            End If
             If headH > 0 Then DrawLines(g, head, bounds, bounds.Top)
             If footH > 0 Then DrawLines(g, foot, bounds, bounds.Bottom - footH + 8)
 
@@ -350,9 +370,6 @@ Namespace FarPoint.Win.Spread
             g.ScaleTransform(_scale * PxToHundredths, _scale * PxToHundredths)
             DrawTable(g, band, rows)
             g.Restore(state)
-
-            _page += 1
-            e.HasMorePages = _page < _pageCount
         End Sub
 
         ''' <summary>Draws the column headers and the rows in sheet pixels from (0,0).</summary>
