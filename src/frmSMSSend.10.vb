@@ -59,12 +59,12 @@ Partial Public Class frmSMSSend
         ' The month loop compares the first six characters as text, which orders correctly because
         ' both dates are fixed-width yyyymmdd. Example: Symd 20230115 and Eymd 20230310 give
         ' 202301 for days 15–31, 202302 for days 01–31 and 202303 for days 01–10.
-        Do While Left(Day, 6) <= Left(Eymd, 6)
-            sYear = CInt(Left(Day, 4))
+        Do While Strings.Left(Day, 6) <= Strings.Left(Eymd, 6)
+            sYear = CInt(Strings.Left(Day, 4))
             sMon = CInt(Mid(Day, 5, 2))
-            If Left(Day, 6) = Left(Symd, 6) Then
+            If Strings.Left(Day, 6) = Strings.Left(Symd, 6) Then
                 SDay = Mid(Symd, 7, 2)
-                If Left(Day, 6) = Left(Eymd, 6) Then
+                If Strings.Left(Day, 6) = Strings.Left(Eymd, 6) Then
                     Eday = Mid(Eymd, 7, 2)
                 Else
                     ' "31" works as the upper bound for any month because jr_dd is compared as a
@@ -72,7 +72,7 @@ Partial Public Class frmSMSSend
                     Eday = "31"
                 End If
             Else
-                If Left(Day, 6) = Left(Eymd, 6) Then
+                If Strings.Left(Day, 6) = Strings.Left(Eymd, 6) Then
                     SDay = "01"
                     Eday = Mid(Eymd, 7, 2)
                 Else
@@ -81,7 +81,7 @@ Partial Public Class frmSMSSend
                 End If
             End If
             Dim Dir = WSREC.JinryoDir & Saup
-            Dim TabName = "jr" & Left(Day, 6)
+            Dim TabName = "jr" & Strings.Left(Day, 6)
             ' The method returns at the first month whose table is absent. Later months and the
             ' grid fill below are not reached.
             If Not TableExists(Dir, TabName) Then Exit Sub
@@ -112,7 +112,7 @@ Partial Public Class frmSMSSend
                     For Each dr As DataRow In dok.Rows
                         TD = dok.Rows.Count
                         Birth = DecryptValue(Trim(dr("wj_jumin") & ""), Trim(dr("wj_enctype") & ""))
-                        If AgeKind <> SearchKindOfAge.전체 Then AgeGineung.OddorEvenCheck(CInt(Left(Birth, 2)), CInt(AgeKind))
+                        If AgeKind <> SearchKindOfAge.전체 Then AgeGineung.OddorEvenCheck(CInt(Strings.Left(Birth, 2)), CInt(AgeKind))
                         ' DoEvents lets the cancel flag set from the main form be seen mid-loop.
                         ' On cancel the grid is trimmed and the method returns before codelist is
                         ' copied into it.
@@ -148,11 +148,11 @@ Partial Public Class frmSMSSend
                                     ' dropped, and shorter numbers leave an empty part that fails
                                     ' the check below.
                                     If Len(Tel) = 10 Then
-                                        Tel1 = Left(Tel, 3)
+                                        Tel1 = Strings.Left(Tel, 3)
                                         Tel2 = Mid(Tel, 4, 3)
                                         Tel3 = Mid(Tel, 7, 4)
                                     Else
-                                        Tel1 = Left(Tel, 3)
+                                        Tel1 = Strings.Left(Tel, 3)
                                         Tel2 = Mid(Tel, 4, 4)
                                         Tel3 = Mid(Tel, 8, 4)
                                     End If
@@ -173,7 +173,7 @@ Partial Public Class frmSMSSend
                             End If
                         End If
                         ' CInt throws if the first two characters of Birth are not numeric.
-                        AgeNum = CInt(Left(Birth, 2))
+                        AgeNum = CInt(Strings.Left(Birth, 2))
                         If AgeGineung.OddorEvenCheck(AgeNum, CInt(AgeKind)) = True Then
                             If AgeGineung.GetAgeRange(Birth, SBirth, EBirth) = True Then
                                 If UCase(WSREC.Setup137) = "Y" Then
@@ -184,11 +184,11 @@ Partial Public Class frmSMSSend
                                 If Trim(Tel) <> "" Then
                                     Tel = GetOnlyNumber(Tel)
                                     If Len(Tel) = 10 Then
-                                        Tel1 = Left(Tel, 3)
+                                        Tel1 = Strings.Left(Tel, 3)
                                         Tel2 = Mid(Tel, 4, 3)
                                         Tel3 = Mid(Tel, 7, 4)
                                     Else
-                                        Tel1 = Left(Tel, 3)
+                                        Tel1 = Strings.Left(Tel, 3)
                                         Tel2 = Mid(Tel, 4, 4)
                                         Tel3 = Mid(Tel, 8, 4)
                                     End If

@@ -56,20 +56,20 @@ Partial Public Class frmSMSSend
         sFrymd = Symd
         ' Compares yyyymm strings, which orders correctly only because both are fixed-width
         ' digits. If Symd is after Eymd the loop never runs and the empty-result message is shown.
-        Do Until Left(sFrymd, 6) > Left(Eymd, 6)
-            nYear = CInt(Left(sFrymd, 4))
+        Do Until Strings.Left(sFrymd, 6) > Strings.Left(Eymd, 6)
+            nYear = CInt(Strings.Left(sFrymd, 4))
             nMonth = CInt(Mid(sFrymd, 5, 2))
 
             ' Only the first month starts at the chosen day and only the last month ends at the
             ' chosen day; months between take days 01 to 31, and 31 also covers shorter months.
-            If Left(sFrymd, 6) = Left(Symd, 6) Then
+            If Strings.Left(sFrymd, 6) = Strings.Left(Symd, 6) Then
                 sFrymd_D = Mid(Symd, 7, 2)
-                If Left(sFrymd, 6) = Left(Eymd, 6) Then
+                If Strings.Left(sFrymd, 6) = Strings.Left(Eymd, 6) Then
                     sToymd_D = Mid(Eymd, 7, 2)
                 Else
                     sToymd_D = "31"
                 End If
-            ElseIf Left(sFrymd, 6) = Left(Eymd, 6) Then
+            ElseIf Strings.Left(sFrymd, 6) = Strings.Left(Eymd, 6) Then
                 sFrymd_D = "01"
                 sToymd_D = Mid(Eymd, 7, 2)
             Else
@@ -79,7 +79,7 @@ Partial Public Class frmSMSSend
 
             Dim TableStr As String
             ' Visits are kept in one table per month, named jr plus yyyymm.
-            TableStr = "jr" & Left(sFrymd, 6)
+            TableStr = "jr" & Strings.Left(sFrymd, 6)
 
             StrSql = " SELECT DISTINCT jr_chart AS chart, wj_suname, wj_email, wj_hptel, wj_tel, " & Decryptsql("wj_jumin", "wj_jumin") & ", wj_enctype," & vbCrLf & "               (case when wj_chart = bo_chart and bo_sms = '1' then bo_tel else wj_hptel end) as tel "
             StrSql = StrSql & " FROM " & TableStr & ", " & WSREC.DBDir & "." & String.Format("wj left join {0}.bohojalist on wj_chart = bo_chart and bo_sms = '1' ", WSREC.DBDir) & " "
@@ -155,11 +155,11 @@ Partial Public Class frmSMSSend
                                 ' 0101234567 gives 010/123/4567 and 01012345678 gives
                                 ' 010/1234/5678; digits past the eleventh are dropped.
                                 If Len(sTel) = 10 Then
-                                    sNum(0) = Left(sTel, 3)
+                                    sNum(0) = Strings.Left(sTel, 3)
                                     sNum(1) = Mid(sTel, 4, 3)
                                     sNum(2) = Mid(sTel, 7, 4)
                                 Else
-                                    sNum(0) = Left(sTel, 3)
+                                    sNum(0) = Strings.Left(sTel, 3)
                                     sNum(1) = Mid(sTel, 4, 4)
                                     sNum(2) = Mid(sTel, 8, 4)
                                 End If

@@ -109,13 +109,13 @@ Partial Public Class frmSMSSend
                         ' 전화번호 길이에 따라 구분
                         If Len(mHPTelList) = 10 Then
                             ' 앞에 '010'이 이미 있다고 가정
-                            mHPTel1 = Left(mHPTelList, 3)
+                            mHPTel1 = Strings.Left(mHPTelList, 3)
                             ' Ten digits split 3-3-4, so "0111234567" becomes "011-123-4567".
                             mHPTel2 = Mid(mHPTelList, 4, 3)
                             mHPTel3 = Mid(mHPTelList, 7, 4)
                         Else
                             ' 11자리 전화번호 (혹은 다른 형식)의 경우 처리
-                            mHPTel1 = Left(mHPTelList, 3)
+                            mHPTel1 = Strings.Left(mHPTelList, 3)
                             ' Other lengths split 3-4-4, so "01012345678" becomes "010-1234-5678".
                             ' Digits past the eleventh are dropped, and a short number leaves an
                             ' empty part that the next check rejects.
@@ -195,9 +195,9 @@ Partial Public Class frmSMSSend
         If Hanbang = True Then  '한방
             ' The table name ends in the first six characters of today's yyyyMMdd, which is year
             ' and month.
-            mSql = mSql & " han" & Saup & ".jr" & Left(Format(Date.Now(), "yyyyMMdd"), 6)
+            mSql = mSql & " han" & Saup & ".jr" & Strings.Left(Format(Date.Now(), "yyyyMMdd"), 6)
         Else
-            mSql = mSql & " jinryo" & Saup & ".jr" & Left(Format(Date.Now(), "yyyyMMdd"), 6)
+            mSql = mSql & " jinryo" & Saup & ".jr" & Strings.Left(Format(Date.Now(), "yyyyMMdd"), 6)
         End If
 
         mSql = mSql & " WHERE wj_chart = jr_chart And wj_etc5 <> '1' "
@@ -265,12 +265,12 @@ Partial Public Class frmSMSSend
                     ' 전화번호 길이에 따라 구분
                     If Len(mHPTelList) = 10 Then
                         ' 앞에 '010'이 이미 있다고 가정
-                        mHPTel1 = Left(mHPTelList, 3)
+                        mHPTel1 = Strings.Left(mHPTelList, 3)
                         mHPTel2 = Mid(mHPTelList, 4, 3)
                         mHPTel3 = Mid(mHPTelList, 7, 4)
                     Else
                         ' 11자리 전화번호 (혹은 다른 형식)의 경우 처리
-                        mHPTel1 = Left(mHPTelList, 3)
+                        mHPTel1 = Strings.Left(mHPTelList, 3)
                         mHPTel2 = Mid(mHPTelList, 4, 4)
                         mHPTel3 = Mid(mHPTelList, 8, 4)
                     End If

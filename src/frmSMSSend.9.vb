@@ -152,11 +152,11 @@ Partial Public Class frmSMSSend
                             ' length splits 3-4-4 (01012345678 -> 010-1234-5678). Digits past the
                             ' 11th are not copied.
                             If iPhoneSize = 10 Then
-                                FirstHptel = Left(Hptel, 3)
+                                FirstHptel = Strings.Left(Hptel, 3)
                                 MiddleHptel = Mid(Hptel, 4, 3)
                                 LastHptel = Mid(Hptel, 7, 4)
                             Else
-                                FirstHptel = Left(Hptel, 3)
+                                FirstHptel = Strings.Left(Hptel, 3)
                                 MiddleHptel = Mid(Hptel, 4, 4)
                                 LastHptel = Mid(Hptel, 8, 4)
                             End If
@@ -251,20 +251,20 @@ Partial Public Class frmSMSSend
         ' Walks month by month as yyyyMM text. Symd 20240115 to Eymd 20240310 gives Jan 15-31, Feb
         ' 01-31 and Mar 01-10. The upper day is always 31 except in the last month.
         Jdate = Symd
-        Do While Left(Jdate, 6) <= Left(Eymd, 6)
+        Do While Strings.Left(Jdate, 6) <= Strings.Left(Eymd, 6)
 
-            iSYear = CInt(Left(Jdate, 4))
+            iSYear = CInt(Strings.Left(Jdate, 4))
             iSMonth = CInt(Mid(Jdate, 5, 2))
 
-            If Left(Jdate, 6) = Left(Symd, 6) Then
+            If Strings.Left(Jdate, 6) = Strings.Left(Symd, 6) Then
                 Sdate = Mid(Symd, 7, 2)
-                If Left(Jdate, 6) = Left(Eymd, 6) Then
+                If Strings.Left(Jdate, 6) = Strings.Left(Eymd, 6) Then
                     Edate = Mid(Eymd, 7, 2)
                 Else
                     Edate = "31"
                 End If
             Else
-                If Left(Jdate, 6) = Left(Eymd, 6) Then
+                If Strings.Left(Jdate, 6) = Strings.Left(Eymd, 6) Then
                     Sdate = "01"
                     Edate = Mid(Eymd, 7, 2)
                 Else
@@ -277,7 +277,7 @@ Partial Public Class frmSMSSend
             ' filling the list.
             If CDbl(Trim(Weibgu)) = 2 Then
 
-                Dim TableName As String = "jr" & Left(Jdate, 6)
+                Dim TableName As String = "jr" & Strings.Left(Jdate, 6)
                 Dim Direct As String
                 If modCommon.GetHanbangBySaup(Saup) Then
                     Direct = modCommon.WSREC.MisDir & Saup
@@ -365,7 +365,7 @@ Partial Public Class frmSMSSend
 
                     ' Age is taken from the first 8 characters of the decrypted jumin against
                     ' today as yyyyMMdd.
-                    g_Millenium = AgeGineung.GetAgeCalculate(Left(jumin, 8), CurrentDay)
+                    g_Millenium = AgeGineung.GetAgeCalculate(Strings.Left(jumin, 8), CurrentDay)
 
                     Select Case AgeKind
                         Case SearchKindOfAge.전체

@@ -49,21 +49,29 @@ Namespace FarPoint.Win.Spread
                 Dim ws As ISheet = wb.CreateSheet(unique)
                 Dim r0 As Integer = 0
                 Dim c0 As Integer = If(withRowHeaders, 1, 0)
+                ' the used range: up to the last row with data, the last column with data or a label set
+                Dim lastRow As Integer = sv.GetLastNonEmptyRow(NonEmptyItemFlag.Data)
+                Dim lastCol As Integer = sv.GetLastNonEmptyColumn()
+                For c As Integer = sv.ColumnCount - 1 To lastCol + 1 Step -1
+                    If sv.ColumnList(c).HeaderCells.Values.Any(Function(h) Not SheetView.IsEmptyValue(h.Value)) Then lastCol = c : Exit For
+                Next
                 If withHeaders Then
                     For hr As Integer = 0 To sv.ColumnHeader.RowCount - 1
                         Dim xr As IRow = ws.CreateRow(r0)
-                        For c As Integer = 0 To sv.ColumnCount - 1
-                            Dim d As CellData = sv.ColumnHeader.HeaderData(hr, c)
-                            If d IsNot Nothing AndAlso Not SheetView.IsEmptyValue(d.Value) Then xr.CreateCell(c + c0).SetCellValue(Convert.ToString(d.Value))
+                        For c As Integer = 0 To lastCol
+                            Dim d As CellData = Nothing
+                            If sv.ColumnList(c).HeaderCells.TryGetValue(hr, d) AndAlso Not SheetView.IsEmptyValue(d.Value) Then
+                                xr.CreateCell(c + c0).SetCellValue(Convert.ToString(d.Value))
+                            End If
                         Next
                         r0 += 1
                     Next
                 End If
-                For r As Integer = 0 To sv.RowCount - 1
+                For r As Integer = 0 To lastRow
                     Dim row As Row = sv.RowList(r)
                     Dim xr As IRow = ws.CreateRow(r0 + r)
                     If withRowHeaders Then xr.CreateCell(0).SetCellValue(If(row.Label, (r + 1).ToString()))
-                    For c As Integer = 0 To sv.ColumnCount - 1
+                    For c As Integer = 0 To lastCol
                         Dim d As CellData = row.GetCell(sv.ColumnList(c), False)
                         If d Is Nothing OrElse SheetView.IsEmptyValue(d.Value) Then Continue For
                         Dim xc As ICell = xr.CreateCell(c + c0)
@@ -81,7 +89,7 @@ Namespace FarPoint.Win.Spread
                     Next
                     If Not row.Visible Then xr.ZeroHeight = True
                 Next
-                For c As Integer = 0 To sv.ColumnCount - 1
+                For c As Integer = 0 To lastCol
                     Dim col As Column = sv.ColumnList(c)
                     ws.SetColumnWidth(c + c0, CInt(Math.Min(255 * 256, Math.Max(1, col.Width) / 7.0 * 256)))
                     If Not col.Visible Then ws.SetColumnHidden(c + c0, True)

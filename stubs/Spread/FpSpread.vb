@@ -166,6 +166,7 @@ Namespace FarPoint.Win.Spread
         Private _editor As TextBox
         Private _editRow As Row, _editCol As Column
         Private _layoutBusy As Boolean
+        Private _layoutDirty As Boolean = True
 
         Public Sub New()
             Sheets = New SheetViewCollection(Me)
@@ -376,9 +377,10 @@ Namespace FarPoint.Win.Spread
 
         ' ---- layout ----
 
+        ''' <summary>The model changed: the scroll bars are worked out again at the next paint.</summary>
         Friend Sub SheetChanged(sheet As SheetView)
             If sheet IsNot Nothing AndAlso sheet IsNot ActiveSheet Then Return
-            UpdateScrollBars()
+            _layoutDirty = True
             Invalidate()
         End Sub
 
@@ -412,6 +414,7 @@ Namespace FarPoint.Win.Spread
         End Property
 
         Private Function RowsPerPage() As Integer
+            If _layoutDirty Then UpdateScrollBars()
             Dim s As SheetView = ActiveSheet
             If s Is Nothing Then Return 1
             Dim vis = VisibleRows(s)
@@ -427,6 +430,7 @@ Namespace FarPoint.Win.Spread
         Private Sub UpdateScrollBars()
             If _layoutBusy Then Return
             _layoutBusy = True
+            _layoutDirty = False
             Try
                 Dim s As SheetView = ActiveSheet
                 Dim vis = VisibleRows(s), cols = VisibleColumns(s)
@@ -499,6 +503,7 @@ Namespace FarPoint.Win.Spread
         Private Shared ReadOnly SelectBack As Color = Color.FromArgb(198, 220, 250)
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            If _layoutDirty Then UpdateScrollBars()
             Dim g As Graphics = e.Graphics
             Dim s As SheetView = ActiveSheet
             g.Clear(If(s Is Nothing, Color.White, s.GrayAreaBackColor))
@@ -567,6 +572,7 @@ Namespace FarPoint.Win.Spread
                 ' corner
                 If area.Left > 0 AndAlso area.Top > 0 Then DrawHeader(g, headPen, New RectangleF(0, 0, area.Left, area.Top), "", Nothing, Color.Empty, False)
             End Using
+            If BorderStyle <> BorderStyle.None Then ControlPaint.DrawBorder(g, ClientRectangle, Color.FromArgb(158, 182, 206), ButtonBorderStyle.Solid)
             MyBase.OnPaint(e)
         End Sub
 

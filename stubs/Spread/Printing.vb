@@ -324,17 +324,18 @@ Namespace FarPoint.Win.Spread
 
         ' ---- one page ----
 
-        Private Const Dpi As Integer = 200
+        Private Const Zoom As Integer = 2
 
-        ''' <summary>Draws the page into a bitmap (so text is measured and placed exactly) and prints the bitmap.</summary>
+        ''' <summary>Draws the page into a bitmap (so text is measured and placed exactly) and prints the bitmap.
+        ''' The bitmap has 100 dpi (one pixel = 1/100 inch, the unit of the page bounds) drawn Zoom times larger.</summary>
         Private Sub PrintPage(sender As Object, e As PrintPageEventArgs)
             Dim pb As Rectangle = e.PageBounds
-            Using bmp As New Bitmap(Math.Max(1, pb.Width * Dpi \ 100), Math.Max(1, pb.Height * Dpi \ 100))
-                bmp.SetResolution(Dpi, Dpi)
+            Using bmp As New Bitmap(Math.Max(1, pb.Width * Zoom), Math.Max(1, pb.Height * Zoom))
+                bmp.SetResolution(100, 100)
                 Using g As Graphics = Graphics.FromImage(bmp)
                     g.Clear(Drawing.Color.White)
-                    g.PageUnit = GraphicsUnit.Inch
-                    g.PageScale = 0.01F                 ' one unit = 1/100 inch, as the page and margin bounds
+                    g.PageUnit = GraphicsUnit.Pixel
+                    g.ScaleTransform(Zoom, Zoom)
                     g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
                     DrawPage(g, e.MarginBounds)
                 End Using
@@ -424,8 +425,10 @@ Namespace FarPoint.Win.Spread
                                 Case CellHorizontalAlignment.General
                                     If d IsNot Nothing AndAlso SheetView.IsNumber(d.Value) Then al = StringAlignment.Far
                             End Select
+                            Dim tct As TextCellType = TryCast(ct, TextCellType)
                             DrawText(g, _sheet.CellText(r, col), _sheet.EffectiveFont(r, col),
-                                     If(color, _sheet.EffectiveForeColor(r, col), Drawing.Color.Black), rc, al)
+                                     If(color, _sheet.EffectiveForeColor(r, col), Drawing.Color.Black), rc, al,
+                                     tct IsNot Nothing AndAlso (tct.WordWrap OrElse tct.Multiline))
                         End If
                         x += col.Width
                     Next
@@ -434,11 +437,24 @@ Namespace FarPoint.Win.Spread
             End Using
         End Sub
 
-        Private Shared Sub DrawText(g As Graphics, text As String, font As Font, fore As Color, rc As RectangleF, align As StringAlignment)
+        Private ReadOnly _fonts As New Dictionary(Of Font, Font)
+
+        ''' <summary>The table is drawn in screen pixels scaled to 1/100 inch; fonts shrink by the same factor so text fits as on screen.</summary>
+        Private Function TableFont(f As Font) As Font
+            Dim t As Font = Nothing
+            If Not _fonts.TryGetValue(f, t) Then
+                t = New Font(f.FontFamily, f.SizeInPoints / PxToHundredths, f.Style, GraphicsUnit.Point)
+                _fonts(f) = t
+            End If
+            Return t
+        End Function
+
+        Private Sub DrawText(g As Graphics, text As String, font As Font, fore As Color, rc As RectangleF, align As StringAlignment, Optional wrap As Boolean = False)
             If String.IsNullOrEmpty(text) Then Return
             Using sf As New StringFormat() With {.Alignment = align, .LineAlignment = StringAlignment.Center, .Trimming = StringTrimming.EllipsisCharacter},
                   b As New SolidBrush(fore)
-                g.DrawString(text, font, b, New RectangleF(rc.X + 2, rc.Y + 1, rc.Width - 4, rc.Height - 2), sf)
+                If Not wrap Then sf.FormatFlags = StringFormatFlags.NoWrap
+                g.DrawString(text, TableFont(font), b, New RectangleF(rc.X + 2, rc.Y + 1, rc.Width - 4, rc.Height - 2), sf)
             End Using
         End Sub
     End Class

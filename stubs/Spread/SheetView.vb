@@ -43,8 +43,8 @@ Namespace FarPoint.Win.Spread
             Protect = True
             OperationMode = OperationMode.Normal
             SheetName = If(SheetName, "Sheet1")
-            ColumnCount = 5
-            RowCount = 5
+            ColumnCount = 500           ' a new sheet has 500 rows and 500 columns, as in Spread
+            RowCount = 500
         End Sub
 
         ''' <summary>Back to a fresh sheet (the designer calls this before setting everything).</summary>
@@ -308,21 +308,20 @@ Namespace FarPoint.Win.Spread
         Public Function GetLastNonEmptyRow(flags As NonEmptyItemFlag) As Integer
             For r As Integer = RowList.Count - 1 To 0 Step -1
                 For Each kv In RowList(r).Cells
-                    If Not ColumnList.Contains(kv.Key) Then Continue For
                     If Not IsEmptyValue(kv.Value.Value) Then Return r
                 Next
             Next
             Return -1
         End Function
 
-        Public Function GetLastNonEmptyColumn(flags As NonEmptyItemFlag) As Integer
-            For c As Integer = ColumnList.Count - 1 To 0 Step -1
-                For Each r In RowList
-                    Dim d As CellData = r.GetCell(ColumnList(c), False)
-                    If d IsNot Nothing AndAlso Not IsEmptyValue(d.Value) Then Return c
+        Friend Function GetLastNonEmptyColumn() As Integer
+            Dim last As Integer = -1
+            For Each r In RowList
+                For Each kv In r.Cells
+                    If Not IsEmptyValue(kv.Value.Value) Then last = Math.Max(last, ColumnList.IndexOf(kv.Key))
                 Next
             Next
-            Return -1
+            Return last
         End Function
 
         ''' <summary>Sorts rows 0..RowCount-1 by the values of one column (numbers as numbers, empty cells first).</summary>
