@@ -23,7 +23,18 @@ Namespace DevComponents.DotNetBar
 
         Private m_selected As Boolean
 
+        Private m_attached As Control
+
+        ' The panel this tab shows; it is visible only while the tab is selected.
         Public Property AttachedControl As Control
+            Get
+                Return m_attached
+            End Get
+            Set(value As Control)
+                m_attached = value
+                If value IsNot Nothing Then value.Visible = m_selected
+            End Set
+        End Property
 
         Friend Overrides Function CreateView() As Control
             Dim r As New RadioButton() With {.Appearance = Appearance.Button, .AutoCheck = False, .TextAlign = ContentAlignment.MiddleCenter}
@@ -150,8 +161,10 @@ Namespace DevComponents.DotNetBar
             m_initializing = True
         End Sub
 
+        ' The tab selected while the designer set the control up is announced once it is complete.
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             m_initializing = False
+            If m_selected IsNot Nothing Then RaiseEvent SelectedTabChanged(Me, New SuperTabStripSelectedTabChangedEventArgs(Nothing, m_selected))
         End Sub
 
         Private Sub TabsChanged(sender As Object, e As EventArgs)

@@ -1,17 +1,12 @@
 ' Stand-in for FarPoint Spread for Windows Forms (not available here): the cell types (FarPoint.Win.Spread.CellType).
 ' A cell type decides how a cell's value is shown and whether the user may change it: text, check box
-' (a tickable Boolean), date/time (formatted), number, button, combo box.
+' (a tickable Boolean), date/time (formatted).
 Imports System.Globalization
 
 Namespace FarPoint.Win.Spread.CellType
     Public Enum DateTimeFormat
         ShortDate
-        LongDate
-        TimeOnly
-        ShortDateWithTime
         UserDefined
-        ShortTime
-        LongTime
     End Enum
 
     ''' <summary>Base of every cell type: turns a value into the text shown.</summary>
@@ -31,17 +26,11 @@ Namespace FarPoint.Win.Spread.CellType
         Public Property BackgroundImage As FarPoint.Win.Picture
     End Class
 
-    Public Class GeneralCellType
-        Inherits BaseCellType
-    End Class
-
     Public Class TextCellType
         Inherits BaseCellType
         Public Property [ReadOnly] As Boolean
         Public Property Multiline As Boolean
         Public Property WordWrap As Boolean
-        Public Property MaxLength As Integer = 255
-        Public Property PasswordChar As Char
 
         Friend Overrides ReadOnly Property Editable As Boolean
             Get
@@ -53,10 +42,6 @@ Namespace FarPoint.Win.Spread.CellType
     ''' <summary>A check box: the value is a Boolean and a click ticks or clears it.</summary>
     Public Class CheckBoxCellType
         Inherits BaseCellType
-        Public Property Caption As String = ""
-        Public Property ThreeState As Boolean
-        Public Property TextTrue As String = ""
-        Public Property TextFalse As String = ""
 
         Public Overrides Function Format(value As Object) As String
             Return If(IsChecked(value), "True", "False")
@@ -86,7 +71,6 @@ Namespace FarPoint.Win.Spread.CellType
         Inherits BaseCellType
         Public Property DateTimeFormat As DateTimeFormat = DateTimeFormat.ShortDate
         Public Property UserDefinedFormat As String = ""
-        Public Property [ReadOnly] As Boolean
 
         Public Overrides Function Format(value As Object) As String
             If value Is Nothing OrElse TypeOf value Is DBNull Then Return ""
@@ -96,70 +80,11 @@ Namespace FarPoint.Win.Spread.CellType
             ElseIf Not DateTime.TryParse(Convert.ToString(value), d) Then
                 Return Convert.ToString(value)
             End If
-            Select Case DateTimeFormat
-                Case DateTimeFormat.UserDefined
-                    Return d.ToString(If(String.IsNullOrEmpty(UserDefinedFormat), "G", UserDefinedFormat))
-                Case DateTimeFormat.LongDate
-                    Return d.ToLongDateString()
-                Case DateTimeFormat.TimeOnly, DateTimeFormat.LongTime
-                    Return d.ToLongTimeString()
-                Case DateTimeFormat.ShortTime
-                    Return d.ToShortTimeString()
-                Case DateTimeFormat.ShortDateWithTime
-                    Return d.ToShortDateString() & " " & d.ToShortTimeString()
-                Case Else
-                    Return d.ToShortDateString()
-            End Select
+            If DateTimeFormat = DateTimeFormat.UserDefined Then
+                Return d.ToString(If(String.IsNullOrEmpty(UserDefinedFormat), "G", UserDefinedFormat))
+            End If
+            Return d.ToShortDateString()
         End Function
-
-        Friend Overrides ReadOnly Property Editable As Boolean
-            Get
-                Return Not [ReadOnly]
-            End Get
-        End Property
     End Class
 
-    ''' <summary>A number, shown with the set number of decimal places.</summary>
-    Public Class NumberCellType
-        Inherits BaseCellType
-        Public Property DecimalPlaces As Integer = 2
-        Public Property ShowSeparator As Boolean
-        Public Property [ReadOnly] As Boolean
-
-        Public Overrides Function Format(value As Object) As String
-            If value Is Nothing OrElse TypeOf value Is DBNull Then Return ""
-            Dim d As Double
-            If Not Double.TryParse(Convert.ToString(value), d) Then Return Convert.ToString(value)
-            Return d.ToString(If(ShowSeparator, "N", "F") & Math.Max(0, DecimalPlaces).ToString())
-        End Function
-
-        Friend Overrides ReadOnly Property Editable As Boolean
-            Get
-                Return Not [ReadOnly]
-            End Get
-        End Property
-    End Class
-
-    ''' <summary>A push button showing its Text.</summary>
-    Public Class ButtonCellType
-        Inherits BaseCellType
-        Public Property Text As String = ""
-
-        Public Overrides Function Format(value As Object) As String
-            If Not String.IsNullOrEmpty(Text) Then Return Text
-            Return MyBase.Format(value)
-        End Function
-
-        Friend Overrides ReadOnly Property Editable As Boolean
-            Get
-                Return False
-            End Get
-        End Property
-    End Class
-
-    ''' <summary>A drop-down list of Items; the value is the chosen text.</summary>
-    Public Class ComboBoxCellType
-        Inherits BaseCellType
-        Public Property Items As String() = New String() {}
-    End Class
 End Namespace

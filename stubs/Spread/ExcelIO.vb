@@ -10,15 +10,8 @@ Namespace FarPoint.Excel
     <Flags>
     Public Enum ExcelSaveFlags
         NoFlagsSet = 0
-        NoFormulas = 1
-        SaveCustomRowHeaders = 2
         SaveCustomColumnHeaders = 4
-        SaveBothCustomRowAndColumnHeaders = 6
-        SaveAsFiltered = 8
         UseOOXMLFormat = 16
-        DataOnly = 32
-        SaveAlternatingRowStyles = 64
-        SaveAsViewed = 136
     End Enum
 
     <Flags>
@@ -35,7 +28,6 @@ Namespace FarPoint.Win.Spread
             Dim xlsx As Boolean = (flags And FarPoint.Excel.ExcelSaveFlags.UseOOXMLFormat) <> 0 OrElse
                                   Path.GetExtension(fileName).Equals(".xlsx", StringComparison.OrdinalIgnoreCase)
             Dim withHeaders As Boolean = (flags And FarPoint.Excel.ExcelSaveFlags.SaveCustomColumnHeaders) <> 0
-            Dim withRowHeaders As Boolean = (flags And FarPoint.Excel.ExcelSaveFlags.SaveCustomRowHeaders) <> 0
             Dim wb As IWorkbook = If(xlsx, CType(New XSSFWorkbook(), IWorkbook), New HSSFWorkbook())
             Dim dateStyle As ICellStyle = wb.CreateCellStyle()
             dateStyle.DataFormat = wb.CreateDataFormat().GetFormat("yyyy-mm-dd hh:mm:ss")
@@ -48,7 +40,6 @@ Namespace FarPoint.Win.Spread
                 used.Add(unique)
                 Dim ws As ISheet = wb.CreateSheet(unique)
                 Dim r0 As Integer = 0
-                Dim c0 As Integer = If(withRowHeaders, 1, 0)
                 ' the used range: up to the last row with data, the last column with data or a label set
                 Dim lastRow As Integer = sv.GetLastNonEmptyRow(NonEmptyItemFlag.Data)
                 Dim lastCol As Integer = sv.GetLastNonEmptyColumn()
@@ -61,7 +52,7 @@ Namespace FarPoint.Win.Spread
                         For c As Integer = 0 To lastCol
                             Dim d As CellData = Nothing
                             If sv.ColumnList(c).HeaderCells.TryGetValue(hr, d) AndAlso Not SheetView.IsEmptyValue(d.Value) Then
-                                xr.CreateCell(c + c0).SetCellValue(Convert.ToString(d.Value))
+                                xr.CreateCell(c).SetCellValue(Convert.ToString(d.Value))
                             End If
                         Next
                         r0 += 1
@@ -70,11 +61,10 @@ Namespace FarPoint.Win.Spread
                 For r As Integer = 0 To lastRow
                     Dim row As Row = sv.RowList(r)
                     Dim xr As IRow = ws.CreateRow(r0 + r)
-                    If withRowHeaders Then xr.CreateCell(0).SetCellValue(If(row.Label, (r + 1).ToString()))
                     For c As Integer = 0 To lastCol
                         Dim d As CellData = row.GetCell(sv.ColumnList(c), False)
                         If d Is Nothing OrElse SheetView.IsEmptyValue(d.Value) Then Continue For
-                        Dim xc As ICell = xr.CreateCell(c + c0)
+                        Dim xc As ICell = xr.CreateCell(c)
                         Dim v As Object = d.Value
                         If TypeOf v Is Boolean Then
                             xc.SetCellValue(CBool(v))
@@ -91,8 +81,8 @@ Namespace FarPoint.Win.Spread
                 Next
                 For c As Integer = 0 To lastCol
                     Dim col As Column = sv.ColumnList(c)
-                    ws.SetColumnWidth(c + c0, CInt(Math.Min(255 * 256, Math.Max(1, col.Width) / 7.0 * 256)))
-                    If Not col.Visible Then ws.SetColumnHidden(c + c0, True)
+                    ws.SetColumnWidth(c, CInt(Math.Min(255 * 256, Math.Max(1, col.Width) / 7.0 * 256)))
+                    If Not col.Visible Then ws.SetColumnHidden(c, True)
                 Next
             Next
             Dim dir As String = Path.GetDirectoryName(Path.GetFullPath(fileName))

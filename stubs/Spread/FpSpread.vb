@@ -1,6 +1,6 @@
 ' Stand-in for FarPoint Spread for Windows Forms (not available here): FpSpread, the grid control. It draws its
 ' active SheetView (column headers, row numbers, cell values, check boxes, colours, fonts, hidden rows/columns),
-' scrolls, ticks check boxes on click, edits unlocked text cells, and raises CellClick/CellDoubleClick/Change.
+' scrolls, ticks check boxes on click, edits unlocked text cells, and raises CellClick/CellDoubleClick.
 '
 ' Model string for the designer constructor New FpSpread(LegacyBehaviors, model): the model is a String kept in
 ' the form's .resx (e.g. key "pnlM02.Controls"), one setting per line, fields split by "|", "#" starts a comment:
@@ -21,44 +21,24 @@ Imports FarPoint.Win.Spread.CellType
 
 Namespace FarPoint.Win.Spread
 
+    ''' <summary>A click on a cell (Row, Column), on a column header (ColumnHeader, Row = header row) or a row header (RowHeader).</summary>
     Public Class CellClickEventArgs
         Inherits EventArgs
-        Public Sub New(view As Object, row As Integer, column As Integer, x As Integer, y As Integer, button As MouseButtons, columnHeader As Boolean, rowHeader As Boolean)
-            Me.View = view
+        Public Sub New(row As Integer, column As Integer, button As MouseButtons, columnHeader As Boolean, rowHeader As Boolean)
             Me.Row = row
             Me.Column = column
-            Me.X = x
-            Me.Y = y
             Me.Button = button
             Me.ColumnHeader = columnHeader
             Me.RowHeader = rowHeader
         End Sub
-        Public ReadOnly Property View As Object
         Public ReadOnly Property Row As Integer
         Public ReadOnly Property Column As Integer
-        Public ReadOnly Property X As Integer
-        Public ReadOnly Property Y As Integer
         Public ReadOnly Property Button As MouseButtons
         Public ReadOnly Property ColumnHeader As Boolean
         Public ReadOnly Property RowHeader As Boolean
-        Public Property Cancel As Boolean
     End Class
 
     Public Delegate Sub CellClickEventHandler(sender As Object, e As CellClickEventArgs)
-
-    Public Class ChangeEventArgs
-        Inherits EventArgs
-        Public Sub New(view As Object, row As Integer, column As Integer)
-            Me.View = view
-            Me.Row = row
-            Me.Column = column
-        End Sub
-        Public ReadOnly Property View As Object
-        Public ReadOnly Property Row As Integer
-        Public ReadOnly Property Column As Integer
-    End Class
-
-    Public Delegate Sub ChangeEventHandler(sender As Object, e As ChangeEventArgs)
 
     Public Enum VerticalPosition
         Top
@@ -100,16 +80,10 @@ Namespace FarPoint.Win.Spread
             _owner = owner
         End Sub
 
-        Default Public Property Item(index As Integer) As SheetView
+        Default Public ReadOnly Property Item(index As Integer) As SheetView
             Get
                 Return _list(index)
             End Get
-            Set(value As SheetView)
-                _list(index).Owner = Nothing
-                _list(index) = value
-                value.Owner = _owner
-                _owner.SheetChanged(Nothing)
-            End Set
         End Property
 
         Public ReadOnly Property Count As Integer
@@ -129,21 +103,6 @@ Namespace FarPoint.Win.Spread
             For Each s In sheets : Add(s) : Next
         End Sub
 
-        Public Sub Remove(sheet As SheetView)
-            If _list.Remove(sheet) Then sheet.Owner = Nothing
-            _owner.SheetChanged(Nothing)
-        End Sub
-
-        Public Sub Clear()
-            For Each s In _list : s.Owner = Nothing : Next
-            _list.Clear()
-            _owner.SheetChanged(Nothing)
-        End Sub
-
-        Public Function IndexOf(sheet As SheetView) As Integer
-            Return _list.IndexOf(sheet)
-        End Function
-
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return _list.ToList().GetEnumerator()
         End Function
@@ -156,7 +115,6 @@ Namespace FarPoint.Win.Spread
 
         Public Event CellClick As CellClickEventHandler
         Public Event CellDoubleClick As CellClickEventHandler
-        Public Event Change As ChangeEventHandler
 
         Private _activeSheetIndex As Integer
         Private ReadOnly _hBar As New FpScrollBar(False)
@@ -261,15 +219,11 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
-        Public Property ActiveSheet As SheetView
+        Public ReadOnly Property ActiveSheet As SheetView
             Get
                 If Sheets.Count = 0 Then Return Nothing
                 Return Sheets(ActiveSheetIndex)
             End Get
-            Set(value As SheetView)
-                Dim i As Integer = Sheets.IndexOf(value)
-                If i >= 0 Then ActiveSheetIndex = i
-            End Set
         End Property
 
         ' ---- settings the designer files set (kept) ----
@@ -562,7 +516,7 @@ Namespace FarPoint.Win.Spread
                     For p As Integer = _topRow To vis.Count - 1
                         If ry > area.Bottom Then Exit For
                         Dim r As Row = s.RowList(vis(p))
-                        Dim label As String = If(r.Label, (vis(p) + 1).ToString())
+                        Dim label As String = (vis(p) + 1).ToString()
                         DrawHeader(g, headPen, New RectangleF(0, ry, area.Left, r.Height), label, Nothing, Color.Empty, True)
                         ry += r.Height
                     Next
@@ -608,9 +562,6 @@ Namespace FarPoint.Win.Spread
                 ControlPaint.DrawCheckBox(g, CInt(bx), CInt(rc.Y + (rc.Height - box) / 2), box, box,
                                           If(CheckBoxCellType.IsChecked(value), ButtonState.Checked Or ButtonState.Flat, ButtonState.Normal Or ButtonState.Flat))
                 Return
-            End If
-            If TypeOf ct Is ButtonCellType Then
-                ControlPaint.DrawButton(g, CInt(rc.X + 1), CInt(rc.Y + 1), CInt(rc.Width - 2), CInt(rc.Height - 2), ButtonState.Normal)
             End If
             Dim text As String = s.CellText(r, c)
             If text = "" Then Return
@@ -701,13 +652,13 @@ Namespace FarPoint.Win.Spread
             Dim row, col As Integer
             Select Case HitTest(e.Location, row, col)
                 Case HitArea.ColumnHeader
-                    RaiseEvent CellClick(Me, New CellClickEventArgs(s, row, col, e.X, e.Y, e.Button, True, False))
+                    RaiseEvent CellClick(Me, New CellClickEventArgs(row, col, e.Button, True, False))
                 Case HitArea.RowHeader
                     s.SetActiveCell(row, Math.Max(0, s.ActiveColumnIndex))
-                    RaiseEvent CellClick(Me, New CellClickEventArgs(s, row, -1, e.X, e.Y, e.Button, False, True))
+                    RaiseEvent CellClick(Me, New CellClickEventArgs(row, -1, e.Button, False, True))
                 Case HitArea.Cell
                     s.SetActiveCell(row, col)
-                    RaiseEvent CellClick(Me, New CellClickEventArgs(s, row, col, e.X, e.Y, e.Button, False, False))
+                    RaiseEvent CellClick(Me, New CellClickEventArgs(row, col, e.Button, False, False))
                     If e.Button = MouseButtons.Left AndAlso row < s.RowCount AndAlso col < s.ColumnCount Then
                         Dim r As Row = s.RowList(row), c As Column = s.ColumnList(col)
                         If TypeOf s.EffectiveCellType(r, c) Is CheckBoxCellType AndAlso s.CanEdit(r, c) Then ToggleCheck(s, row, col)
@@ -718,7 +669,6 @@ Namespace FarPoint.Win.Spread
         Private Sub ToggleCheck(s As SheetView, row As Integer, col As Integer)
             Dim cell As Cell = s.Cells(row, col)
             cell.Value = Not CheckBoxCellType.IsChecked(cell.Value)
-            RaiseEvent Change(Me, New ChangeEventArgs(s, row, col))
         End Sub
 
         Protected Overrides Sub OnMouseDoubleClick(e As MouseEventArgs)
@@ -727,11 +677,11 @@ Namespace FarPoint.Win.Spread
             Dim row, col As Integer
             Select Case HitTest(e.Location, row, col)
                 Case HitArea.ColumnHeader
-                    RaiseEvent CellDoubleClick(Me, New CellClickEventArgs(s, row, col, e.X, e.Y, e.Button, True, False))
+                    RaiseEvent CellDoubleClick(Me, New CellClickEventArgs(row, col, e.Button, True, False))
                 Case HitArea.RowHeader
-                    RaiseEvent CellDoubleClick(Me, New CellClickEventArgs(s, row, -1, e.X, e.Y, e.Button, False, True))
+                    RaiseEvent CellDoubleClick(Me, New CellClickEventArgs(row, -1, e.Button, False, True))
                 Case HitArea.Cell
-                    RaiseEvent CellDoubleClick(Me, New CellClickEventArgs(s, row, col, e.X, e.Y, e.Button, False, False))
+                    RaiseEvent CellDoubleClick(Me, New CellClickEventArgs(row, col, e.Button, False, False))
                     If e.Button = MouseButtons.Left Then BeginEdit(s, row, col, Nothing)
             End Select
         End Sub
@@ -822,7 +772,6 @@ Namespace FarPoint.Win.Spread
                 Dim row As Integer = _editRow.Index, col As Integer = s.ColumnList.IndexOf(_editCol)
                 If row >= 0 AndAlso col >= 0 AndAlso s.CellText(_editRow, _editCol) <> ed.Text Then
                     s.Cells(row, col).Value = ed.Text
-                    RaiseEvent Change(Me, New ChangeEventArgs(s, row, col))
                 End If
             End If
             Controls.Remove(ed)

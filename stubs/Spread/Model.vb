@@ -41,7 +41,6 @@ Namespace FarPoint.Win.Spread
         Inherits SpreadStyle
         Public Value As Object
         Public Tag As Object
-        Public Note As String
         Public RowSpan As Integer = 1
         Public ColumnSpan As Integer = 1
 
@@ -74,7 +73,6 @@ Namespace FarPoint.Win.Spread
         Public Property Tag As Object
         Public Property Resizable As Boolean = True
         Public Property VisualStyles As FarPoint.Win.VisualStyles
-        Public Property DataField As String
 
         Public ReadOnly Property Index As Integer
             Get
@@ -133,10 +131,6 @@ Namespace FarPoint.Win.Spread
             End If
             Return d
         End Function
-
-        Public Sub Remove()
-            If Sheet IsNot Nothing Then Sheet.RemoveColumns(Index, 1)
-        End Sub
     End Class
 
     ''' <summary>One row of a sheet: it carries its cells, so sorting and removing rows moves the data with them.</summary>
@@ -151,12 +145,9 @@ Namespace FarPoint.Win.Spread
             Me.Sheet = sheet
         End Sub
 
-        Public Property Tag As Object
-        Public Property Resizable As Boolean = True
         Public Property VisualStyles As FarPoint.Win.VisualStyles
-        Public Property Label As String
 
-        Public ReadOnly Property Index As Integer
+        Friend ReadOnly Property Index As Integer
             Get
                 If Sheet Is Nothing Then Return -1
                 Return Sheet.RowList.IndexOf(Me)
@@ -248,14 +239,14 @@ Namespace FarPoint.Win.Spread
             If _area.Sheet IsNot Nothing Then _area.Sheet.Invalidate()
         End Sub
 
-        Public ReadOnly Property Row As Row
+        Private ReadOnly Property Row As Row
             Get
                 If _area.Sheet Is Nothing OrElse _r1 < 0 OrElse _r1 >= _area.Sheet.RowCount Then Return Nothing
                 Return _area.Sheet.RowList(_r1)
             End Get
         End Property
 
-        Public ReadOnly Property Column As Column
+        Private ReadOnly Property Column As Column
             Get
                 If _area.Sheet Is Nothing OrElse _c1 < 0 OrElse _c1 >= _area.Sheet.ColumnCount Then Return Nothing
                 Return _area.Sheet.ColumnList(_c1)
@@ -300,16 +291,6 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
-        Public Property Note As String
-            Get
-                Dim d As CellData = Read()
-                Return If(d Is Nothing, Nothing, d.Note)
-            End Get
-            Set(v As String)
-                Write(Sub(d) d.Note = v)
-            End Set
-        End Property
-
         ''' <summary>How many rows the cell covers (drawn merged in the column header).</summary>
         Public Property RowSpan As Integer
             Get
@@ -338,16 +319,6 @@ Namespace FarPoint.Win.Spread
             End Get
             Set(v As BaseCellType)
                 Write(Sub(d) d.CellType = v)
-            End Set
-        End Property
-
-        Public Property BackColor As Color
-            Get
-                Dim d As CellData = Read()
-                Return If(d Is Nothing, Color.Empty, d.BackColor)
-            End Get
-            Set(v As Color)
-                Write(Sub(d) d.BackColor = v)
             End Set
         End Property
 
@@ -483,20 +454,6 @@ Namespace FarPoint.Win.Spread
             Return Item(index)
         End Function
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return _sheet.ColumnList.Count
-            End Get
-        End Property
-
-        Public Sub Clear()
-            _sheet.ColumnCount = 0
-        End Sub
-
-        Public Sub Remove(index As Integer, count As Integer)
-            _sheet.RemoveColumns(index, count)
-        End Sub
-
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return _sheet.ColumnList.Select(Function(c) View(c)).ToList().GetEnumerator()
         End Function
@@ -514,24 +471,6 @@ Namespace FarPoint.Win.Spread
             Set(value As BaseCellType)
                 For Each c In _cols : c.CellType = value : Next
                 If _cols.Count > 0 Then _cols(0).Sheet.Invalidate()
-            End Set
-        End Property
-
-        Public WriteOnly Property Width As Single
-            Set(value As Single)
-                For Each c In _cols : c.Width = value : Next
-            End Set
-        End Property
-
-        Public WriteOnly Property Visible As Boolean
-            Set(value As Boolean)
-                For Each c In _cols : c.Visible = value : Next
-            End Set
-        End Property
-
-        Public WriteOnly Property Locked As Boolean
-            Set(value As Boolean)
-                For Each c In _cols : c.Locked = value : Next
             End Set
         End Property
     End Class
@@ -557,23 +496,9 @@ Namespace FarPoint.Win.Spread
             Return Item(index)
         End Function
 
-        Public ReadOnly Property Count As Integer
-            Get
-                Return _sheet.RowList.Count
-            End Get
-        End Property
-
         ''' <summary>Removes every row.</summary>
         Public Sub Clear()
             _sheet.RowCount = 0
-        End Sub
-
-        Public Sub Add(index As Integer, count As Integer)
-            _sheet.AddRows(index, count)
-        End Sub
-
-        Public Sub Remove(index As Integer, count As Integer)
-            _sheet.RemoveRows(index, count)
         End Sub
 
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
@@ -623,15 +548,12 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
-        Public Property Visible As Boolean = True
+        Friend ReadOnly Property Visible As Boolean = True
         Public Property Resizable As Boolean = True
         Public Property Locked As Boolean
         Public Property VisualStyles As FarPoint.Win.VisualStyles
-        Public Property BackColor As Color = Color.Empty
         Public Property ForeColor As Color = Color.Empty
         Public Property Font As Font
-        Public Property Tag As Object
-        Public Property Label As String
         Public Property HorizontalAlignment As CellHorizontalAlignment
         Public Property VerticalAlignment As CellVerticalAlignment
     End Class
@@ -651,12 +573,6 @@ Namespace FarPoint.Win.Spread
             While _lines.Count < n : _lines.Add(New HeaderLine(_sheet, [Default], 0)) : End While
             While _lines.Count > n : _lines.RemoveAt(_lines.Count - 1) : End While
         End Sub
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return _lines.Count
-            End Get
-        End Property
 
         Default Public ReadOnly Property Item(index As Integer) As HeaderLine
             Get
@@ -699,8 +615,6 @@ Namespace FarPoint.Win.Spread
         Public ReadOnly Property Cells As Cells
         Public ReadOnly Property DefaultStyle As New StyleInfo()
         Public Property Visible As Boolean
-        Public Property AutoText As Object
-        Public Property AutoSortIndex As Integer
 
         Public Property RowCount As Integer
             Get
@@ -803,7 +717,6 @@ Namespace FarPoint.Win.Spread
         Public ReadOnly Property Rows As HeaderLines
         Public ReadOnly Property DefaultStyle As New StyleInfo()
         Public Property Visible As Boolean
-        Public Property AutoText As Object
 
         Public Property ColumnCount As Integer
             Get

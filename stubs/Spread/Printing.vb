@@ -1,7 +1,7 @@
 ' Stand-in for FarPoint Spread for Windows Forms (not available here): print settings (PrintInfo, PrintMargin,
 ' smart-print rules) and the printing itself: the sheet's header text, column headers and rows are drawn page by
 ' page through System.Drawing.Printing.PrintDocument on the default printer (with a preview dialog first when
-' PrintInfo.Preview is set). Header/footer codes: /l /c /r align, /n new line, /fn"name" /fz"size" /fb1 /fi1
+' PrintInfo.Preview is set). Header codes: /l /c /r align, /n new line, /fn"name" /fz"size" /fb1 /fi1
 ' /fu1 /fk1 font, /p page number, /pc page count, // a slash.
 Imports System.Drawing.Printing
 Imports FarPoint.Win.Spread.CellType
@@ -40,8 +40,6 @@ Namespace FarPoint.Win.Spread
         Public Property Right As Integer
         Public Property Top As Integer
         Public Property Bottom As Integer
-        Public Property Header As Integer
-        Public Property Footer As Integer
     End Class
 
     Public MustInherit Class SmartPrintRule
@@ -68,7 +66,6 @@ Namespace FarPoint.Win.Spread
 
     Public Class PrintInfo
         Public Property Header As String = ""
-        Public Property Footer As String = ""
         Public Property Margin As New PrintMargin()
         Public Property Orientation As PrintOrientation = PrintOrientation.Auto
         Public Property ShowColor As Boolean = True
@@ -79,7 +76,6 @@ Namespace FarPoint.Win.Spread
         Public Property SmartPrintPagesWide As Integer = 1
         Public Property SmartPrintPagesTall As Integer = 1
         Public Property UseSmartPrint As Boolean
-        Public Property JobName As String = ""
     End Class
 
     ''' <summary>Draws a sheet onto printed pages.</summary>
@@ -101,7 +97,7 @@ Namespace FarPoint.Win.Spread
         Friend Shared Sub Print(sheet As SheetView)
             Dim p As New SheetPrinter(sheet)
             Using doc As New PrintDocument()
-                doc.DocumentName = If(p._info.JobName <> "", p._info.JobName, If(sheet.SheetName, "Sheet"))
+                doc.DocumentName = If(sheet.SheetName, "Sheet")
                 doc.PrintController = New StandardPrintController()
                 If p._info.Orientation <> PrintOrientation.Auto Then doc.DefaultPageSettings.Landscape = p._info.Orientation = PrintOrientation.Landscape
                 With p._info.Margin
@@ -129,7 +125,7 @@ Namespace FarPoint.Win.Spread
             Return If(_sheet.ColumnHeader.Visible, _sheet.ColumnHeader.Height, 0)
         End Function
 
-        Private Sub Layout(bounds As RectangleF, headerH As Single, footerH As Single)
+        Private Sub Layout(bounds As RectangleF, headerH As Single)
             _rows = New List(Of Integer)
             For i As Integer = 0 To _sheet.RowCount - 1
                 If _sheet.RowList(i).Visible Then _rows.Add(i)
@@ -138,7 +134,7 @@ Namespace FarPoint.Win.Spread
             For i As Integer = 0 To _sheet.ColumnCount - 1
                 If _sheet.ColumnList(i).Visible Then cols.Add(i)
             Next
-            Dim availH As Single = Math.Max(10, bounds.Height - headerH - footerH)
+            Dim availH As Single = Math.Max(10, bounds.Height - headerH)
             Dim totalW As Single = cols.Sum(Function(c) _sheet.ColumnList(c).Width) + RowHeadW()
             Dim totalH As Single = HeaderHeight() + _rows.Sum(Function(r) _sheet.RowList(r).Height)
 
@@ -348,17 +344,12 @@ Namespace FarPoint.Win.Spread
         Private Sub DrawPage(g As Graphics, mb As Rectangle)
             Dim bounds As RectangleF = mb
             Dim head = ParseCodes(If(_info.Header, ""))
-            Dim foot = ParseCodes(If(_info.Footer, ""))
             Dim headH As Single = If(String.IsNullOrEmpty(_info.Header), 0, MeasureLines(g, head) + 8)
-            Dim footH As Single = If(String.IsNullOrEmpty(_info.Footer), 0, MeasureLines(g, foot) + 8)
             If _page = 0 Then
-                Layout(bounds, headH, footH)
-                ' page/count codes need the layout: parse again
-                head = ParseCodes(If(_info.Header, ""))
-                foot = ParseCodes(If(_info.Footer, ""))
+                Layout(bounds, headH)
+                head = ParseCodes(If(_info.Header, ""))   ' the page count is known now
             End If
             If headH > 0 Then DrawLines(g, head, bounds, bounds.Top)
-            If footH > 0 Then DrawLines(g, foot, bounds, bounds.Bottom - footH + 8)
 
             Dim band As List(Of Integer) = _bands(_page \ _rowPages.Count)
             Dim rows As List(Of Integer) = _rowPages(_page Mod _rowPages.Count)
@@ -397,7 +388,7 @@ Namespace FarPoint.Win.Spread
                     Dim x As Single = 0
                     If rhW > 0 Then
                         g.FillRectangle(headBrush, x, y, rhW, r.Height) : g.DrawRectangle(pen, x, y, rhW, r.Height)
-                        DrawText(g, If(r.Label, (ri + 1).ToString()), _sheet.BaseFont, Drawing.Color.Black, New RectangleF(x, y, rhW, r.Height), StringAlignment.Center)
+                        DrawText(g, (ri + 1).ToString(), _sheet.BaseFont, Drawing.Color.Black, New RectangleF(x, y, rhW, r.Height), StringAlignment.Center)
                         x += rhW
                     End If
                     For Each c In band

@@ -6,7 +6,14 @@ Imports FarPoint.Win.Spread.CellType
 Namespace FarPoint.Win.Spread
 
     Public Class SheetView
-        Implements ICellArea
+        Implements ICellArea, System.ComponentModel.ISupportInitialize
+
+        ' The designers bracket their settings with BeginInit/EndInit; a sheet needs no deferral.
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
 
         Friend ReadOnly RowList As New List(Of Row)
         Friend ReadOnly ColumnList As New List(Of Column)
@@ -131,8 +138,6 @@ Namespace FarPoint.Win.Spread
         Public Property SelectionUnit As Model.SelectionUnit
         Public Property SelectionPolicy As Model.SelectionPolicy
         Public Property DisplayZero As Boolean = True
-        Public Property Visible As Boolean = True
-        Public Property Tag As Object
 
         ''' <summary>The FpSpread showing this sheet (Nothing until the sheet is added to one).</summary>
         Public ReadOnly Property FpSpread As FpSpread
@@ -199,24 +204,6 @@ Namespace FarPoint.Win.Spread
             Invalidate()
         End Sub
 
-        Public Sub AddColumns(column As Integer, count As Integer)
-            column = Math.Max(0, Math.Min(column, ColumnList.Count))
-            For i As Integer = 1 To count
-                ColumnList.Insert(column, New Column(Me))
-            Next
-            Invalidate()
-        End Sub
-
-        Public Sub RemoveColumns(column As Integer, count As Integer)
-            If column < 0 OrElse column >= ColumnList.Count Then Return
-            count = Math.Min(count, ColumnList.Count - column)
-            For i As Integer = 1 To count
-                RemoveColumnAt(column)
-            Next
-            If _activeColumn >= ColumnList.Count Then _activeColumn = ColumnList.Count - 1
-            Invalidate()
-        End Sub
-
         Private Sub RemoveColumnAt(index As Integer)
             Dim c As Column = ColumnList(index)
             For Each r In RowList : r.Cells.Remove(c) : Next
@@ -257,19 +244,6 @@ Namespace FarPoint.Win.Spread
             End Get
         End Property
 
-        Public ReadOnly Property ActiveColumn As Column
-            Get
-                If _activeColumn < 0 OrElse _activeColumn >= ColumnList.Count Then Return Nothing
-                Return ColumnList(_activeColumn)
-            End Get
-        End Property
-
-        Public ReadOnly Property ActiveCell As Cell
-            Get
-                If _activeRow < 0 OrElse _activeColumn < 0 Then Return Nothing
-                Return Cells(_activeRow, _activeColumn)
-            End Get
-        End Property
 
         ' ---- values ----
 
@@ -283,22 +257,6 @@ Namespace FarPoint.Win.Spread
             If r < 0 OrElse r >= RowList.Count OrElse c < 0 OrElse c >= ColumnList.Count Then Return Nothing
             Return RowList(r).GetCell(ColumnList(c), create)
         End Function
-
-        Public Function GetValue(row As Integer, column As Integer) As Object
-            Return Cells(row, column).Value
-        End Function
-
-        Public Sub SetValue(row As Integer, column As Integer, value As Object)
-            Cells(row, column).Value = value
-        End Sub
-
-        Public Function GetText(row As Integer, column As Integer) As String
-            Return Cells(row, column).Text
-        End Function
-
-        Public Sub SetText(row As Integer, column As Integer, value As String)
-            Cells(row, column).Text = value
-        End Sub
 
         Friend Shared Function IsEmptyValue(v As Object) As Boolean
             Return v Is Nothing OrElse TypeOf v Is DBNull OrElse (TypeOf v Is String AndAlso CStr(v) = "")
@@ -371,11 +329,6 @@ Namespace FarPoint.Win.Spread
                 Next
             End Using
             Return CSng(Math.Ceiling(w + 6))
-        End Function
-
-        Public Function GetPreferredRowHeight(row As Integer) As Single
-            If row < 0 OrElse row >= RowList.Count Then Return 0
-            Return RowList(row).GetPreferredHeight()
         End Function
 
         ' ---- lookups and effective styles (used by the control, printing and Excel) ----
