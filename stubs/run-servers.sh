@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # Starts what stands in for the module's outside servers, each only if it is not running yet:
 # MariaDB (clinic database and SMS center, stubs/mariadb.sh), the SMS/Kakao gateway stand-in
-# (SQL Server over TDS, stubs/Gateway) and the itsms SOAP stand-in (stubs/ItSms).
+# (SQL Server over TDS, stubs/Gateway), the itsms SOAP stand-in (stubs/ItSms) and a PDF printer.
 set -euo pipefail
 ROOT="$(cd "$(dirname "${BASH_SOURCE[0]}")/.." && pwd)"
 RUN="$ROOT/run"
@@ -10,6 +10,13 @@ ITSMS_PORT=18081
 mkdir -p "$RUN"
 
 bash "$ROOT/stubs/mariadb.sh"
+
+# The printer: CUPS with its PDF printer (output under ~/PDF) as the default printer.
+if command -v cupsd >/dev/null; then
+    lpstat -r >/dev/null 2>&1 || { cupsd; sleep 1; }
+    lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd
+    lpadmin -d PDF
+fi
 
 listening() { (exec 3<>"/dev/tcp/127.0.0.1/$1") 2>/dev/null; }
 

@@ -5,5 +5,13 @@ set -euo pipefail
 cd "$(dirname "$0")/.."
 export MONO_IOMAP=all
 bash stubs/run-servers.sh
-dotnet build tests/Tests.vbproj -nologo -v q
-xvfb-run -a mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" tests/bin/Tests.dll -parallel none
+dotnet build tests/Tests.vbproj -nologo -v q -clp:ErrorsOnly
+status=0
+xvfb-run -a mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
+    tests/bin/Tests.dll -parallel none -xml run/tests.xml "$@" || status=$?
+python3 - <<'PY'
+import xml.etree.ElementTree as t
+a = t.parse("run/tests.xml").getroot().find("assembly")
+print(f"{a.get('passed')} passed, {int(a.get('failed')) + int(a.get('errors', 0))} failed, {a.get('skipped')} skipped")
+PY
+exit $status

@@ -1,0 +1,88 @@
+' Test helpers: the host's part (globals and connection, as example/ fills them) and the answers a
+' person would give to the module's dialogs.
+Imports System.Globalization
+Imports System.Threading
+Imports MySql.Data.MySqlClient
+Imports pelnodexModCommon
+
+Public Module Clinic
+    Public Const ConnectionString As String = "Server=127.0.0.1;Port=3108;Uid=root;Pwd=YOUR_DB_PASSWORD;Database=clinic;CharSet=utf8mb4;Allow User Variables=True;SslMode=None"
+    Public ReadOnly QueueFile As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Clinic).Assembly.Location), "..", "..", "run", "gateway-queue.txt")
+    Private started As Boolean
+
+    ' Fills the common library's globals the way the example host does and opens the connection.
+    Public Sub Open()
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("ko-KR")
+        With modCommon.WSREC
+            .DBDir = "clinic" : .JinryoDir = "jinryo" : .MisDir = "han"
+            .Setup137 = "Y" : .Setup219 = "01Y,1,1234567"
+            .Setup220 = "sms" : .Setup221 = "smspass" : .Setup222 = "127.0.0.1,14330"
+            .Setup223 = "127.0.0.1:18081" : .KakaoBizMsgUse = True : .KakaoBizMsgProfileKey = "sampleprofilekey0001"
+        End With
+        With modCommon.WKSREC(1)
+            .SangHo = "샘플의원" : .TelNo = "0212345678" : .SaupNo = "1234567890" : .Daepyo = "홍길동" : .Yoyangno = "12345678" : .kSetup11 = "N"
+        End With
+        modCommon.BaseListR.개인정보동의.서면수취 = False
+        If modCommon.myCon Is Nothing OrElse modCommon.myCon.State <> ConnectionState.Open Then
+            modCommon.myCon = New MySqlConnection(ConnectionString)
+            modCommon.myCon.Open()
+        End If
+        modCommon.myCon.ChangeDatabase("clinic")
+    End Sub
+
+    ' Runs a statement on the clinic server (test setup and checks).
+    Public Function Sql(text As String, Optional db As String = "clinic") As DataTable
+        Open()
+        Return modCommon.My_SELECT(modCommon.myCon, text, db)
+    End Function
+
+    Public Function Scalar(text As String, Optional db As String = "clinic") As Object
+        Dim t = Sql(text, db)
+        If t.Rows.Count = 0 Then Return Nothing
+        Return t.Rows(0)(0)
+    End Function
+
+    ' Runs action while answering every dialog it opens (message boxes and modal forms) with
+    ' result, as a person would; returns the texts of the message boxes seen, in order.
+    Public Function Answering(result As DialogResult, action As Action, Optional onDialog As Action(Of Form) = Nothing) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim known As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim timer As New Windows.Forms.Timer With {.Interval = 150}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                       If known.Contains(f) OrElse Not f.Visible OrElse Not f.Modal Then Continue For
+                                       known.Add(f)
+                                       seen.Add(DialogText(f))
+                                       If onDialog IsNot Nothing Then onDialog(f)
+                                       If f.Visible Then f.DialogResult = result
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Stop()
+            timer.Dispose()
+        End Try
+        Return seen
+    End Function
+
+    Private Function DialogText(f As Form) As String
+        Dim texts As New List(Of String) From {f.Text}
+        ' Mono's message box paints its text itself and keeps it in a field.
+        Dim field = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If field IsNot Nothing Then texts.Add(CStr(field.GetValue(f)))
+        Dim stack As New Stack(Of Control)(f.Controls.Cast(Of Control)())
+        While stack.Count > 0
+            Dim c = stack.Pop()
+            If TypeOf c Is Label Then texts.Add(c.Text)
+            For Each k As Control In c.Controls : stack.Push(k) : Next
+        End While
+        Return String.Join(" ", texts)
+    End Function
+
+    ' Lets the forms handle what is queued (Load events, layout).
+    Public Sub Pump()
+        For i = 1 To 5 : Application.DoEvents() : Next
+    End Sub
+End Module
