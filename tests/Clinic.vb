@@ -23,6 +23,10 @@ Public Module Clinic
             .SangHo = "샘플의원" : .TelNo = "0212345678" : .SaupNo = "1234567890" : .Daepyo = "홍길동" : .Yoyangno = "12345678" : .kSetup11 = "N"
         End With
         modCommon.BaseListR.개인정보동의.서면수취 = False
+        ' The module's settings as example/App.config gives them (Mono's test runner reads no
+        ' Tests.dll.config): the SOAP stand-in and the SMS center on this machine.
+        gardeBex.My.MySettings.Default("gardeBex_kr_co_itsms_www_WebService") = "http://127.0.0.1:18081/webservice.asmx"
+        gardeBex.My.MySettings.Default("SmsCenterServer") = "127.0.0.1"
         If modCommon.myCon Is Nothing OrElse modCommon.myCon.State <> ConnectionState.Open Then
             modCommon.myCon = New MySqlConnection(ConnectionString)
             modCommon.myCon.Open()
