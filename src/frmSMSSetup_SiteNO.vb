@@ -17,7 +17,7 @@ Public Class frmSMSSetup_SiteNO
 
     End Sub
     Private Sub frmSMSSetup_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        SiteNo = Trim(Mid(WSREC.Setup219, 5))
+        SiteNo = Trim(Mid(WSREC.Setup219, InStrRev(WSREC.Setup219, ",") + 1))
     End Sub
 
     Public Sub P_New()
