@@ -29,8 +29,8 @@ Public Class frmSMSSetup_Code_saerch
         _frmSMSSetup_Code.Txt_Hcode.Text = spr_Search_Sheet1.Cells(e.Row, 2).Value
         _frmSMSSetup_Code.Txt_Mcode.Text = spr_Search_Sheet1.Cells(e.Row, 3).Value
 
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub txt_Code_KeyDown(sender As Object, e As KeyEventArgs) Handles txt_Code.KeyDown
