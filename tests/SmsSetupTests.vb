@@ -1,19 +1,11 @@
 ' S13-S17: the SMS settings (templates, auto-send rules, SMS codes, site number) and the provider's
 ' pages. Own rows: smsmsg codes "9…", smsyj codes "Z9…".
-Imports System.Configuration
 Imports System.Reflection
 Imports Xunit
 Imports pelnodexModCommon
 Imports gardeBex
 
 Public Class SmsSetupTests
-    Shared Sub New()
-        ' Mono's settings provider reads only an entry program's config, so the service address of
-        ' tests/App.config is handed to the module's settings here.
-        Dim section = DirectCast(ConfigurationManager.GetSection("applicationSettings/gardeBex.My.MySettings"), ClientSettingsSection)
-        gardeBex.My.MySettings.Default("gardeBex_kr_co_itsms_www_WebService") = section.Settings.Get("gardeBex_kr_co_itsms_www_WebService").Value.ValueXml.InnerText
-    End Sub
-
     Public Sub New()
         Clinic.Open()
     End Sub
