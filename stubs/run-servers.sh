@@ -30,6 +30,6 @@ start() { # port, project, exe, arguments...
 }
 
 start $GATEWAY_PORT "$ROOT/stubs/Gateway/Gateway.vbproj" "$ROOT/stubs/Gateway/bin/Debug/SmsGateway.exe" \
-    --port $GATEWAY_PORT --queue "$RUN/gateway-queue.txt"
+    --port $GATEWAY_PORT --queue "$RUN/gateway-queue.txt" --user sms --password smspass
 start $ITSMS_PORT "$ROOT/stubs/ItSms/ItSms.vbproj" "$ROOT/stubs/ItSms/bin/Debug/ItSmsService.exe" \
     --port $ITSMS_PORT --data "$ROOT/stubs/ItSms/sites.txt"

@@ -8,15 +8,18 @@ Imports System.Threading
 Namespace SmsGateway
 
     ''' <summary>
-    ''' SmsGateway.exe --port N --queue FILE
+    ''' SmsGateway.exe --port N --queue FILE [--user NAME --password PW]
     ''' Listens on 127.0.0.1:N, speaks enough TDS 7.x for System.Data.SqlClient and appends one JSON
-    ''' line per received batch or RPC call to FILE.
+    ''' line per received batch or RPC call to FILE. Given --user/--password, a login with another
+    ''' user or password is refused as SQL Server refuses it (error 18456).
     ''' </summary>
     Public Module Program
         Private Const MaxConnections As Integer = 32
         Private QueuePath As String
         Private ReadOnly QueueLock As New Object
         Private Active As Integer
+        Public LoginUser As String
+        Public LoginPassword As String
 
         Public Function Main(args As String()) As Integer
             Dim port As Integer = 0
@@ -27,6 +30,10 @@ Namespace SmsGateway
                     port = CInt(args(i + 1)) : i += 1
                 ElseIf (a = "--queue" OrElse a = "-q") AndAlso i + 1 < args.Length Then
                     QueuePath = args(i + 1) : i += 1
+                ElseIf a = "--user" AndAlso i + 1 < args.Length Then
+                    LoginUser = args(i + 1) : i += 1
+                ElseIf a = "--password" AndAlso i + 1 < args.Length Then
+                    LoginPassword = args(i + 1) : i += 1
                 End If
                 i += 1
             End While

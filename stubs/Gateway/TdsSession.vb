@@ -149,9 +149,21 @@ Namespace SmsGateway
         Private Sub Login(msg As Byte())
             Dim r As New TdsReader(msg)
             Dim wanted As Integer = 4096
+            Dim user As String = "", password As String = ""
             Try
                 r.Pos = 8
                 wanted = r.I32()
+                r.Pos = 40
+                Dim userOff As Integer = r.U16(), userLen As Integer = r.U16()
+                Dim pwOff As Integer = r.U16(), pwLen As Integer = r.U16()
+                user = Encoding.Unicode.GetString(msg, userOff, userLen * 2)
+                ' The password travels with each byte XORed with A5 and its nibbles swapped.
+                Dim pw(pwLen * 2 - 1) As Byte
+                For k = 0 To pw.Length - 1
+                    Dim b As Integer = msg(pwOff + k) Xor &HA5
+                    pw(k) = CByte(((b << 4) Or (b >> 4)) And &HFF)
+                Next
+                password = Encoding.Unicode.GetString(pw)
                 r.Pos = 68
                 Dim dbOff As Integer = r.U16()
                 Dim dbLen As Integer = r.U16()
@@ -162,6 +174,19 @@ Namespace SmsGateway
             If wanted < 512 OrElse wanted > 32767 Then wanted = 4096
 
             Dim w As New MemoryStream
+            If Program.LoginUser IsNot Nothing AndAlso (user <> Program.LoginUser OrElse password <> Program.LoginPassword) Then
+                ' ERROR 18456, state 1, class 14, then DONE with the error bit.
+                Dim text As String = "Login failed for user '" & user & "'."
+                Dim body As New MemoryStream
+                I32(body, 18456) : body.WriteByte(1) : body.WriteByte(14)
+                U16(body, text.Length)
+                Dim tb = Encoding.Unicode.GetBytes(text) : body.Write(tb, 0, tb.Length)
+                BVarChar(body, "SmsGateway") : BVarChar(body, "") : I32(body, 1)
+                w.WriteByte(&HAA) : U16(w, CInt(body.Length)) : body.WriteTo(w)
+                Done(w, &HFD, 2, 0, 0)
+                Send(w.ToArray())
+                Return
+            End If
             EnvChangeText(w, 1, Database, "master")
             ' Collation (type 7): new value 5 bytes, old value empty.
             w.WriteByte(&HE3) : U16(w, 1 + 1 + 5 + 1)

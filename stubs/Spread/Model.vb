@@ -607,7 +607,7 @@ Namespace FarPoint.Win.Spread
             Columns = New Columns(sheet, True)
             Cells = New Cells(Me)
             Visible = Not footer
-            RowCount = If(footer, 0, 1)
+            RowCount = 1 ' the footer too has one row (hidden with it), as the designers set it
         End Sub
 
         Public ReadOnly Property Rows As HeaderLines
