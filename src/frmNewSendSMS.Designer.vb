@@ -30,7 +30,7 @@ Partial Class frmNewSendSMS
         Me.chkOriginTxt = New DevComponents.DotNetBar.Controls.CheckBoxX()
         Me.chkReserve = New DevComponents.DotNetBar.Controls.CheckBoxX()
         Me.dtpReserveDate = New DevComponents.Editors.DateTimeAdv.DateTimeInput()
-        Me.dtpReserveTime = New DevComponents.Editors.DateTimeAdv.DateTimeInput()
+        Me.dtpReserveTime = New System.Windows.Forms.DateTimePicker()
         Me.btnMessageSearch = New DevComponents.DotNetBar.ButtonX()
         Me.btnSend = New DevComponents.DotNetBar.ButtonX()
         Me.btnCancel = New DevComponents.DotNetBar.ButtonX()
@@ -126,10 +126,13 @@ Partial Class frmNewSendSMS
         '
         'dtpReserveTime
         '
+        Me.dtpReserveTime.CustomFormat = "HH:mm"
         Me.dtpReserveTime.Enabled = False
+        Me.dtpReserveTime.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpReserveTime.Location = New System.Drawing.Point(210, 314)
         Me.dtpReserveTime.Name = "dtpReserveTime"
         Me.dtpReserveTime.Size = New System.Drawing.Size(118, 23)
+        Me.dtpReserveTime.ShowUpDown = True
         '
         'btnMessageSearch
         '
@@ -199,7 +202,7 @@ Partial Class frmNewSendSMS
     Friend WithEvents chkOriginTxt As DevComponents.DotNetBar.Controls.CheckBoxX
     Friend WithEvents chkReserve As DevComponents.DotNetBar.Controls.CheckBoxX
     Friend WithEvents dtpReserveDate As DevComponents.Editors.DateTimeAdv.DateTimeInput
-    Friend WithEvents dtpReserveTime As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents dtpReserveTime As System.Windows.Forms.DateTimePicker
     Friend WithEvents btnMessageSearch As DevComponents.DotNetBar.ButtonX
     Friend WithEvents btnSend As DevComponents.DotNetBar.ButtonX
     Friend WithEvents btnCancel As DevComponents.DotNetBar.ButtonX
