@@ -7,7 +7,9 @@ Imports pelnodexModCommon
 
 Public Module Clinic
     Public Const ConnectionString As String = "Server=127.0.0.1;Port=3108;Uid=root;Pwd=YOUR_DB_PASSWORD;Database=clinic;CharSet=utf8mb4;Allow User Variables=True;SslMode=None"
-    Public ReadOnly QueueFile As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Clinic).Assembly.Location), "..", "..", "run", "gateway-queue.txt")
+    ' The gateway stand-in's queue under run/, found from the test assembly's own place (xunit
+    ' runs a shadow copy, so not from its Location).
+    Public ReadOnly QueueFile As String = IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(Clinic).Assembly.CodeBase).LocalPath), "..", "..", "run", "gateway-queue.txt")
     Private started As Boolean
 
     ' Fills the common library's globals the way the example host does and opens the connection.

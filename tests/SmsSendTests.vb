@@ -7,12 +7,6 @@ Imports pelnodexModCommon
 Public Class SmsSendTests
     Public Sub New()
         Clinic.Open()
-        ' Mono's settings provider finds no entry assembly in the test domain and keeps the
-        ' defaults; the module's settings are given as tests/App.config holds them.
-        Dim section = CType(Configuration.ConfigurationManager.GetSection("applicationSettings/gardeBex.My.MySettings"), Configuration.ClientSettingsSection)
-        For Each s As Configuration.SettingElement In section.Settings
-            gardeBex.My.MySettings.Default(s.Name) = s.Value.ValueXml.InnerText
-        Next
         Sql("DELETE FROM brsmslist WHERE sms_name LIKE '전송%'")
         Sql("DELETE FROM smslist WHERE sms_name LIKE '전송%'", "cpm")
     End Sub
@@ -39,9 +33,8 @@ Public Class SmsSendTests
         frm.btnListDelivery.PerformClick()
     End Sub
 
-    ' The gateway queue under run/ (by the assembly's own place: xunit runs a shadow copy).
     Private Function Queued(stamp As String) As List(Of String)
-        Dim file = IO.Path.Combine(IO.Path.GetDirectoryName(New Uri(GetType(SmsSendTests).Assembly.CodeBase).LocalPath), "..", "..", "run", "gateway-queue.txt")
+        Dim file = Clinic.QueueFile
         If Not IO.File.Exists(file) Then Return New List(Of String)
         Return IO.File.ReadAllLines(file).Where(Function(l) l.Contains(stamp)).ToList()
     End Function
