@@ -59,6 +59,8 @@ Namespace DevExpress.XtraEditors.Controls
             item.Owner = _owner
             Dim index = _owner.BaseItems.Add(item)
             _owner.ShowState(item)
+            ' Like DevExpress list boxes, a list that gets items has its first item focused.
+            If _owner.SelectedIndex < 0 Then _owner.SelectedIndex = index
             Return index
         End Function
 
