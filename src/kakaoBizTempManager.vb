@@ -194,8 +194,8 @@ Public Class kakaoBizTempManager
     End Sub
 
     Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click
-        ' Disposing the form closes the window.
-        Dispose()
+        ' Closing (not disposing) ends the modal dialog so that the windows it disabled come back.
+        Close()
     End Sub
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click

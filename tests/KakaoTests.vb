@@ -51,9 +51,11 @@ Public Class KakaoTests
         Sql(String.Format("REPLACE INTO kakaobiztemplate (kbt_code, kbt_title, kbt_yuhyung, kbt_content, kbt_addcontent, kbt_admsg, kbt_link1name, kbt_link1path, kbt_link1type, kbt_link2name, kbt_link2path, kbt_link2type, kbt_use) VALUES ('{0}','{1}','BA','{2}','','','예약확인','https://clinic.example/yk','WL','전화','tel:0212345678','AL','Y')", code, title, content))
     End Sub
 
-    ' Clicks a side button of the CRM window (a DotNetBar item).
+    ' Clicks a side button of the CRM window (a DotNetBar item) where it shows.
     Private Shared Sub ClickItem(item As DevComponents.DotNetBar.BaseItem)
-        GetType(DevComponents.DotNetBar.BaseItem).GetMethod("PerformItemClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(item, Nothing)
+        Dim view = CType(GetType(DevComponents.DotNetBar.BaseItem).GetProperty("View", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(item), Button)
+        Assert.True(view.Visible AndAlso view.Parent.ClientRectangle.Contains(view.Bounds), item.Text & " is not shown")
+        view.PerformClick()
     End Sub
 
     Private Shared Sub Handler(target As Object, name As String, ParamArray args As Object())
@@ -67,7 +69,6 @@ Public Class KakaoTests
         crm = Application.OpenForms.OfType(Of frmCrmMain)().Last()
         crm.tabCRM.SelectedTabIndex = 1
         Pump()
-        Assert.True(crm.btnKaKaoBiz.Visible)
         Dim texts = Answering(DialogResult.OK, Sub()
                                                    ClickItem(crm.btnKaKaoBiz)
                                                    Pump()
@@ -316,7 +317,8 @@ Public Class KakaoTests
         Dim saved = Sql("SELECT * FROM kakaobiztemplate WHERE kbt_code = 'T906'").Rows(0)
         Assert.Equal("카톡새것|BA|#{성명}님 새 안내|홈|https://clinic.example|WL|Y", String.Join("|", {"kbt_title", "kbt_yuhyung", "kbt_content", "kbt_link2name", "kbt_link2path", "kbt_link2type", "kbt_use"}.Select(Function(c) saved(c))))
         Assert.Equal(0L, Convert.ToInt64(Scalar("SELECT COUNT(*) FROM kakaobiztemplate WHERE kbt_code = 'T905'")))
-        ' Back on the screen, the list was loaded again.
+        ' Back on the screen (usable again after 종료), the list was loaded again.
+        Assert.True(crm.Enabled)
         Assert.Contains(Enumerable.Range(0, form.chkTempList.Items.Count), Function(n) CStr(form.chkTempList.Items(n).Tag) = "T906")
     End Sub
 

@@ -131,7 +131,13 @@ Namespace DevComponents.DotNetBar
             m_view.Text = m_text
             m_view.Enabled = m_enabled
             m_view.Visible = m_visible
-            If m_view.Parent IsNot Nothing Then m_view.Parent.PerformLayout()
+            ' An item inside a container also changes the container's size in its own host.
+            Dim p As Control = m_view.Parent
+            While p IsNot Nothing
+                p.PerformLayout()
+                If Not TypeOf p Is ItemStackPanel Then Exit While
+                p = p.Parent
+            End While
         End Sub
 
         ' Raises Click, then tells the ItemPanel that holds the item (directly or through containers).
