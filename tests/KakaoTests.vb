@@ -90,9 +90,10 @@ Public Class KakaoTests
         Pump()
     End Sub
 
-    Private Function Search(form As FrmKakaoBiz) As List(Of String)
-        Return Answering(DialogResult.OK, Sub() crm.btnSearch.PerformClick())
-    End Function
+    ' The CRM window's 조회 button.
+    Private Sub Search()
+        Answering(DialogResult.OK, Sub() crm.btnSearch.PerformClick())
+    End Sub
 
     <Fact>
     Public Sub K1_Open_creates_the_tables_lists_the_templates_and_fills_the_combos()
@@ -123,7 +124,7 @@ Public Class KakaoTests
             Case "from" : form.chkYY02.Checked = True : form.dtpYmd.Value = Date.ParseExact(s, "yyyyMMdd", Nothing)
             Case "range" : form.chkYY03.Checked = True : form.dtpSymd.Value = Date.ParseExact(s, "yyyyMMdd", Nothing) : form.dtpEymd.Value = Date.ParseExact(e, "yyyyMMdd", Nothing)
         End Select
-        Search(form)
+        Search()
         Assert.Equal(expected, Mine(form.sprList.ActiveSheet))
     End Sub
 
@@ -133,13 +134,13 @@ Public Class KakaoTests
         SetCondition(form, 2)
         form.dtpYmd.Value = Now
         form.chkWe.Checked = True
-        Search(form)
+        Search()
         Dim sv = form.sprList.ActiveSheet
         ' 404 has no consent, 405 no mobile number, 406 repeats 401's name and number, 407 is excluded.
         Assert.Equal("00000401,00000403", Mine(sv))
         Assert.Contains("0114030403", Column(sv, "연락처"))
         form.chkIb.Checked = True
-        Search(form)
+        Search()
         Assert.Equal("00000402", Mine(sv))
         Assert.Contains("01040200402", Column(sv, "연락처"))
     End Sub
@@ -172,7 +173,7 @@ Public Class KakaoTests
 
         SetCondition(form, 0)
         form.dtpYmd.Value = New Date(2027, 3, 10)
-        Search(form)
+        Search()
         Dim sv = form.sprList.ActiveSheet
         Handler(form, "sprList_CellClick", form.sprList, New CellClickEventArgs(0, 0, MouseButtons.Left, True, False))
         Assert.All(Column(sv, "C"), Sub(c) Assert.Equal("True", c))
@@ -186,7 +187,7 @@ Public Class KakaoTests
         Dim form = OpenKakao()
         SetCondition(form, 0)
         form.dtpYmd.Value = New Date(2027, 3, 10)
-        Search(form)
+        Search()
         Handler(form, "sprList_CellClick", form.sprList, New CellClickEventArgs(0, 0, MouseButtons.Left, True, False))
         If code <> "" Then form.chkTempList.SelectedIndex = Enumerable.Range(0, form.chkTempList.Items.Count).First(Function(n) CStr(form.chkTempList.Items(n).Tag) = code)
         Return form
