@@ -193,10 +193,8 @@ Public Class KakaoTests
         Return form
     End Function
 
-    ' The gateway's queue file (run/ of the repository; QueueFile misses it when xunit shadow-copies).
     Private Function Queue() As String()
-        Dim f = If(File.Exists(QueueFile), QueueFile, Path.Combine(Path.GetDirectoryName(New Uri(GetType(KakaoTests).Assembly.CodeBase).LocalPath), "..", "..", "run", "gateway-queue.txt"))
-        Return If(File.Exists(f), File.ReadAllLines(f), {})
+        Return If(File.Exists(QueueFile), File.ReadAllLines(QueueFile), {})
     End Function
 
     Private Function Send(form As FrmKakaoBiz, ByRef lines As String(), Optional profileKey As String = "sampleprofilekey0001") As List(Of String)
