@@ -241,6 +241,7 @@ Partial Public Class frmSMSSend
                 frmcode_saerch.Search()
             Case "11"
                 frmcode_saerch.cb_search_type.Text = "02.상병코드"
+                frmcode_saerch.cb_search_typeSub.Text = "양방"
                 Me.frmcode_saerch.txt_Code.Text = txtcode.Text
                 frmcode_saerch.Search()
 

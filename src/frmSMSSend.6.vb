@@ -51,7 +51,7 @@ Partial Public Class frmSMSSend
         ' New rows start after the rows already in the list, so earlier entries are kept.
         i = sprList.Sheets(0).RowCount
 
-        Sql = " SELECT Chart, wj_chart, wj_suname, wj_hptel, wj_tel, "
+        Sql = " SELECT Chart, wj_chart, wj_suname, wj_hptel, wj_tel, " & Decryptsql("wj_jumin", "wj_jumin") & ", wj_enctype, "
         ' Uses the guardian's phone only when a guardian row with bo_sms = '1' joins; otherwise
         ' uses the patient's own mobile.
         Sql = Sql & " (case when wj_chart = bo_chart and bo_sms = '1' then bo_tel else wj_hptel end) as tel "
@@ -109,6 +109,7 @@ Partial Public Class frmSMSSend
                 End If
 
                 nm = Trim(ROW.Item("wj_suname") & "")
+                JucminNo = DecryptValue(Trim(ROW.Item("wj_jumin") & ""), Trim(ROW.Item("wj_enctype") & ""))
                 '2021-12-17 주민번호 또는 건강보험증번호 검사 추가
 
                 If BaseListR.개인정보동의.서면수취 = False AndAlso UCase(WSREC.Setup137) = "Y" _

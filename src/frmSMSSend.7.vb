@@ -142,7 +142,6 @@ Partial Public Class frmSMSSend
                             sprList.Sheets(0).Cells(currentBatchRowCount, 3).value = vTel
                             sprList.Sheets(0).Cells(currentBatchRowCount, sprList.Sheets(0).columns("예약날짜").index).value = vYkymd
                             sprList.Sheets(0).Cells(currentBatchRowCount, sprList.Sheets(0).columns("예약시간").index).value = vYktime
-                            ' The visit type name is filled only when all types were requested.
                             If Jogun = "0" Then
                                 Select Case vYkGubun
                                     Case "1" : vYkGubunName = "진료"
@@ -150,7 +149,6 @@ Partial Public Class frmSMSSend
                                     Case "3" : vYkGubunName = "내시경/초음파"
                                     Case "4" : vYkGubunName = "예방접종"
                                 End Select
-                                sprList.Sheets(0).Cells(currentBatchRowCount, 5).value = vYkGubunName
                             End If
 
                             ' The cursor advances only when a row is written, so added rows stay

@@ -1,0 +1,176 @@
+' S1-S6, S9, S10: the SMS관리 tab of the CRM window (frmSMSSend), opened as the host opens it,
+' on patients 00000201-00000299 ("문자…"); then the rules the searches share.
+Imports Xunit
+Imports pelnodexModCommon
+Imports gardeBex
+
+Public Class SmsSearchTests
+    Implements IDisposable
+
+    Private ReadOnly Today As String = Date.Today.ToString("yyyyMMdd")
+    Private crm As frmCrmMain
+    Private sms As frmSMSSend
+
+    Public Sub New()
+        Clinic.Open()
+        modCommon.BaseListR.개인정보동의.서면수취 = False
+        Sql("DELETE FROM wj WHERE wj_chart BETWEEN '00000201' AND '00000299'")
+        Sql("DELETE FROM piinformation WHERE pi_jumin LIKE '80050520%'")
+        Call New cls_CrmMain().CRMLoad(New pelnodexVarSetup.clsVarSetup.userRecord With {.UserId = "tester"})
+        Pump()
+        crm = Application.OpenForms.OfType(Of frmCrmMain)().Last()
+        crm.tabCRM.SelectedTabIndex = 1
+        Pump()
+        sms = crm.pnlSMS.Controls.OfType(Of frmSMSSend)().Single()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        crm.Close()
+    End Sub
+
+    ' A patient of ours; consent row unless told otherwise.
+    Private Sub Patient(chart As String, name As String, Optional hp As String = Nothing, Optional consent As Boolean = True)
+        Dim jumin = "80050520" & chart.Substring(3)
+        Sql("INSERT INTO wj (wj_chart, wj_suname, wj_jumin, wj_sex, wj_birthday, wj_hptel, wj_fymd, wj_lymd, wj_jinchal, wj_post) VALUES ('" & chart & "','" & name & "','" & jumin & "','F','19800505','" & If(hp, "010-5555-" & chart.Substring(4)) & "','" & Today & "','" & Today & "','01','06236')")
+        If consent Then Sql("INSERT INTO piinformation (pi_jumin, pi_ymd, pi_chk2) VALUES ('" & jumin & "','" & Today & "','T')")
+        Sql("DELETE FROM bohojalist WHERE bo_chart='" & chart & "'")
+    End Sub
+
+    ' Today's visit, orders, diagnosis, vaccination, booking and admission of one chart.
+    Private Sub Visit(chart As String)
+        Dim ym = Today.Substring(0, 6), dd = Today.Substring(6)
+        For Each t In {"jr", "jy", "js"}
+            Sql("DELETE FROM jinryo01." & t & ym & " WHERE " & t & "_chart='" & chart & "'")
+        Next
+        Sql("INSERT INTO jinryo01.jr" & ym & " (jr_chart,jr_saup,jr_ymd,jr_dd,jr_weibgu,jr_jinchal,jr_chojae) VALUES ('" & chart & "','01','" & Today & "','" & dd & "','2','01','B')")
+        Sql("INSERT INTO jinryo01.jy" & ym & " (jy_chart,jy_saup,jy_ymd,jy_dd,jy_weibgu,jy_jinchal,jy_hcode,jy_yscode) VALUES ('" & chart & "','01','" & Today & "','" & dd & "','2','01','08','S201'),('" & chart & "','01','" & Today & "','" & dd & "','2','01','09','L201')")
+        Sql("INSERT INTO jinryo01.js" & ym & " (js_chart,js_saup,js_ymd,js_dd,js_weibgu,js_jinchal,js_skcode) VALUES ('" & chart & "','01','" & Today & "','" & dd & "','2','01','K201')")
+        Sql("REPLACE INTO irinfo (Chart,jDate) VALUES ('" & chart & "','" & Today & "')")
+        Sql("DELETE FROM yk WHERE yk_chart='" & chart & "'")
+        Sql("INSERT INTO yk (yk_chart,yk_suname,yk_ykymd,yk_yktime,yk_gubun,yk_jinchal) VALUES ('" & chart & "','" & Scalar("SELECT wj_suname FROM wj WHERE wj_chart='" & chart & "'").ToString() & "','" & Today & "','103000','1','01')")
+        Sql("REPLACE INTO it (it_chart,it_saup,it_ibymd,it_teymd,it_jinchal) VALUES ('" & chart & "','01','" & Today & "','" & Today & "','01')")
+        Sql("REPLACE INTO ich (ch_chart,ch_ibymd,ch_gubun,ch_startymd,ch_endymd) VALUES ('" & chart & "','" & Today & "','0','" & Today & "','" & Today & "')")
+    End Sub
+
+    ' Picks a condition as a person would and presses 조회; returns the dialogs seen.
+    Private Function SearchBy(n As Integer) As List(Of String)
+        sms.cmbJogun.SelectedIndex = n - 1
+        Pump()
+        sms.chkChartall.Checked = True
+        Select Case n
+            Case 10, 11
+                sms.SprCode.Sheets(0).RowCount = 1
+                sms.SprCode.Sheets(0).Cells(0, 0).Value = If(n = 10, "S201", "K201")
+            Case 12
+                sms.txt_ages_YY.Text = "40" : sms.txt_agee_YY.Text = "50"
+            Case 13
+                sms.optPost.Checked = True
+                sms.txtSPost1.Text = "062" : sms.txtSPost2.Text = "000" : sms.txtEPost1.Text = "062" : sms.txtEPost2.Text = "999"
+        End Select
+        Return Answering(DialogResult.OK, Sub() crm.btnSearch.PerformClick())
+    End Function
+
+    ' The search grid's rows of one chart: chart|name|phone|age|sex|date|time.
+    Private Function RowsOf(chart As String) As List(Of String)
+        Dim r As New List(Of String)
+        With sms.spr_Search.Sheets(0)
+            For i = 0 To .RowCount - 1
+                If CStr(.Cells(i, 1).Value) = chart Then r.Add(String.Join("|", Enumerable.Range(1, 7).Select(Function(c) CStr(.Cells(i, c).Value))))
+            Next
+        End With
+        Return r
+    End Function
+
+    Private Function Phones() As List(Of String)
+        With sms.spr_Search.Sheets(0)
+            Return Enumerable.Range(0, .RowCount).Select(Function(i) CStr(.Cells(i, 3).Value)).ToList()
+        End With
+    End Function
+
+    Private Sub Invoke(handler As String, e As EventArgs)
+        GetType(frmSMSSend).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(sms, {sms, e})
+    End Sub
+
+    ' Picks the first row of a search dialog (the clsSeek stand-in) and confirms it.
+    Private Shared Function PickFirst(seek As String) As Action(Of Form)
+        Return Sub(f)
+                   f.Controls.OfType(Of TextBox)().First().Text = seek
+                   f.Controls.OfType(Of Button)().First(Function(b) b.Text = "조회").PerformClick()
+                   f.Controls.OfType(Of ListView)().First().Items(0).Selected = True
+                   f.Controls.OfType(Of Button)().First(Function(b) b.Text = "확인").PerformClick()
+               End Sub
+    End Function
+
+    ' A file dialog is confirmed (OK) with the name set before it opened.
+    Private Shared Sub FileOk(f As Form)
+        If f.GetType().FullName.StartsWith("System.Windows.Forms.CommonDialog") Then f.DialogResult = DialogResult.OK
+    End Sub
+
+    <Fact>
+    Public Sub S1_open_fills_sender_default_message_and_conditions()
+        Assert.Equal("샘플의원", sms.txtSendName.Text)
+        Assert.Equal("0212345678", sms.txtSendNo.Text)
+        Assert.Equal(CStr(Scalar("SELECT msg_message FROM smsmsg WHERE msg_default='1'")).Trim(), sms.txtMessage.Text)
+        Assert.Equal(15, sms.cmbJogun.Items.Count)
+        Assert.StartsWith("01", sms.CmbSaup.Text)
+    End Sub
+
+    <Theory>
+    <InlineData(1)> <InlineData(2)> <InlineData(3)> <InlineData(4)> <InlineData(5)>
+    <InlineData(6)> <InlineData(7)> <InlineData(8)> <InlineData(9)> <InlineData(10)>
+    <InlineData(11)> <InlineData(12)> <InlineData(13)> <InlineData(14)> <InlineData(15)>
+    Public Sub S2_search_lists_our_patient_under_each_condition(n As Integer)
+        Patient("00000201", "문자일")
+        Visit("00000201")
+        Dim seen = SearchBy(n)
+        Dim row = Assert.Single(RowsOf("00000201"))
+        Assert.Empty(seen)
+        Dim f = row.Split("|"c)
+        Assert.Equal("문자일", f(1))
+        Assert.Equal("01055550201", f(2).Replace("-", ""))
+        If n = 6 Then Assert.Equal({"", Today, "103000"}, {f(4), f(5), f(6)}) ' 성별 stays empty
+        If n = 12 OrElse n = 15 Then Assert.Equal({"46", "F"}, {f(3), f(4)})
+    End Sub
+
+    <Fact>
+    Public Sub S3_search_without_condition_loads_names_and_phones_from_Excel()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "문자_s3.xls")
+        Dim fp As New FarPoint.Win.Spread.FpSpread
+        fp.Sheets.Add(New FarPoint.Win.Spread.SheetView)
+        With fp.Sheets(0)
+            .RowCount = 3 : .ColumnCount = 2
+            .Cells(0, 0).Value = "이름" : .Cells(0, 1).Value = "휴대폰"
+            .Cells(1, 0).Value = "문자엑셀" : .Cells(1, 1).Value = "010-5555-0203"
+            .Cells(2, 0).Value = "문자엑셀2" : .Cells(2, 1).Value = "010-5555-0204"
+        End With
+        fp.SaveExcel(file)
+        sms.OFD_list.FileName = file
+        Dim seen = Answering(DialogResult.Yes, Sub() crm.btnSearch.PerformClick(), AddressOf FileOk)
+        Assert.Contains(seen, Function(s) s.Contains("엑셀파일로"))
+        Assert.Equal({"문자엑셀", "010-5555-0203"}, {sms.spr_Search.Sheets(0).Cells(0, 2).Value, sms.spr_Search.Sheets(0).Cells(0, 3).Value})
+    End Sub
+
+    <Fact>
+    Public Sub S4_code_and_postcode_pickers_fill_the_conditions()
+        Sql("REPLACE INTO jk (jk_code, jk_kormyung, jk_ymd) VALUES ('S201', '문자수술', '20000101')")
+        Sql("REPLACE INTO sk (sk_code, sk_kormyung, sk_ymd) VALUES ('K201', '문자상병', '20000101')")
+        Sql("REPLACE INTO pt (pt_post, pt_myung) VALUES ('062010', '문자동')")
+        sms.cmbJogun.SelectedIndex = 9
+        sms.SprCode.Sheets(0).RowCount = 0
+        Answering(DialogResult.OK, Sub() sms.BtncodeSeek.PerformClick(), PickFirst("S201"))
+        Assert.Equal("S201", sms.SprCode.Sheets(0).Cells(0, 0).Value)
+        sms.cmbJogun.SelectedIndex = 10
+        sms.txtcode.Text = "K201"
+        Answering(DialogResult.OK, Sub() Invoke("txt_code_KeyDown", New KeyEventArgs(Keys.Enter)),
+                  Sub(f)
+                      GetType(frmSMSCode_Saerch).GetMethod("spr_Search_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f, New FarPoint.Win.Spread.CellClickEventArgs(0, 0, MouseButtons.Left, False, False)})
+                  End Sub)
+        With sms.SprCode.Sheets(0)
+            Assert.Equal({"K201"}, Enumerable.Range(0, .RowCount).Select(Function(i) CStr(.Cells(i, 0).Value)).ToArray())
+        End With
+        sms.cmbJogun.SelectedIndex = 12
+        sms.optPost.Checked = True
+        Answering(DialogResult.OK, Sub() sms.cmdSPtSeek.PerformClick(), PickFirst("062010"))
+        Assert.Equal({"062", "010"}, {sms.txtSPost1.Text, sms.txtSPost2.Text})
+    End Sub
+End Class
