@@ -626,8 +626,8 @@ Public Class frmCrmMain
                     For i As Integer = 0 To frmSMSSend.sprWaitList.Sheets(0).GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data)
                         .Cells(i, 0).Value = frmSMSSend.sprWaitList.Sheets(0).Cells(i, 2).Value
                         .Cells(i, 1).Value = frmSMSSend.sprWaitList.Sheets(0).Cells(i, 3).Value
-                        .Cells(i, 2).Value = frmSMSSend.sprWaitList.Sheets(0).Cells(i, 4).Value
-                        .Cells(i, 3).Value = frmSMSSend.sprWaitList.Sheets(0).Cells(i, 5).Value
+                        .Cells(i, 2).Value = frmSMSSend.sprWaitList.Sheets(0).Cells(i, 5).Value
+                        .Cells(i, 3).Value = frmSMSSend.sprWaitList.Sheets(0).Cells(i, 6).Value
 
                     Next
                     .Columns(0).Width = frmSMSSend.sprWaitList.ActiveSheet.GetPreferredColumnWidth(2)

@@ -106,6 +106,22 @@ Public Class SmsSearchTests
         If f.GetType().FullName.StartsWith("System.Windows.Forms.CommonDialog") Then f.DialogResult = DialogResult.OK
     End Sub
 
+    ' Types a full path into Mono's file dialog and presses its button.
+    Private Shared Function Typing(path As String, button As String) As Action(Of Form)
+        Return Sub(f)
+                   If Not f.GetType().FullName.StartsWith("System.Windows.Forms.CommonDialog") Then Return
+                   Dim all As New List(Of Control)
+                   Dim stack As New Stack(Of Control)(f.Controls.Cast(Of Control)())
+                   While stack.Count > 0
+                       Dim c = stack.Pop() : all.Add(c)
+                       For Each k As Control In c.Controls : stack.Push(k) : Next
+                   End While
+                   Dim box = all.OfType(Of ComboBox)().OrderByDescending(Function(c) f.PointToClient(c.PointToScreen(Point.Empty)).Y).Skip(1).First()
+                   box.Text = path
+                   all.OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
+               End Sub
+    End Function
+
     <Fact>
     Public Sub S1_open_fills_sender_default_message_and_conditions()
         Assert.Equal("샘플의원", sms.txtSendName.Text)
@@ -172,5 +188,137 @@ Public Class SmsSearchTests
         sms.optPost.Checked = True
         Answering(DialogResult.OK, Sub() sms.cmdSPtSeek.PerformClick(), PickFirst("062010"))
         Assert.Equal({"062", "010"}, {sms.txtSPost1.Text, sms.txtSPost2.Text})
+    End Sub
+
+    Private Sub InvokeOn(target As Object, handler As String, e As EventArgs)
+        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {target, e})
+    End Sub
+
+    ' Searches charts from..to (condition 09) and ticks every row found.
+    Private Sub SearchCharts(from As String, [to] As String)
+        sms.cmbJogun.SelectedIndex = 8
+        Pump()
+        sms.chkChartall.Checked = False
+        sms.txtSChart.Text = from : sms.txtEChart.Text = [to]
+        Answering(DialogResult.OK, Sub() crm.btnSearch.PerformClick())
+    End Sub
+
+    Private Function WaitRows() As List(Of String)
+        With sms.sprWaitList.Sheets(0)
+            Return Enumerable.Range(0, .RowCount).Select(Function(i) CStr(.Cells(i, .Columns("name").Index).Value & "|" & .Cells(i, .Columns("phone").Index).Value)).ToList()
+        End With
+    End Function
+
+    <Fact>
+    Public Sub S5_wait_list_takes_checked_rows_typed_and_picked_patients_and_deletes()
+        Patient("00000201", "문자일")
+        Patient("00000202", "문자이")
+        SearchCharts("00000201", "00000201")
+        sms.spr_Search.Sheets(0).Cells(0, 0).Value = True
+        Answering(DialogResult.OK, Sub() sms.btnListDelivery.PerformClick())
+        sms.TxtName.Text = "문자손"
+        sms.txtHpPhone.Text = "01055550203"
+        Invoke("txt_Receive_Tel_KeyDown", New KeyEventArgs(Keys.Enter))
+        Answering(DialogResult.OK, Sub() Invoke("TxtName_MouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)), PickFirst("00000202"))
+        Assert.Equal({"문자일|010-5555-0201", "문자손|010-5555-0203", "문자이|010-5555-0202"}, WaitRows())
+        Assert.Equal(1, sms.stcSMSlist.SelectedTabIndex)
+        sms.sprWaitList.Sheets(0).SetActiveCell(1, 2)
+        sms.btn_uChoice_delete.PerformClick()
+        Assert.Equal({"문자일|010-5555-0201", "문자이|010-5555-0202"}, WaitRows())
+    End Sub
+
+    <Fact>
+    Public Sub S6_compose_takes_a_template_tokens_and_symbols_and_counts_SMS_and_LMS()
+        Sql("REPLACE INTO smsmsg (msg_code, msg_myung, msg_message, msg_default) VALUES ('T201', '문자안내', '[NAME]님 [송신자]', '0')")
+        Answering(DialogResult.OK, Sub() sms.btn_Message_call.PerformClick(),
+                  Sub(f)
+                      Dim m = CType(f, frmSMSMessage)
+                      With m.sprSMSMsg.Sheets(0)
+                          .SetActiveCell(Enumerable.Range(0, .RowCount).First(Function(i) CStr(.Cells(i, .Columns("코드").Index).Value) = "T201"), 1)
+                      End With
+                      InvokeOn(m, "sprSMSMsg_CellDoubleClick", New FarPoint.Win.Spread.CellClickEventArgs(0, 1, MouseButtons.Left, False, False))
+                      m.cmdSend.PerformClick()
+                  End Sub)
+        Assert.Equal("[NAME]님 [송신자]", sms.txtMessage.Text)
+        sms.txtMessage.SelectionStart = sms.txtMessage.Text.Length
+        InvokeOn(sms, "lab_SMS_Ment5_Click", EventArgs.Empty)
+        sms.spr_Message.ActiveSheet.Cells(0, 0).Value = "★"
+        sms.txtMessage.SelectionStart = 0
+        InvokeOn(sms, "spr_Message_CellDoubleClick", New FarPoint.Win.Spread.CellClickEventArgs(0, 0, MouseButtons.Left, False, False))
+        Assert.Equal("★[NAME]님 [송신자]" & sms.lab_SMS_Ment5.Text, sms.txtMessage.Text)
+        sms.TxtName.Text = "문자" : sms.txtHpPhone.Text = "01055550204"
+        Invoke("txt_Receive_Tel_KeyDown", New KeyEventArgs(Keys.Enter))
+        sms.TxtName.Text = New String("가"c, 50) : sms.txtHpPhone.Text = "01055550205"
+        Invoke("txt_Receive_Tel_KeyDown", New KeyEventArgs(Keys.Enter))
+        sms.btnGunsuChk.PerformClick()
+        Assert.Equal({"1", "1"}, {sms.txtSendCount1.Text, sms.txtSendCount2.Text})
+    End Sub
+
+    <Fact>
+    Public Sub S9_print_sends_the_wait_list_to_the_printer()
+        sms.TxtName.Text = "문자출력" : sms.txtHpPhone.Text = "01055550206"
+        Invoke("txt_Receive_Tel_KeyDown", New KeyEventArgs(Keys.Enter))
+        Invoke("SuperTabItem2_Click", EventArgs.Empty)
+        Dim seen = Answering(DialogResult.OK, Sub() crm.btnPrint.PerformClick())
+        Assert.NotEmpty(seen)
+        Assert.DoesNotContain(seen, Function(t) t.Contains("인쇄할 데이터가"))
+    End Sub
+
+    <Fact>
+    Public Sub S10_wait_list_is_saved_to_Excel_and_loaded_back_with_its_comments()
+        sms.TxtName.Text = "문자엑셀" : sms.txtHpPhone.Text = "01055550207"
+        Invoke("txt_Receive_Tel_KeyDown", New KeyEventArgs(Keys.Enter))
+        With sms.sprWaitList.Sheets(0)
+            .Cells(0, .Columns("ment01").Index).Value = "M1"
+            .Cells(0, .Columns("ment02").Index).Value = "M2"
+        End With
+        Dim seen = Answering(DialogResult.OK, Sub() InvokeOn(crm, "btnExcelSave_Click", EventArgs.Empty))
+        Assert.Contains(seen, Function(t) t.Contains("엑셀로 저장되었습니다"))
+        Dim xlsx = IO.Directory.GetFiles(IO.Path.Combine(modCommon.BasePath, "smslist"), "*sms자료_*.xlsx").OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last()
+        sms.sprWaitList.Sheets(0).RowCount = 0
+        Answering(DialogResult.OK, Sub() InvokeOn(crm, "btnExcelOpen_Click", EventArgs.Empty),
+                  Typing(xlsx, "Open"))
+        Assert.Equal({"문자엑셀|01055550207"}, WaitRows())
+        With sms.sprWaitList.Sheets(0)
+            Assert.Equal({"M1", "M2"}, {.Cells(0, .Columns("ment01").Index).Value, .Cells(0, .Columns("ment02").Index).Value})
+        End With
+    End Sub
+
+    ' The rules every search shares (shown here through 01 신환 and 09 차트번호).
+    <Theory>
+    <InlineData(False)> <InlineData(True)>
+    Public Sub Consent_is_needed_unless_the_clinic_holds_written_consent(written As Boolean)
+        Patient("00000211", "문자동의", consent:=True)
+        Patient("00000212", "문자무동의", consent:=False)
+        modCommon.BaseListR.개인정보동의.서면수취 = written
+        SearchCharts("00000211", "00000212")
+        Assert.Single(RowsOf("00000211"))
+        Assert.Equal(If(written, 1, 0), RowsOf("00000212").Count)
+    End Sub
+
+    <Fact>
+    Public Sub A_landline_and_a_second_same_name_and_phone_are_dropped()
+        Patient("00000213", "문자유선", hp:="02-123-4567")
+        Patient("00000214", "문자중복", hp:="010-5555-0214")
+        Patient("00000215", "문자중복", hp:="010-5555-0214")
+        Patient("00000216", "문자신환")
+        SearchBy(1)
+        Assert.Empty(RowsOf("00000213"))
+        Assert.Equal(1, RowsOf("00000214").Count + RowsOf("00000215").Count)
+        Assert.Single(RowsOf("00000216"))
+    End Sub
+
+    <Fact>
+    Public Sub A_month_without_a_visit_table_is_reported()
+        Patient("00000217", "문자연령")
+        sms.cmbJogun.SelectedIndex = 11
+        Pump()
+        sms.OptWE.Checked = True
+        sms.dt_Receive_startday.Value = New Date(2001, 1, 1)
+        sms.dt_Receive_Endday.Value = New Date(2001, 1, 31)
+        sms.txt_ages_YY.Text = "40" : sms.txt_agee_YY.Text = "50"
+        Dim seen = Answering(DialogResult.OK, Sub() crm.btnSearch.PerformClick())
+        Assert.Contains(seen, Function(t) t.Contains("진료 기록이 없습니다"))
+        Assert.Empty(RowsOf("00000217"))
     End Sub
 End Class
