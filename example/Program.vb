@@ -14,6 +14,7 @@ Namespace Host
     Public Module Program
         <STAThread>
         Public Sub Main(args As String())
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("ko-KR") : Threading.Thread.CurrentThread.CurrentUICulture = Threading.Thread.CurrentThread.CurrentCulture
             Application.EnableVisualStyles()
             Setup()
             Dim user As New clsVarSetup.userRecord
