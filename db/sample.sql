@@ -42,7 +42,7 @@ INSERT IGNORE INTO doctor (doctor_saup, doctor_code, doctor_myung, doctor_ymd, d
 INSERT IGNORE INTO kt (kt_code, kt_myung) VALUES
 ('0100', '진찰료'), ('0800', '수술'), ('0900', '검사'), ('1300', '예방접종'),
 ('1301', '인플루엔자'), ('1302', 'B형간염'),
-('2200', 'DM대상'), ('2201', '일반고객'), ('2202', '우수고객'),
+('2200', 'DM대상'), ('2201', '일반고객'), ('2202', '우수고객'), ('2203', '개인사업자'),
 ('4100', '호칭'), ('4101', '님'), ('4102', '고객님');
 
 INSERT IGNORE INTO sk (sk_code, sk_ymd, sk_kormyung, sk_kwamok) VALUES

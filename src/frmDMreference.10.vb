@@ -91,19 +91,19 @@ Partial Public Class frmDMreference
                 If code = "" Then Continue For
 
                 ' The grid shows the birth date as yyyy.MM.dd and postcodes as 123-456; dm keeps
-                ' digits only, as chksayongja stores them.
+                ' digits only, as chksayongja stores them (Replace gives Nothing for "", hence & "").
                 Using cmd As New MySqlCommand(sql, myCon)
                     cmd.Parameters.AddWithValue("@code", prefix & code)
                     cmd.Parameters.AddWithValue("@name", Trim(.Cells(nRow, 1).Value & ""))
-                    cmd.Parameters.AddWithValue("@birth", Replace(Replace(Trim(.Cells(nRow, 2).Value & ""), ".", ""), "-", ""))
+                    cmd.Parameters.AddWithValue("@birth", Replace(Replace(Trim(.Cells(nRow, 2).Value & ""), ".", ""), "-", "") & "")
                     cmd.Parameters.AddWithValue("@hometel", Trim(.Cells(nRow, 3).Value & ""))
                     cmd.Parameters.AddWithValue("@hptel", Trim(.Cells(nRow, 4).Value & ""))
-                    cmd.Parameters.AddWithValue("@homepost", Replace(Trim(.Cells(nRow, 5).Value & ""), "-", ""))
+                    cmd.Parameters.AddWithValue("@homepost", Replace(Trim(.Cells(nRow, 5).Value & ""), "-", "") & "")
                     cmd.Parameters.AddWithValue("@homejuso", Trim(.Cells(nRow, 6).Value & ""))
                     cmd.Parameters.AddWithValue("@homebunji", Trim(.Cells(nRow, 7).Value & ""))
                     cmd.Parameters.AddWithValue("@jikmyung", Trim(.Cells(nRow, 8).Value & ""))
                     cmd.Parameters.AddWithValue("@jiktel", Trim(.Cells(nRow, 9).Value & ""))
-                    cmd.Parameters.AddWithValue("@jikpost", Replace(Trim(.Cells(nRow, 10).Value & ""), "-", ""))
+                    cmd.Parameters.AddWithValue("@jikpost", Replace(Trim(.Cells(nRow, 10).Value & ""), "-", "") & "")
                     cmd.Parameters.AddWithValue("@jikjuso", Trim(.Cells(nRow, 11).Value & ""))
                     cmd.Parameters.AddWithValue("@jikbunji", Trim(.Cells(nRow, 12).Value & ""))
                     cmd.Parameters.AddWithValue("@jikfax", Trim(.Cells(nRow, 13).Value & ""))

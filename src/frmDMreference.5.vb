@@ -222,13 +222,13 @@ Partial Public Class frmDMreference
             End If
 
             If chk_Local.Checked Then
-                sWawon = txt_sLocal.Text
+                sWawon = Replace(txt_sLocal.Text, "-", "")
                 If Trim(sWawon) = "" Then
                     MsgBox("시작 우편번호가 없습니다.!!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "샘 플 상 사")
                     txt_sLocal.Focus()
                     Exit Sub
                 End If
-                ewawon = txt_eLocal.Text
+                ewawon = Replace(txt_eLocal.Text, "-", "")
                 If Trim(ewawon) = "" Then
                     MsgBox("종료 우편번호가 없습니다.!!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "샘 플 상 사")
                     txt_eLocal.Focus()

@@ -129,9 +129,17 @@ Namespace DevComponents.DotNetBar.Controls
             RaiseEvent CheckValueChanged(Me, EventArgs.Empty)
         End Sub
 
+        ' As in DotNetBar, Click comes before a check box turns over (the DM filters' Click handlers read the old state).
         Protected Overrides Sub OnClick(e As EventArgs)
             If m_style = eCheckBoxStyle.RadioButton AndAlso Not Checked Then Checked = True
-            MyBase.OnClick(e)
+            If m_style <> eCheckBoxStyle.CheckBox OrElse Not AutoCheck Then MyBase.OnClick(e) : Return
+            AutoCheck = False
+            Try
+                MyBase.OnClick(e)
+            Finally
+                AutoCheck = True
+            End Try
+            Checked = Not Checked
         End Sub
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
