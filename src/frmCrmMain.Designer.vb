@@ -190,7 +190,7 @@ Partial Class frmCrmMain
         Me.BtnSMSCharge.BeginGroup = True
         Me.BtnSMSCharge.Name = "BtnSMSCharge"
         Me.BtnSMSCharge.Text = "요금조회"
-        Me.BtnSMSCharge.Visible = False
+        Me.BtnSMSCharge.Visible = True
         '
         'BtnSMSResult
         '
@@ -202,7 +202,7 @@ Partial Class frmCrmMain
         '
         Me.btnNoSendList.Name = "btnNoSendList"
         Me.btnNoSendList.Text = "미전송리스트(예약)"
-        Me.btnNoSendList.Visible = False
+        Me.btnNoSendList.Visible = True
         '
         'Container
         '

@@ -499,7 +499,7 @@ Public Class frmCrmMain
 
         Select Case ButtonText
             Case "DM등록"
-                frmDMreference.Print("자료이동")
+                ' printed above, on the 기본정보 tab
             Case "DM명단출력"
                 If frmDMorder.com_Printgubn.SelectedIndex = 1 Then
                     If frmDMorder.chkAllRange.Checked = False Then

@@ -164,6 +164,7 @@ Public Class SmsSearchTests
         Dim seen = Answering(DialogResult.Yes, Sub() crm.btnSearch.PerformClick(), AddressOf FileOk)
         Assert.Contains(seen, Function(s) s.Contains("엑셀파일로"))
         Assert.Equal({"문자엑셀", "010-5555-0203"}, {sms.spr_Search.Sheets(0).Cells(0, 2).Value, sms.spr_Search.Sheets(0).Cells(0, 3).Value})
+        Assert.Equal(2, sms.spr_Search.Sheets(0).RowCount)
     End Sub
 
     <Fact>

@@ -262,11 +262,11 @@ Namespace FarPoint.Win.Spread
             Return v Is Nothing OrElse TypeOf v Is DBNull OrElse (TypeOf v Is String AndAlso CStr(v) = "")
         End Function
 
-        ''' <summary>Index of the last row holding any value (-1 when none).</summary>
+        ''' <summary>Index of the last row holding any value, an empty string too (-1 when none).</summary>
         Public Function GetLastNonEmptyRow(flags As NonEmptyItemFlag) As Integer
             For r As Integer = RowList.Count - 1 To 0 Step -1
                 For Each kv In RowList(r).Cells
-                    If Not IsEmptyValue(kv.Value.Value) Then Return r
+                    If kv.Value.Value IsNot Nothing AndAlso Not TypeOf kv.Value.Value Is DBNull Then Return r
                 Next
             Next
             Return -1
