@@ -60,7 +60,7 @@ Public Module Clinic
                                        known.Add(f)
                                        seen.Add(DialogText(f))
                                        If onDialog IsNot Nothing Then onDialog(f)
-                                       If f.Visible Then f.DialogResult = result
+                                       If f.Visible AndAlso f.DialogResult = DialogResult.None Then f.DialogResult = result
                                    Next
                                End Sub
         timer.Start()

@@ -168,6 +168,21 @@ Public Class SmsSearchTests
     End Sub
 
     <Fact>
+    Public Sub S10_save_on_the_search_tab_writes_the_list_to_Excel()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "문자_s10.xls")
+        IO.File.Delete(file)
+        With sms.spr_Search.Sheets(0)
+            .RowCount = 1 : .Cells(0, 2).Value = "문자저장" : .Cells(0, 3).Value = "010-5555-0210"
+        End With
+        ' OK answers the question too (anything but No goes on) and is what the save dialog returns.
+        Answering(DialogResult.OK, Sub() crm.btnSave.PerformClick(), Typing(file, "Save"))
+        Dim back As New FarPoint.Win.Spread.FpSpread
+        back.Sheets.Add(New FarPoint.Win.Spread.SheetView)
+        back.Sheets(0).OpenExcel(file, 0)
+        Assert.Equal({"문자저장", "010-5555-0210"}, {back.Sheets(0).Cells(0, 0).Value, back.Sheets(0).Cells(0, 1).Value})
+    End Sub
+
+    <Fact>
     Public Sub S4_code_and_postcode_pickers_fill_the_conditions()
         Sql("REPLACE INTO jk (jk_code, jk_kormyung, jk_ymd) VALUES ('S201', '문자수술', '20000101')")
         Sql("REPLACE INTO sk (sk_code, sk_kormyung, sk_ymd) VALUES ('K201', '문자상병', '20000101')")
