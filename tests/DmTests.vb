@@ -13,15 +13,15 @@ Public Class DmTests
     Public Sub New()
         Clinic.Open()
         Sql("INSERT IGNORE INTO kt (kt_code, kt_myung) VALUES ('2203', '개인사업자')")
+        Call New cls_CrmMain().CRMLoad(New pelnodexVarSetup.clsVarSetup.userRecord With {.UserId = "tester"})
+        Pump()
+        crm = Application.OpenForms.OfType(Of frmCrmMain)().Last()
         Sql("DELETE FROM dm WHERE dm_code LIKE '__000001__'")
         Sql("DELETE FROM wj WHERE wj_chart BETWEEN '00000101' AND '00000199'")
         Sql("DELETE FROM bh WHERE bh_chart BETWEEN '00000101' AND '00000199'")
         Patient("00000101", "디엠가", "8501011234567", "04", "135080")
         Patient("00000102", "디엠나", "0203154234567", "04", "463400")
         Patient("00000103", "디엠다", "7705052234567", "06", "612020")
-        Call New cls_CrmMain().CRMLoad(New pelnodexVarSetup.clsVarSetup.userRecord With {.UserId = "tester"})
-        Pump()
-        crm = Application.OpenForms.OfType(Of frmCrmMain)().Last()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
