@@ -53,13 +53,24 @@ Public Module Clinic
     Public Function Answering(result As DialogResult, action As Action, Optional onDialog As Action(Of Form) = Nothing) As List(Of String)
         Dim seen As New List(Of String)
         Dim known As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim tries As New Dictionary(Of Form, Integer)
         Dim timer As New Windows.Forms.Timer With {.Interval = 150}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                        If known.Contains(f) OrElse Not f.Visible OrElse Not f.Modal Then Continue For
                                        known.Add(f)
-                                       seen.Add(DialogText(f))
-                                       If onDialog IsNot Nothing Then onDialog(f)
+                                       Dim text = DialogText(f)
+                                       If onDialog IsNot Nothing Then
+                                           ' A dialog still loading (its Load pumps messages) is tried again later.
+                                           Try
+                                               onDialog(f)
+                                           Catch When Not tries.ContainsKey(f) OrElse tries(f) < 20
+                                               tries(f) = If(tries.ContainsKey(f), tries(f), 0) + 1
+                                               known.Remove(f)
+                                               Continue For
+                                           End Try
+                                       End If
+                                       seen.Add(text)
                                        If f.Visible AndAlso f.DialogResult = DialogResult.None Then f.DialogResult = result
                                    Next
                                End Sub

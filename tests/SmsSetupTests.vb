@@ -105,6 +105,7 @@ Public Class SmsSetupTests
     <Fact>
     Public Sub AutoSend_rule_added_edited_in_place_and_deleted()
         Const text As String = "9시험 자동전송 문구"
+        modCommon.TableExist(modCommon.myCon, "", "clinic", "smsautosend", True)
         Sql("DELETE FROM smsautosend WHERE sas_msg LIKE '9시험%'")
         Sql("REPLACE INTO smsmsg (msg_code, msg_myung, msg_message, msg_default) VALUES ('90009', '시험', '" & text & "', '0')")
         Dim crm = OpenCrm()
