@@ -52,12 +52,19 @@ Public Module Clinic
     ' result, as a person would; returns the texts of the message boxes seen, in order.
     Public Function Answering(result As DialogResult, action As Action, Optional onDialog As Action(Of Form) = Nothing) As List(Of String)
         Dim seen As New List(Of String)
-        Dim known As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
-        Dim tries As New Dictionary(Of Form, Integer)
+        Dim before As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim known As New HashSet(Of Form)
+        Dim tries As New Dictionary(Of Form, Integer), answered As New Dictionary(Of Form, Integer)
         Dim timer As New Windows.Forms.Timer With {.Interval = 150}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                       If known.Contains(f) OrElse Not f.Visible OrElse Not f.Modal Then Continue For
+                                       If before.Contains(f) OrElse Not f.Visible OrElse Not f.Modal Then Continue For
+                                       Dim again As Boolean = known.Contains(f)
+                                       If again Then
+                                           ' An answer given while the dialog was still opening may be lost: answer again.
+                                           answered(f) = If(answered.ContainsKey(f), answered(f), 0) + 1
+                                           If answered(f) Mod 10 <> 0 Then Continue For
+                                       End If
                                        known.Add(f)
                                        Dim text = DialogText(f)
                                        If onDialog IsNot Nothing Then
@@ -70,7 +77,7 @@ Public Module Clinic
                                                Continue For
                                            End Try
                                        End If
-                                       seen.Add(text)
+                                       If Not again Then seen.Add(text)
                                        If f.Visible AndAlso f.DialogResult = DialogResult.None Then f.DialogResult = result
                                    Next
                                End Sub
