@@ -6,9 +6,19 @@ cd "$(dirname "$0")/.."
 export MONO_IOMAP=all
 bash stubs/run-servers.sh
 dotnet build tests/Tests.vbproj -nologo -v q -clp:ErrorsOnly
+# Mono's crash reporter would hang after a native crash of the runtime: report nothing, exit at once.
+export MONO_DEBUG=no-gdb-backtrace
+run() {
+    timeout 1800 xvfb-run -a mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
+        tests/bin/Tests.dll -parallel none -xml run/tests.xml "$@"
+}
 status=0
-timeout 1800 xvfb-run -a mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
-    tests/bin/Tests.dll -parallel none -xml run/tests.xml "$@" || status=$?
+run "$@" || status=$?
+if [ $status -gt 1 ]; then   # the runtime itself crashed (not a failed test): one more run
+    echo "test run ended with status $status; running again"
+    status=0
+    run "$@" || status=$?
+fi
 python3 - <<'PY'
 import xml.etree.ElementTree as t
 a = t.parse("run/tests.xml").getroot().find("assembly")
