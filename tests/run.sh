@@ -9,7 +9,7 @@ dotnet build tests/Tests.vbproj -nologo -v q -clp:ErrorsOnly
 # Mono's crash reporter would hang after a native crash of the runtime: report nothing, exit at once.
 export MONO_DEBUG=no-gdb-backtrace
 run() {
-    timeout 1800 xvfb-run -a mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
+    timeout 900 xvfb-run -a mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
         tests/bin/Tests.dll -parallel none -xml run/tests.xml "$@"
 }
 status=0
