@@ -96,13 +96,29 @@ Public Module Clinic
         ' Mono's message box paints its text itself and keeps it in a field.
         Dim field = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         If field IsNot Nothing Then texts.Add(CStr(field.GetValue(f)))
+        texts.AddRange(AllControls(f).OfType(Of Label)().Select(Function(l) l.Text))
+        Return String.Join(" ", texts)
+    End Function
+
+    Private Function AllControls(f As Form) As List(Of Control)
+        Dim all As New List(Of Control)
         Dim stack As New Stack(Of Control)(f.Controls.Cast(Of Control)())
         While stack.Count > 0
-            Dim c = stack.Pop()
-            If TypeOf c Is Label Then texts.Add(c.Text)
+            Dim c = stack.Pop() : all.Add(c)
             For Each k As Control In c.Controls : stack.Push(k) : Next
         End While
-        Return String.Join(" ", texts)
+        Return all
+    End Function
+
+    ' For Answering: types a full path into Mono's file dialog and presses its button.
+    Public Function FileDialog(path As String, button As String) As Action(Of Form)
+        Return Sub(f)
+                   If Not f.GetType().FullName.StartsWith("System.Windows.Forms.CommonDialog") Then Return
+                   Dim all = AllControls(f)
+                   Dim box = all.OfType(Of ComboBox)().OrderByDescending(Function(c) f.PointToClient(c.PointToScreen(Point.Empty)).Y).Skip(1).First()
+                   box.Text = path
+                   all.OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
+               End Sub
     End Function
 
     ' Lets the forms handle what is queued (Load events, layout).

@@ -74,22 +74,6 @@ Public Class DmTests
                End Sub
     End Function
 
-    ' Answers a save-file dialog with the given path.
-    Private Shared Function SaveAs(path As String) As Action(Of Form)
-        Return Sub(f)
-                   Dim all As New List(Of Control)
-                   Dim stack As New Stack(Of Control)(f.Controls.Cast(Of Control)())
-                   While stack.Count > 0
-                       Dim c = stack.Pop() : all.Add(c)
-                       For Each k As Control In c.Controls : stack.Push(k) : Next
-                   End While
-                   Dim nameBox = all.OfType(Of ComboBox)().FirstOrDefault(Function(c) c.Name = "fileNameComboBox" OrElse c.Text.EndsWith(".xlsx"))
-                   If nameBox Is Nothing Then Return
-                   nameBox.Text = path
-                   all.OfType(Of Button)().First(Function(b) b.Name = "openSaveButton" OrElse b.Text.Contains("Save") OrElse b.Text.Contains("저장")).PerformClick()
-               End Sub
-    End Function
-
     Private Shared Function Column(sheet As FarPoint.Win.Spread.SheetView, col As Integer) As List(Of String)
         Return Enumerable.Range(0, sheet.RowCount).Select(Function(r) CStr(sheet.Cells(r, col).Value & "")).ToList()
     End Function
@@ -252,7 +236,7 @@ Public Class DmTests
         Answering(DialogResult.OK, Sub() Press(crm.btnSearch))
         Dim file = Path.Combine(Path.GetTempPath(), "dm-d5.xlsx")
         IO.File.Delete(file)
-        Answering(DialogResult.OK, Sub() Press(crm.btnExcel), SaveAs(file))
+        Answering(DialogResult.OK, Sub() Press(crm.btnExcel), FileDialog(file, "Save"))
         Dim back As New FarPoint.Win.Spread.FpSpread()
         back.OpenExcel(file, FarPoint.Excel.ExcelOpenFlags.NoFlagsSet)
         Assert.Contains("디엠나", Enumerable.Range(0, back.Sheets(0).RowCount).Select(Function(r) CStr(back.Sheets(0).Cells(r, 1).Value & "")))
@@ -348,7 +332,7 @@ Public Class DmTests
         Assert.True(order.spr_Search.Sheets(0).Rows(names.IndexOf("디엠일")).Visible)   ' rows hidden for the range come back
         Dim file = Path.Combine(Path.GetTempPath(), "dm-d10.xlsx")
         IO.File.Delete(file)
-        Answering(DialogResult.OK, Sub() Press(crm.btnExcel), SaveAs(file))
+        Answering(DialogResult.OK, Sub() Press(crm.btnExcel), FileDialog(file, "Save"))
         Assert.True(IO.File.Exists(file))
         Press(crm.btnCancel)
         Assert.Equal(0, order.spr_Search.Sheets(0).RowCount)

@@ -106,22 +106,6 @@ Public Class SmsSearchTests
         If f.GetType().FullName.StartsWith("System.Windows.Forms.CommonDialog") Then f.DialogResult = DialogResult.OK
     End Sub
 
-    ' Types a full path into Mono's file dialog and presses its button.
-    Private Shared Function Typing(path As String, button As String) As Action(Of Form)
-        Return Sub(f)
-                   If Not f.GetType().FullName.StartsWith("System.Windows.Forms.CommonDialog") Then Return
-                   Dim all As New List(Of Control)
-                   Dim stack As New Stack(Of Control)(f.Controls.Cast(Of Control)())
-                   While stack.Count > 0
-                       Dim c = stack.Pop() : all.Add(c)
-                       For Each k As Control In c.Controls : stack.Push(k) : Next
-                   End While
-                   Dim box = all.OfType(Of ComboBox)().OrderByDescending(Function(c) f.PointToClient(c.PointToScreen(Point.Empty)).Y).Skip(1).First()
-                   box.Text = path
-                   all.OfType(Of Button)().First(Function(b) b.Text = button).PerformClick()
-               End Sub
-    End Function
-
     <Fact>
     Public Sub S1_open_fills_sender_default_message_and_conditions()
         Assert.Equal("샘플의원", sms.txtSendName.Text)
@@ -175,7 +159,7 @@ Public Class SmsSearchTests
             .RowCount = 1 : .Cells(0, 2).Value = "문자저장" : .Cells(0, 3).Value = "010-5555-0210"
         End With
         ' OK answers the question too (anything but No goes on) and is what the save dialog returns.
-        Answering(DialogResult.OK, Sub() crm.btnSave.PerformClick(), Typing(file, "Save"))
+        Answering(DialogResult.OK, Sub() crm.btnSave.PerformClick(), FileDialog(file, "Save"))
         Dim back As New FarPoint.Win.Spread.FpSpread
         back.Sheets.Add(New FarPoint.Win.Spread.SheetView)
         back.Sheets(0).OpenExcel(file, 0)
@@ -293,7 +277,7 @@ Public Class SmsSearchTests
         Dim xlsx = IO.Directory.GetFiles(IO.Path.Combine(modCommon.BasePath, "smslist"), "*sms자료_*.xlsx").OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last()
         sms.sprWaitList.Sheets(0).RowCount = 0
         Answering(DialogResult.OK, Sub() InvokeOn(crm, "btnExcelOpen_Click", EventArgs.Empty),
-                  Typing(xlsx, "Open"))
+                  FileDialog(xlsx, "Open"))
         Assert.Equal({"문자엑셀|01055550207"}, WaitRows())
         With sms.sprWaitList.Sheets(0)
             Assert.Equal({"M1", "M2"}, {.Cells(0, .Columns("ment01").Index).Value, .Cells(0, .Columns("ment02").Index).Value})
