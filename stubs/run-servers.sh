@@ -13,7 +13,8 @@ bash "$ROOT/stubs/mariadb.sh"
 
 # The printer: CUPS with its PDF printer (output under ~/PDF) as the default printer.
 if command -v cupsd >/dev/null; then
-    lpstat -r >/dev/null 2>&1 || { cupsd; sleep 1; }
+    running() { lpstat -r 2>/dev/null | grep -q 'is running'; }   # lpstat -r exits 0 either way
+    running || { cupsd; for _ in $(seq 50); do running && break; sleep 0.2; done; }
     lpstat -p PDF >/dev/null 2>&1 || lpadmin -p PDF -E -v cups-pdf:/ -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd
     lpadmin -d PDF
 fi
