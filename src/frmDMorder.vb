@@ -123,22 +123,7 @@ Public Class frmDMorder
     ''' Saves the list to an Excel file the user names.
     ''' </summary>
     Public Sub ExcelSave()
-        If spr_Search_Sheet1.RowCount = 0 Then
-            Msg("저장할 데이터가 존재하지 않습니다.", MessageBoxButtons.OK, 1, "")
-            Exit Sub
-        End If
-
-        Dim dlg As New SaveFileDialog
-        dlg.Filter = "Excel 파일 (*.xlsx)|*.xlsx"
-        dlg.FileName = "DM명단_" & Format(Date.Now, "yyyyMMdd") & ".xlsx"
-        If dlg.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
-
-        Try
-            spr_Search.SaveExcel(dlg.FileName, CType(156, FarPoint.Excel.ExcelSaveFlags))
-            Msg("엑셀 파일로 저장되었습니다.", MessageBoxButtons.OK, 1, "")
-        Catch ex As Exception
-            Msg("엑셀 파일 저장에 실패하였습니다." & vbCrLf & ex.Message, MessageBoxButtons.OK, 1, "")
-        End Try
+        DmListExcelSave(spr_Search, New SaveFileDialog)
     End Sub
 
     ''' <summary>

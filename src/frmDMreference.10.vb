@@ -17,21 +17,7 @@ Partial Public Class frmDMreference
     ''' Excel: saves the DM list sprDm to a file the user names with SaveFileDialog1.
     ''' </summary>
     Public Sub ExcelPrint()
-        If sprDm.Sheets(0).RowCount = 0 Then
-            Msg("저장할 데이터가 존재하지 않습니다.", MessageBoxButtons.OK, 1, "")
-            Exit Sub
-        End If
-
-        SaveFileDialog1.Filter = "Excel 파일 (*.xlsx)|*.xlsx"
-        SaveFileDialog1.FileName = "DM명단_" & Format(Date.Now, "yyyyMMdd") & ".xlsx"
-        If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
-
-        Try
-            sprDm.SaveExcel(SaveFileDialog1.FileName, CType(156, FarPoint.Excel.ExcelSaveFlags))
-            Msg("엑셀 파일로 저장되었습니다.", MessageBoxButtons.OK, 1, "")
-        Catch ex As Exception
-            Msg("엑셀 파일 저장에 실패하였습니다." & vbCrLf & ex.Message, MessageBoxButtons.OK, 1, "")
-        End Try
+        DmListExcelSave(sprDm, SaveFileDialog1)
     End Sub
 
     ''' <summary>

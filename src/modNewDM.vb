@@ -60,4 +60,25 @@ Module modNewDM
         End If
     End Function
 
+    ''' <summary>
+    ''' Saves a DM list (DM등록 and DM명단출력) to an Excel file the user names in dlg.
+    ''' </summary>
+    Public Sub DmListExcelSave(ByVal spread As FarPoint.Win.Spread.FpSpread, ByVal dlg As SaveFileDialog)
+        If spread.Sheets(0).RowCount = 0 Then
+            Msg("저장할 데이터가 존재하지 않습니다.", MessageBoxButtons.OK, 1, "")
+            Exit Sub
+        End If
+
+        dlg.Filter = "Excel 파일 (*.xlsx)|*.xlsx"
+        dlg.FileName = "DM명단_" & Format(Date.Now, "yyyyMMdd") & ".xlsx"
+        If dlg.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+
+        Try
+            spread.SaveExcel(dlg.FileName, CType(156, FarPoint.Excel.ExcelSaveFlags))
+            Msg("엑셀 파일로 저장되었습니다.", MessageBoxButtons.OK, 1, "")
+        Catch ex As Exception
+            Msg("엑셀 파일 저장에 실패하였습니다." & vbCrLf & ex.Message, MessageBoxButtons.OK, 1, "")
+        End Try
+    End Sub
+
 End Module
