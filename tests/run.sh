@@ -4,6 +4,7 @@
 set -euo pipefail
 cd "$(dirname "$0")/.."
 export MONO_IOMAP=all
+export FONTCONFIG_FILE="$PWD/example/fonts.conf"   # the forms' designed size (README)
 bash stubs/run-servers.sh
 dotnet build tests/Tests.vbproj -nologo -v q -clp:ErrorsOnly
 # Mono's crash reporter would hang after a native crash of the runtime: report nothing, exit at once.
