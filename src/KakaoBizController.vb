@@ -338,12 +338,9 @@ Public Class KakaoBizController
                                     With SV.Rows(j)
                                         .Font = New Font("맑은고딕", 9, FontStyle.Regular)
                                     End With
+                                    ' j advances only when a row is written; a duplicate leaves no blank row.
+                                    j += 1
                                 End If
-                                ' j advances whenever the number is non-empty, including when
-                                ' the row was skipped as a duplicate. That row stays blank,
-                                ' and only trailing blank rows are removed by the RowCount
-                                ' reset.
-                                j += 1
                             End If
                         End With
                     End If

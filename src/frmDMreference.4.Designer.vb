@@ -376,7 +376,7 @@ Partial Class frmDMreference
         Me.btn_DMSearch.Style = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
         Me.btn_DMSearch.TabIndex = 108
         Me.btn_DMSearch.Text = "DM조회(&V)"
-        Me.btn_DMSearch.Visible = False
+        Me.btn_DMSearch.Visible = True
         '
         'LabelX8
         '

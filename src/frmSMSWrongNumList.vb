@@ -29,11 +29,13 @@ Public Class frmSMSWrongNumList
 
     Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click
         SendStop = True
+        Me.Close()
         Me.Dispose()
     End Sub
 
     Private Sub btnSend_Click(sender As Object, e As EventArgs) Handles btnSend.Click
         SendStop = False
+        Me.Close()
         Me.Dispose()
     End Sub
 End Class

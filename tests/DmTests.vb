@@ -298,13 +298,17 @@ Public Class DmTests
         Assert.DoesNotContain("00000101", Column(sheet, 0))
     End Sub
 
-    ' D9: frmDMSaerch finds a recipient and hands it back.
+    ' D9: DM조회 on 사용자등록 opens frmDMSaerch; it finds a recipient by code and by name and hands it back.
     <Fact>
     Public Sub D9_search_finds_a_recipient_and_hands_it_back()
         Sql("INSERT INTO dm (dm_code, dm_name, dm_birth) VALUES ('0300000160', '디엠검색', '19900704')")
         Dm.stabMain.SelectedTabIndex = 1
-        Answering(DialogResult.OK, Sub() Press(Dm.btn_DMSearch))
+        Pump()
+        Answering(DialogResult.OK, Sub() Dm.btn_DMSearch.PerformClick())   ' a button takes no click while hidden
         Dim search = Application.OpenForms.OfType(Of frmDMSaerch)().Last()
+        Answering(DialogResult.OK, Sub() Enter(search.txt_code, "00000160"))
+        Assert.Equal({"00000160"}, Column(search.spr_Search.Sheets(0), 1))
+        search.txt_code.Text = ""
         Answering(DialogResult.OK, Sub() Enter(search.txt_name, "디엠검색"))
         Assert.Equal({"00000160"}, Column(search.spr_Search.Sheets(0), 1))
         search.GetType().GetMethod("spr_Search_CellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).

@@ -244,6 +244,26 @@ Public Class KakaoTests
         Assert.Contains("2027-03-09 14:30:00", Assert.Single(lines))
     End Sub
 
+    ' 00000401 booked twice in the range (and 00000406 with his name and number): listed once, with
+    ' no blank row, so ticking every row and sending queues no message without a number.
+    <Fact>
+    Public Sub K6_Send_over_a_range_with_a_patient_booked_twice_has_no_blank_row()
+        Template("T905", "카톡범위발송", "#{성명}님 범위")
+        Sql("INSERT INTO yk (yk_chart, yk_suname, yk_ykymd, yk_yktime, yk_gubun, yk_jinchal) VALUES ('00000401','카톡일','20270311','090000','1','01'), ('00000407','카톡칠','20270311','150000','1','01')")
+        Dim form = OpenKakao()
+        SetCondition(form, 0)
+        form.chkYY03.Checked = True : form.dtpSymd.Value = New Date(2027, 3, 10) : form.dtpEymd.Value = New Date(2027, 3, 11)
+        Search()
+        Assert.DoesNotContain("", Column(form.sprList.ActiveSheet, "연락처").Select(Function(c) If(c, "")))
+        Handler(form, "sprList_CellClick", form.sprList, New CellClickEventArgs(0, 0, MouseButtons.Left, True, False))
+        form.chkTempList.SelectedIndex = Enumerable.Range(0, form.chkTempList.Items.Count).First(Function(n) CStr(form.chkTempList.Items(n).Tag) = "T905")
+        Sql("DELETE FROM kakaobizmsglist WHERE kbm_tempcode = 'T905'")
+        Answering(DialogResult.OK, Sub() form.btnSendMsg.PerformClick())
+        Dim phones = Sql("SELECT kbm_rphone FROM kakaobizmsglist WHERE kbm_tempcode = 'T905'").Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToList()
+        Assert.Contains("01040100401", phones)
+        Assert.DoesNotContain("", phones)
+    End Sub
+
     <Fact>
     Public Sub K7_Print_the_recipient_list()
         Dim form = OpenKakao()

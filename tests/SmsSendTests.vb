@@ -180,7 +180,7 @@ Public Class SmsSendTests
     End Sub
 
     ' Over 90 bytes goes to MMS_MSG; a number with no digits is shown in the wrong-number dialog,
-    ' and 전송중단 there stops the whole send.
+    ' and 전송중단 there stops the whole send and gives the CRM window back.
     <Fact>
     Public Sub Long_message_goes_to_MMS_and_a_wrong_number_stops_at_the_dialog()
         Dim crm As frmCrmMain = Nothing
@@ -209,6 +209,7 @@ Public Class SmsSendTests
                           End If
                       End Sub)
             Assert.NotNull(wrong)
+            Assert.True(crm.Enabled, "the CRM window takes clicks again after the dialog")
             Assert.Equal(0L, Convert.ToInt64(Scalar($"SELECT COUNT(*) FROM brsmslist WHERE sms_msg LIKE '%{stamp}'")))
             Assert.Empty(Queued(stamp))
         Finally
