@@ -167,6 +167,7 @@ Partial Class frmDMreference
         '
         Me.PanelEx16.CanvasColor = System.Drawing.SystemColors.Control
         Me.PanelEx16.ColorSchemeStyle = DevComponents.DotNetBar.eDotNetBarStyle.Office2007
+        Me.PanelEx16.Controls.Add(Me.btn_DMSearch)
         Me.PanelEx16.Controls.Add(Me.ButtonX1)
         Me.PanelEx16.Controls.Add(Me.TxtName)
         Me.PanelEx16.Controls.Add(Me.LabelX9)
@@ -285,7 +286,6 @@ Partial Class frmDMreference
         Me.PanelEx15.Controls.Add(Me.CmbDm)
         Me.PanelEx15.Controls.Add(Me.CmdChart)
         Me.PanelEx15.Controls.Add(Me.TxtCode)
-        Me.PanelEx15.Controls.Add(Me.btn_DMSearch)
         Me.PanelEx15.Controls.Add(Me.LabelX8)
         Me.PanelEx15.DisabledBackColor = System.Drawing.Color.Empty
         Me.PanelEx15.Location = New System.Drawing.Point(4, 26)
@@ -370,7 +370,7 @@ Partial Class frmDMreference
         '
         Me.btn_DMSearch.AccessibleRole = System.Windows.Forms.AccessibleRole.PushButton
         Me.btn_DMSearch.ColorTable = DevComponents.DotNetBar.eButtonColor.BlueWithBackground
-        Me.btn_DMSearch.Location = New System.Drawing.Point(260, 17)
+        Me.btn_DMSearch.Location = New System.Drawing.Point(261, 31)
         Me.btn_DMSearch.Name = "btn_DMSearch"
         Me.btn_DMSearch.Size = New System.Drawing.Size(75, 21)
         Me.btn_DMSearch.Style = DevComponents.DotNetBar.eDotNetBarStyle.Office2007

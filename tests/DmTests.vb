@@ -304,7 +304,9 @@ Public Class DmTests
         Sql("INSERT INTO dm (dm_code, dm_name, dm_birth) VALUES ('0300000160', '디엠검색', '19900704')")
         Dm.stabMain.SelectedTabIndex = 1
         Pump()
-        Answering(DialogResult.OK, Sub() Dm.btn_DMSearch.PerformClick())   ' a button takes no click while hidden
+        Dim button = Dm.btn_DMSearch   ' whole on screen, and a hidden button takes no click
+        Assert.Same(button, button.Parent.GetChildAtPoint(New Point(button.Left + button.Width \ 2, button.Bottom - 2)))
+        Answering(DialogResult.OK, Sub() button.PerformClick())
         Dim search = Application.OpenForms.OfType(Of frmDMSaerch)().Last()
         Answering(DialogResult.OK, Sub() Enter(search.txt_code, "00000160"))
         Assert.Equal({"00000160"}, Column(search.spr_Search.Sheets(0), 1))
