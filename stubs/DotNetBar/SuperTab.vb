@@ -98,6 +98,7 @@ Namespace DevComponents.DotNetBar
         Public Sub New()
             m_tabs = New SubItemsCollection(Me)
             AddHandler m_tabs.Changed, AddressOf TabsChanged
+            AddHandler m_strip.Layout, AddressOf PlaceItems
             Controls.Add(m_strip)
         End Sub
 
@@ -195,6 +196,7 @@ Namespace DevComponents.DotNetBar
             If m_selected IsNot Nothing AndAlso m_selected.AttachedControl IsNot Nothing Then m_selected.AttachedControl.BringToFront()
             m_strip.BringToFront()
             PerformLayout()
+            m_strip.PerformLayout()
         End Sub
 
         ' The panels fill the area below the strip.
@@ -204,9 +206,16 @@ Namespace DevComponents.DotNetBar
             End Get
         End Property
 
-        Protected Overrides Sub OnLayout(e As LayoutEventArgs)
-            MyBase.OnLayout(e)
+        ' The strip spans the top; a change of its size lays out its items again. (Set here, not in
+        ' OnLayout: a designer's ResumeLayout(False) drops the layout asked for while it was suspended.)
+        Protected Overrides Sub OnResize(e As EventArgs)
+            MyBase.OnResize(e)
             m_strip.SetBounds(0, 0, ClientSize.Width, StripHeight)
+        End Sub
+
+        ' Places the items on the strip; runs whenever the strip lays out: an item added, shown, hidden
+        ' or renamed (BaseItem.UpdateView), the strip resized.
+        Private Sub PlaceItems(sender As Object, e As LayoutEventArgs)
             Dim x As Integer = 0
             Dim right As Integer = m_strip.Width
             For Each it As BaseItem In m_tabs
