@@ -95,6 +95,7 @@ Namespace DevComponents.Editors.DateTimeAdv
 
         Private Const DateFormat As String = "yyyy-MM-dd"
         Private m_empty As Boolean = True
+        Private m_dropped As Boolean
 
         Public Property BackgroundStyle As New ElementStyle
         Public ReadOnly Property ButtonCustom As New InputButtonSettings
@@ -107,6 +108,8 @@ Namespace DevComponents.Editors.DateTimeAdv
         Public Sub New()
             Format = DateTimePickerFormat.Custom
             CustomFormat = " "
+            ' Mono raises DropDown without calling OnDropDown.
+            AddHandler DropDown, Sub(s, e) m_dropped = True
         End Sub
 
         Public Property InputHorizontalAlignment As eHorizontalAlignment
@@ -149,19 +152,27 @@ Namespace DevComponents.Editors.DateTimeAdv
             If m_empty Then Return
             m_empty = True
             CustomFormat = " "
-            OnValueChanged(EventArgs.Empty)
+            MyBase.OnValueChanged(EventArgs.Empty)
         End Sub
 
-        ' A date picked by the user fills an empty box.
+        ' A date picked by the user fills an empty box: in the box, or in the drop-down calendar (under
+        ' Mono the calendar changes the value while it has the focus, the box has not).
         Protected Overrides Sub OnValueChanged(e As EventArgs)
-            If m_empty AndAlso Focused Then
+            If m_empty AndAlso (Focused OrElse m_dropped) Then
                 m_empty = False
                 CustomFormat = DateFormat
             End If
             MyBase.OnValueChanged(e)
         End Sub
 
+        ' Mono never raises CloseUp: its calendar gives the focus back to the box when it closes.
+        Protected Overrides Sub OnGotFocus(e As EventArgs)
+            If m_dropped Then OnCloseUp(EventArgs.Empty)
+            MyBase.OnGotFocus(e)
+        End Sub
+
         Protected Overrides Sub OnCloseUp(e As EventArgs)
+            m_dropped = False
             If m_empty Then
                 m_empty = False
                 CustomFormat = DateFormat
