@@ -125,4 +125,32 @@ Public Module Clinic
     Public Sub Pump()
         For i = 1 To 5 : Application.DoEvents() : Next
     End Sub
+
+    ' Clicks a tab-strip item where it shows: the control under the middle of its place on the strip
+    ' gets the click, as under the mouse.
+    Public Sub ClickOnStrip(item As DevComponents.DotNetBar.BaseItem)
+        Dim view = CType(GetType(DevComponents.DotNetBar.BaseItem).GetProperty("View", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(item), Control)
+        Dim hit = view.Parent.GetChildAtPoint(New Point(view.Left + view.Width \ 2, view.Top + view.Height \ 2))
+        If hit Is Nothing Then Throw New InvalidOperationException(item.Text & " is not shown")
+        Raise(hit, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ' Picks a day in a date box as a person does under Mono: a click on its arrow opens the calendar,
+    ' the keys move to the day (PageUp/PageDown a month, arrows a day), a click on the box closes it.
+    Public Sub PickDay(box As DateTimePicker, day As Date)
+        Raise(box, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, box.Width - 6, box.Height \ 2, 0))
+        Dim cal = CType(GetType(DateTimePicker).GetField("month_calendar", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box), MonthCalendar)
+        For i = 1 To 400
+            Dim d = cal.SelectionStart.Date
+            If d = day.Date Then Exit For
+            Dim months = (day.Year - d.Year) * 12 + day.Month - d.Month
+            Raise(cal, "OnKeyDown", New KeyEventArgs(If(months > 0, Keys.PageDown, If(months < 0, Keys.PageUp, If(day > d, Keys.Right, Keys.Left)))))
+        Next
+        Raise(box, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, box.Height \ 2, 0))
+    End Sub
+
+    Private Sub Raise(c As Control, handler As String, args As EventArgs)
+        GetType(Control).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {args})
+        Pump()
+    End Sub
 End Module

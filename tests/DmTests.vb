@@ -168,7 +168,7 @@ Public Class DmTests
     End Sub
 
     Private Sub JinryoTab()
-        Dm.tabDM.SelectedTabIndex = 1
+        ClickOnStrip(Dm.SuperTabItem4)   ' the 진료내역 tab
         ChartRange("101", "199")
         Dm.dt_sJinYmd.Value = New Date(2020, 1, 1)
         Dm.dt_eJinYmd.Value = New Date(2020, 2, 29)
@@ -268,7 +268,7 @@ Public Class DmTests
     ' D8: 사용자등록: add by 저장, update, save the grid, delete.
     <Fact>
     Public Sub D8_register_update_save_grid_and_delete_a_recipient()
-        Dm.stabMain.SelectedTabIndex = 1
+        ClickOnStrip(Dm.SuperTabItem2)   ' the 사용자등록 tab
         Enter(Dm.TxtCode, "101")   ' padded, then filled from wj
         Assert.Equal("00000101", Dm.TxtCode.Text)
         Assert.Equal("디엠가", Dm.TxtName.Text)
@@ -293,7 +293,7 @@ Public Class DmTests
         Dm.GetType().GetMethod("spr_dmRegistration_CellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).
             Invoke(Dm, {Dm.spr_dmRegistration, New FarPoint.Win.Spread.CellClickEventArgs(r, 0, MouseButtons.Left, False, False)})
         Assert.Equal("00000101", Dm.TxtCode.Text)
-        Answering(DialogResult.Yes, Sub() Press(Dm.btnLindDelete))
+        Answering(DialogResult.Yes, Sub() ClickOnStrip(Dm.btnLindDelete))   ' on the strip, beside the tabs
         Assert.Equal(0L, Convert.ToInt64(Scalar("SELECT COUNT(*) FROM dm WHERE dm_code = '0300000101'")))
         Assert.DoesNotContain("00000101", Column(sheet, 0))
     End Sub

@@ -234,7 +234,7 @@ Public Class KakaoTests
         Dim form = Ready("T904")
         form.chkYeyakSend.Checked = True
         Assert.True(form.dtpYeyakYmd.Enabled)
-        form.dtpYeyakYmd.Value = New Date(2027, 3, 9)
+        PickDay(form.dtpYeyakYmd, New Date(2027, 3, 9))
         form.txtYeyakTime.Text = "14:30"
         Dim lines As String() = Nothing
         Send(form, lines)

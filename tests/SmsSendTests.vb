@@ -50,7 +50,7 @@ Public Class SmsSendTests
             frm.txtMessage.Text = "[NAME]님 " & stamp
             If reserved Then
                 frm.optReserve.Checked = True
-                frm.dtpReserveYmd.Value = Today.AddDays(1)
+                PickDay(frm.dtpReserveYmd, Today.AddDays(1))
                 frm.txtReserveTime.Text = "10:30"
             Else
                 frm.optnow.Checked = True
