@@ -49,7 +49,7 @@ Namespace FarPoint.Win.Spread
         End Function
     End Class
 
-    ''' <summary>One column of a sheet (or, through ColumnHeader.Columns, its header with its own Tag).</summary>
+    ''' <summary>One column of a sheet (or, through ColumnHeader.Columns, its header with its own style; the Tag is the column's).</summary>
     Public Class Column
         Inherits SpreadStyle
         Friend Sheet As SheetView
@@ -59,6 +59,7 @@ Namespace FarPoint.Win.Spread
         Friend FooterCells As New Dictionary(Of Integer, CellData)
         Private _width As Single = -1
         Private _visible As Boolean = True
+        Private _tag As Object
 
         Friend Sub New(sheet As SheetView)
             Me.Sheet = sheet
@@ -71,6 +72,14 @@ Namespace FarPoint.Win.Spread
         End Property
 
         Public Property Tag As Object
+            Get
+                Return Data._tag
+            End Get
+            Set(value As Object)
+                Data._tag = value
+            End Set
+        End Property
+
         Public Property Resizable As Boolean = True
         Public Property VisualStyles As FarPoint.Win.VisualStyles
 

@@ -109,6 +109,14 @@ Namespace FarPoint.Win.Spread
                     Using dlg As New PrintPreviewDialog()
                         dlg.Document = doc
                         dlg.Width = 900 : dlg.Height = 700
+                        ' Mono's preview (a ToolBar, its first button print) only logs "do print here": the button prints here.
+                        For Each bar In dlg.Controls.OfType(Of ToolBar)()
+                            AddHandler bar.ButtonClick, Sub(s, e)
+                                                            If bar.Buttons.IndexOf(e.Button) <> 0 Then Return
+                                                            doc.PrintController = New StandardPrintController()   ' the preview put its own
+                                                            doc.Print()
+                                                        End Sub
+                        Next
                         dlg.ShowDialog()
                     End Using
                 Else
@@ -326,6 +334,8 @@ Namespace FarPoint.Win.Spread
         ''' The bitmap has 100 dpi (one pixel = 1/100 inch, the unit of the page bounds) drawn Zoom times larger.</summary>
         Private Sub PrintPage(sender As Object, e As PrintPageEventArgs)
             Dim pb As Rectangle = e.PageBounds
+            ' Mono gives a landscape page portrait bounds: the picture takes the landscape page's width and height.
+            If e.PageSettings.Landscape AndAlso pb.Width < pb.Height Then pb = New Rectangle(pb.X, pb.Y, pb.Height, pb.Width)
             Using bmp As New Bitmap(Math.Max(1, pb.Width * Zoom), Math.Max(1, pb.Height * Zoom))
                 bmp.SetResolution(100, 100)
                 Using g As Graphics = Graphics.FromImage(bmp)
