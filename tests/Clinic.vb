@@ -153,4 +153,48 @@ Public Module Clinic
         GetType(Control).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {args})
         Pump()
     End Sub
+
+    ' The PDF the CUPS printer writes to ~/PDF while action runs, once written (Nothing when none comes).
+    Public Function NewPdf(action As Action) As String
+        Dim dir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim files = Function() If(IO.Directory.Exists(dir), IO.Directory.GetFiles(dir, "*.pdf"), {})
+        Dim before = files()
+        action()
+        Dim size As Long = 0
+        For i = 1 To 100
+            Threading.Thread.Sleep(200)
+            Dim pdf = files().Except(before).FirstOrDefault()
+            If pdf Is Nothing Then Continue For
+            If New IO.FileInfo(pdf).Length > 0 AndAlso New IO.FileInfo(pdf).Length = size Then Return pdf
+            size = New IO.FileInfo(pdf).Length
+        Next
+        Return Nothing
+    End Function
+
+    ' For Answering: presses the print button of a print preview, as the user does.
+    Public Sub PrintFromPreview(f As Form)
+        If Not TypeOf f Is PrintPreviewDialog Then Return
+        Dim bar = AllControls(f).OfType(Of ToolBar)().First()
+        GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, {New ToolBarButtonClickEventArgs(bar.Buttons(0))})
+    End Sub
+
+    ' How far across its first page a printed list reaches (0 to 1): the right end of its lowest line,
+    ' the bottom border of the last row, which runs under every column. The pages are pictures (no
+    ' text to read), so the page is read as one: pdftoppm (poppler-utils), grey, 100 dots an inch.
+    Public Function TableWidth(pdf As String) As Double
+        Dim pgm = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetFileNameWithoutExtension(pdf))
+        Using p = Process.Start("pdftoppm", "-gray -r 100 -f 1 -l 1 -singlefile """ & pdf & """ """ & pgm & """")
+            p.WaitForExit()
+        End Using
+        Dim b = IO.File.ReadAllBytes(pgm & ".pgm")
+        IO.File.Delete(pgm & ".pgm")
+        Dim head = Text.Encoding.ASCII.GetString(b, 0, 20).Split({" "c, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+        Dim w = CInt(head(1)), h = CInt(head(2)), start = b.Length - w * h
+        For row = h - 1 To 0 Step -1
+            Dim line = New ArraySegment(Of Byte)(b, start + row * w, w).ToArray()
+            Dim right = Array.FindLastIndex(line, Function(v) v < 224)
+            If right >= 0 Then Return (right + 1) / w
+        Next
+        Return 0
+    End Function
 End Module

@@ -84,18 +84,6 @@ Public Class DmTests
         Dm.txtEchart.Text = e
     End Sub
 
-    ' The PDFs the CUPS printer writes to ~/PDF while action runs (the text is drawn as shapes there).
-    Private Shared Function NewPdfs(action As Action) As Integer
-        Dim dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim before = If(Directory.Exists(dir), Directory.GetFiles(dir, "*.pdf").ToList(), New List(Of String))
-        action()
-        For i = 1 To 100
-            Threading.Thread.Sleep(200)
-            If Directory.Exists(dir) AndAlso Directory.GetFiles(dir, "*.pdf").Except(before).Any(Function(f) New FileInfo(f).Length > 0) Then Exit For
-        Next
-        Return If(Directory.Exists(dir), Directory.GetFiles(dir, "*.pdf").Except(before).Count(), 0)
-    End Function
-
     ' D1: 조회 on the 인적사항 tab builds dmlist from wj/bh with the filters and writes '03'+chart to dm.
     <Fact>
     Public Sub D1_patient_master_build_fills_the_grid_and_dm()
@@ -226,7 +214,8 @@ Public Class DmTests
     Public Sub D4_print_prints_the_dm_list()
         ChartRange("101", "102")
         Answering(DialogResult.OK, Sub() Press(crm.btnSearch))
-        Assert.True(NewPdfs(Sub() Answering(DialogResult.OK, Sub() Press(crm.btnPrint))) > 0)
+        Dim pdf = NewPdf(Sub() Answering(DialogResult.OK, Sub() Press(crm.btnPrint)))
+        Assert.InRange(TableWidth(pdf), 0.95, 1)   ' landscape: to the last column, 직장명 (a portrait width ends at 0.71)
     End Sub
 
     ' D5: Excel saves sprDm to the file the user names.
@@ -334,7 +323,8 @@ Public Class DmTests
         order.com_Printgubn.SelectedIndex = 1
         order.TxtPrintStart.Text = CStr(first + 1)
         order.TxtPrintEnd.Text = CStr(first + 2)
-        Assert.True(NewPdfs(Sub() Answering(DialogResult.OK, Sub() Press(crm.btnPrint))) > 0)
+        Dim pdf = NewPdf(Sub() Answering(DialogResult.OK, Sub() Press(crm.btnPrint)))
+        Assert.InRange(TableWidth(pdf), 0.95, 1)   ' landscape: to the last column, E-mail (a portrait width ends at 0.71)
         Assert.True(order.spr_Search.Sheets(0).Rows(names.IndexOf("디엠일")).Visible)   ' rows hidden for the range come back
         Dim file = Path.Combine(Path.GetTempPath(), "dm-d10.xlsx")
         IO.File.Delete(file)

@@ -269,8 +269,10 @@ Public Class KakaoTests
         Dim form = OpenKakao()
         Assert.Contains(Answering(DialogResult.OK, Sub() crm.btnPrint.PerformClick()), Function(t) t.Contains("출력할 환자리스트가 없습니다"))
         form = Ready("")
-        Answering(DialogResult.OK, Sub() crm.btnPrint.PerformClick())
+        Dim pdf = NewPdf(Sub() Answering(DialogResult.OK, Sub() crm.btnPrint.PerformClick(), AddressOf PrintFromPreview))
         Assert.Contains("카카오톡비즈메시지 전송자 명단", form.sprList.ActiveSheet.PrintInfo.Header)
+        Assert.NotNull(pdf)   ' printed from the preview
+        Assert.InRange(TableWidth(pdf), 0.8, 1)   ' every column, to 예약시간 (the list is centred)
     End Sub
 
     <Fact>

@@ -203,6 +203,15 @@ Public Class SmsSearchTests
         Answering(DialogResult.OK, Sub() crm.btnSearch.PerformClick())
     End Sub
 
+    ' A left click on a column's header, where the user clicks.
+    Private Shared Sub ClickHeader(spr As FarPoint.Win.Spread.FpSpread, col As Integer)
+        With spr.Sheets(0)
+            Dim x = If(.RowHeader.Visible, .RowHeader.Columns(0).Width, 0) + Enumerable.Range(0, col).Sum(Function(c) .Columns(c).Width) + .Columns(col).Width / 2
+            GetType(FarPoint.Win.Spread.FpSpread).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                Invoke(spr, {New MouseEventArgs(MouseButtons.Left, 1, CInt(x), 3, 0)})
+        End With
+    End Sub
+
     Private Function WaitRows() As List(Of String)
         With sms.sprWaitList.Sheets(0)
             Return Enumerable.Range(0, .RowCount).Select(Function(i) CStr(.Cells(i, .Columns("name").Index).Value & "|" & .Cells(i, .Columns("phone").Index).Value)).ToList()
@@ -214,7 +223,8 @@ Public Class SmsSearchTests
         Patient("00000201", "문자일")
         Patient("00000202", "문자이")
         SearchCharts("00000201", "00000201")
-        sms.spr_Search.Sheets(0).Cells(0, 0).Value = True
+        ClickHeader(sms.spr_Search, 0)   ' the "C" header ticks every row
+        Assert.True(CBool(sms.spr_Search.Sheets(0).Cells(0, 0).Value))
         Answering(DialogResult.OK, Sub() sms.btnListDelivery.PerformClick())
         sms.TxtName.Text = "문자손"
         sms.txtHpPhone.Text = "01055550203"
@@ -259,9 +269,11 @@ Public Class SmsSearchTests
         sms.TxtName.Text = "문자출력" : sms.txtHpPhone.Text = "01055550206"
         Invoke("txt_Receive_Tel_KeyDown", New KeyEventArgs(Keys.Enter))
         Invoke("SuperTabItem2_Click", EventArgs.Empty)
-        Dim seen = Answering(DialogResult.OK, Sub() crm.btnPrint.PerformClick())
-        Assert.NotEmpty(seen)
+        Dim seen As List(Of String) = Nothing
+        Dim pdf = NewPdf(Sub() seen = Answering(DialogResult.OK, Sub() crm.btnPrint.PerformClick(), AddressOf PrintFromPreview))
         Assert.DoesNotContain(seen, Function(t) t.Contains("인쇄할 데이터가"))
+        Assert.NotNull(pdf)   ' printed from the preview
+        Assert.InRange(TableWidth(pdf), 0.95, 1)   ' every column, to 차트번호
     End Sub
 
     <Fact>
