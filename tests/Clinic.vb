@@ -149,7 +149,8 @@ Public Module Clinic
         Raise(box, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, box.Height \ 2, 0))
     End Sub
 
-    Private Sub Raise(c As Control, handler As String, args As EventArgs)
+    ' Raises one of a control's own events (OnClick, OnKeyDown, OnMouseDown...) as Windows Forms does.
+    Public Sub Raise(c As Control, handler As String, args As EventArgs)
         GetType(Control).GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {args})
         Pump()
     End Sub

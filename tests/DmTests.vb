@@ -45,11 +45,10 @@ Public Class DmTests
     Private Shared Sub Press(c As Object, Optional handler As String = "OnClick", Optional args As Object = Nothing)
         If TypeOf c Is DevComponents.DotNetBar.ButtonItem Then
             c.GetType().GetMethod("PerformItemClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, Nothing)
+            Pump()
         Else
-            Dim m = GetType(Control).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance)
-            m.Invoke(c, {If(args, EventArgs.Empty)})
+            Raise(c, handler, If(args, EventArgs.Empty))
         End If
-        Pump()
     End Sub
 
     Private Shared Sub Enter(box As Control, text As String)
@@ -291,8 +290,7 @@ Public Class DmTests
     <Fact>
     Public Sub D9_search_finds_a_recipient_and_hands_it_back()
         Sql("INSERT INTO dm (dm_code, dm_name, dm_birth) VALUES ('0300000160', '디엠검색', '19900704')")
-        Dm.stabMain.SelectedTabIndex = 1
-        Pump()
+        ClickOnStrip(Dm.SuperTabItem2)   ' the 사용자등록 tab
         Dim button = Dm.btn_DMSearch   ' whole on screen, and a hidden button takes no click
         Assert.Same(button, button.Parent.GetChildAtPoint(New Point(button.Left + button.Width \ 2, button.Bottom - 2)))
         Answering(DialogResult.OK, Sub() button.PerformClick())

@@ -207,8 +207,7 @@ Public Class SmsSearchTests
     Private Shared Sub ClickHeader(spr As FarPoint.Win.Spread.FpSpread, col As Integer)
         With spr.Sheets(0)
             Dim x = If(.RowHeader.Visible, .RowHeader.Columns(0).Width, 0) + Enumerable.Range(0, col).Sum(Function(c) .Columns(c).Width) + .Columns(col).Width / 2
-            GetType(FarPoint.Win.Spread.FpSpread).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-                Invoke(spr, {New MouseEventArgs(MouseButtons.Left, 1, CInt(x), 3, 0)})
+            Raise(spr, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, CInt(x), 3, 0))
         End With
     End Sub
 

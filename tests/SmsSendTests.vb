@@ -139,14 +139,7 @@ Public Class SmsSendTests
             Assert.Equal(-1, rowOf(sv, "전송아"))
             list.XtraTab.SelectedTabPageIndex = 1
             Assert.NotEqual(-1, rowOf(list.sprCancelList.Sheets(0), "전송아"))
-            Dim pdf = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-            Dim before = If(IO.Directory.Exists(pdf), IO.Directory.GetFiles(pdf).Length, 0)
-            list.ListPrint(list.SpreadGubun)
-            For i = 1 To 40
-                If IO.Directory.Exists(pdf) AndAlso IO.Directory.GetFiles(pdf).Length > before Then Exit For
-                Threading.Thread.Sleep(250)
-            Next
-            Assert.True(IO.Directory.GetFiles(pdf).Length > before)
+            Assert.NotNull(NewPdf(Sub() list.ListPrint(list.SpreadGubun)))
         Finally
             list.Close()
             crm.Close()

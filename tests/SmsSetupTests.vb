@@ -237,6 +237,6 @@ Public Class SmsSetupTests
     End Sub
 
     Private Shared Sub SendEnter(box As Control)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.Enter)})
+        Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Enter))
     End Sub
 End Class
