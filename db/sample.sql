@@ -69,7 +69,7 @@ INSERT IGNORE INTO ye (ye_mcode, ye_chasu, ye_sterm, ye_eterm, ye_danwi) VALUES
 ('01', '1', '0', '0', '개월'), ('01', '2', '1', '2', '개월');
 
 INSERT IGNORE INTO setup (su_kwamok, su_no, su_value) VALUES
-('00', '158', '01Y,1234567'),
+('00', '158', '01Y,1,1234567'),
 ('01', '003', '샘플의원'),
 ('01', '008', '0212345678');
 

@@ -166,7 +166,7 @@ CREATE TABLE IF NOT EXISTS yj (
 );
 
 -- settings: su_kwamok '00' = whole clinic, 'NN' = business; su_no '003' sender name,
--- '008' sender number, '158' = Setup219 (SMS site: "..Y,<site no>")
+-- '008' sender number, '158' = Setup219 (SMS site: "..Y,<n>,<site no>", the site number third)
 CREATE TABLE IF NOT EXISTS setup (
   su_kwamok CHAR(2)      NOT NULL,
   su_no     CHAR(3)      NOT NULL,

@@ -66,7 +66,7 @@ Public Class frmSMSSetup_SiteNO
         End If
         If Site_View(SiteNo) = True Then
             Dim set_value As String
-            set_value = Mid(WSREC.Setup219, 1, 2) & "Y," & SiteNo
+            set_value = Mid(WSREC.Setup219, 1, 2) & "Y" & Mid(WSREC.Setup219, 4, Math.Max(InStrRev(WSREC.Setup219, ",") - 4, 0)) & "," & SiteNo
 
             str = ""
             str = str & " UPDATE setup SET"

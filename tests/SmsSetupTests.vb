@@ -197,7 +197,8 @@ Public Class SmsSetupTests
         End Try
     End Sub
 
-    ' S16 저장: a site the service knows is stored in setup and WSREC; an unknown one is refused.
+    ' S16 저장: a site the service knows is stored in setup and WSREC as the setting's last field, and
+    ' 조회 then shows its login; an unknown one is refused.
     <Fact>
     Public Sub Site_save_checks_the_number_with_the_service()
         Dim before = Scalar("SELECT su_value FROM setup WHERE su_kwamok='00' AND su_no='158'")
@@ -209,8 +210,10 @@ Public Class SmsSetupTests
             Assert.Equal(before, Scalar("SELECT su_value FROM setup WHERE su_kwamok='00' AND su_no='158'"))
             s.Txt_SiteNo.Text = "1234"
             Assert.Empty(Answering(DialogResult.OK, Sub() s.Save()))
-            Assert.Equal("01Y,1234", modCommon.WSREC.Setup219)
-            Assert.Equal("01Y,1234", Scalar("SELECT su_value FROM setup WHERE su_kwamok='00' AND su_no='158'"))
+            Assert.Equal("01Y,1,1234", modCommon.WSREC.Setup219)
+            Assert.Empty(Answering(DialogResult.OK, Sub() s.Saerch()))
+            Assert.Equal("1234|testclinic|pass1234", String.Join("|", s.Txt_SiteNo.Text, s.Txt_ID.Text, s.Txt_Password.Text))
+            Assert.Equal("01Y,1,1234", Scalar("SELECT su_value FROM setup WHERE su_kwamok='00' AND su_no='158'"))
         Finally
             s.Close()
             Sql("UPDATE setup SET su_value='" & before & "' WHERE su_kwamok='00' AND su_no='158'")

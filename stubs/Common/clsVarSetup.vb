@@ -31,7 +31,7 @@ Namespace pelnodexVarSetup
             Public JinryoDir As String = ""       ' prefix of the per-business visit databases (+ "01"...)
             Public MisDir As String = ""          ' the same for Korean-medicine businesses
             Public Setup137 As String = ""        ' "Y": check privacy consent before sending
-            Public Setup219 As String = ""        ' SMS site setting "NNY,siteNo"
+            Public Setup219 As String = ""        ' SMS site setting "NNY,n,siteNo" (readers take the third field)
             Public Setup220 As String = ""        ' SMS gateway (SQL Server) login id
             Public Setup221 As String = ""        ' SMS gateway password
             Public Setup222 As String = ""        ' SMS gateway "ip,port"

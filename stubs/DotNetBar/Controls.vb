@@ -262,6 +262,18 @@ Namespace DevComponents.DotNetBar
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
+            ' Mono's Button lays its caption out one line high in the button less 4 px a side, and
+            ' drops it when no line fits there (a button under 20 px); ButtonX shows it: draw it centred.
+            Using f As New StringFormat(StringFormatFlags.LineLimit)
+                Dim fitted, lines As Integer
+                e.Graphics.MeasureString(Text, Font, New SizeF(Width - 8, Math.Max(Font.Height, Height - 8)), f, fitted, lines)
+                If Text <> "" AndAlso fitted = 0 Then
+                    f.FormatFlags = StringFormatFlags.NoWrap : f.Alignment = StringAlignment.Center : f.LineAlignment = StringAlignment.Center
+                    Using b As New SolidBrush(If(Enabled, ForeColor, SystemColors.GrayText))
+                        e.Graphics.DrawString(Text, Font, b, New RectangleF(0, 0, Width, Height), f)
+                    End Using
+                End If
+            End Using
             If Not HasMenu() Then Return
             ' A small arrow at the right edge marks the drop-down.
             Dim cx As Integer = Width - Math.Max(SubItemsExpandWidth, 10) \ 2 - 2, cy As Integer = Height \ 2

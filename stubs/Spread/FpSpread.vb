@@ -460,7 +460,13 @@ Namespace FarPoint.Win.Spread
             If _layoutDirty Then UpdateScrollBars()
             Dim g As Graphics = e.Graphics
             Dim s As SheetView = ActiveSheet
-            g.Clear(If(s Is Nothing, Color.White, s.GrayAreaBackColor))
+            ' A transparent gray area shows the background of the first parent that has one.
+            Dim back As Color = If(s Is Nothing, Color.White, s.GrayAreaBackColor)
+            Dim owner As Control = Parent
+            While back.A = 0 AndAlso owner IsNot Nothing
+                back = owner.BackColor : owner = owner.Parent
+            End While
+            g.Clear(back)
             If s Is Nothing Then Return
             Dim area As Rectangle = DataArea
             Dim vis = VisibleRows(s), cols = VisibleColumns(s)
