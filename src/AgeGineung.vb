@@ -68,7 +68,7 @@ Public Class AgeGineung
                     Not IsNumeric(hp2)) And
                     Not (Trim(hp3) = "" Or
                     Not IsNumeric(hp3)) Then
-            HpPhone = hp1 & "-" & CInt(hp2) & "-" & hp3
+            HpPhone = hp1 & "-" & hp2 & "-" & hp3
             clRepository.AddValues(Chart, suName, Email, HpPhone, Age, Sex)
         End If
     End Sub
