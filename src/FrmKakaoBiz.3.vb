@@ -271,13 +271,19 @@ Partial Public Class FrmKakaoBiz
                     .sAge = txtSyear.Text
                     .eAge = txtEyear.Text
 
+                    If (.sAge <> "" AndAlso Not IsNumeric(.sAge)) OrElse (.eAge <> "" AndAlso Not IsNumeric(.eAge)) Then
+                        Msg("연령은 숫자로 입력해주세요!!")
+                        pnlMProgress.Visible = False
+                        Exit Sub
+                    End If
+
                     ' The "AndAlso" and "And" tests behave the same here. Every branch tests only
                     ' string equality.
                     If .sAge <> "" AndAlso .eAge <> "" Then
                         ' Age range becomes a birth-date range counted back from today. For ages
                         ' 30 to 40 the range runs from one day after the date 41 years ago up to
                         ' the date exactly 30 years ago, so both end ages are included. The text
-                        ' goes through CDbl, so non-numeric input throws here.
+                        ' goes through CDbl, after the numeric check above.
                         .sBirth = DateTime.Now.AddYears(CInt(-CDbl(.eAge) - 1)).AddDays(1).ToString("yyyyMMdd")
                         .eBirth = DateTime.Now.AddYears(CInt(-CDbl(.sAge))).AddDays(0).ToString("yyyyMMdd")
                     ElseIf .sAge = "" And .eAge <> "" Then
