@@ -23,10 +23,16 @@ Public Class FrmSendResultList
 
         dtpYmd.Value = Date.Now
         cmbNum.Properties.Items.Clear()
-        ' Sequence numbers are loaded once, for today's date; changing the date does not reload
+        ' Sequence numbers are loaded for today's date here; changing the date reloads
         ' them.
         _SendResultController.ComboSetting(YMD, cmbNum)
 
+    End Sub
+
+    Private Sub dtpYmd_ValueChanged(sender As Object, e As EventArgs) Handles dtpYmd.ValueChanged
+        cmbNum.Properties.Items.Clear()
+        cmbNum.SelectedIndex = -1
+        _SendResultController.ComboSetting(dtpYmd.Value.ToString("yyyyMMdd"), cmbNum)
     End Sub
 
     Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click
