@@ -288,7 +288,7 @@ Public Class KakaoBizController
                             End If
 
                             If .HpPhone = "" Then
-                                If dR("wj_tel") <> "" Then
+                                If Trim(dR("wj_tel") & "") <> "" Then
                                     .Htel = Replace(dR("wj_tel"), "-", "")
                                     .Htel = RemoveNonNumericChar(.Htel)
                                     If Len(.Htel) >= 10 And Mid(.Htel, 2, 1) = "1" Then
@@ -597,7 +597,8 @@ Public Class KakaoBizController
     Private Sub YebangSeek(Ymd As String, JupJong As String, ByVal SV As SheetView, ByVal pBar As ProgressBar)
         Dim SqlText As String =
                 String.Format(" SELECT Chart, wj_chart, wj_suname, wj_hptel, wj_tel, wj_birthday, wj_sex, 
-            {0}, wj_enctype
+            {0}, wj_enctype,
+            (case when wj_chart = bo_chart and bo_sms = '1' then bo_tel else wj_hptel end) as tel
             FROM wj left join bohojalist on wj_chart = bo_chart and bo_sms = '1', irinfo
             WHERE wj_chart = Chart AND jDate = '{1}' AND wj_etc5 <> '1' ", Decryptsql("wj_jumin", "wj_jumin"), EscapeSql(Ymd))
         Dim j As Integer
@@ -1147,7 +1148,7 @@ Public Class KakaoBizController
 
                 '핸드폰 번호가 없으면
                 If .HpPhone = "" Then
-                    If dR("wj_tel") <> "" Then
+                    If Trim(dR("wj_tel") & "") <> "" Then
                         .Htel = Replace(dR("wj_tel"), "-", "")
                         .Htel = RemoveNonNumericChar(.Htel)
                         ' A landline field is used as the mobile number only when it has at
@@ -1313,15 +1314,14 @@ Public Class KakaoBizController
 
     Public Function NewTempCode() As String Implements IKakaoBiz.NewTempCode
         Dim CompoundCode As String
-        Dim SqlText As String = " SELECT kbt_code FROM kakaobiztemplate WHERE kbt_use = 'Y' ORDER BY kbt_code DESC LIMIT 1"
+        Dim SqlText As String = " SELECT kbt_code FROM kakaobiztemplate ORDER BY LENGTH(kbt_code) DESC, kbt_code DESC LIMIT 1"
         Dim dT As DataTable = My_SELECT(myCon, SqlText, WSREC.DBDir)
         If dT.Rows.Count <> 0 Then
-            ' The next code is the last two digits of the highest active code plus one, for
-            ' example 00000_07 → 00000_08. From 00000_99 this produces 00000_100, after which
-            ' the last two digits read "00" and the sequence restarts at 01. Stopped templates
-            ' (kbt_use 'N') are ignored here, so a returned code may already exist. In that
-            ' case TempSave updates that row.
-            Dim TempCode As String = Format(Val(Right(dT.Rows(0)("kbt_code"), 2)) + 1, "00")
+            ' The next code is the number after the underscore of the highest code plus one,
+            ' for example 00000_07 → 00000_08 and 00000_99 → 00000_100. Stopped templates
+            ' (kbt_use 'N') are counted too, so a returned code is not already stored.
+            Dim LastCode As String = dT.Rows(0)("kbt_code").ToString()
+            Dim TempCode As String = Format(Val(Mid(LastCode, InStr(LastCode, "_") + 1)) + 1, "00")
             CompoundCode = "00000_" & TempCode
         Else
             CompoundCode = "00000_01"
