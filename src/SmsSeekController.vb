@@ -113,7 +113,7 @@ Public Class SmsSeekController : Implements IsmsSeek
                         End If
 
                         If mobile = "" Then
-                            If dtr1("wj_tel") <> "" Then
+                            If (dtr1("wj_tel") & "") <> "" Then
                                 Dim Pbxused As String = Replace(dtr1("wj_tel"), "-", "")
                                 Pbxused = Replace(Pbxused, ".", "")
                                 Pbxused = Replace(Pbxused, "/", "")
