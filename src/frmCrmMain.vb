@@ -26,6 +26,7 @@ Public Class frmCrmMain
     Friend LoginAuto As Integer
     Friend mUsrR As pelnodexVarSetup.clsVarSetup.userRecord
     Private SMS_Admin As String = ""
+    Private LogoutDone As Boolean = False
     Public SMS_TextMessage As String = ""
     Public SearchCancel As Boolean
 
@@ -74,7 +75,7 @@ Public Class frmCrmMain
         Call mycolor()
     End Sub
     Private Sub frmCrmMain_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        Call LoginLogInsert_Out(LoginAuto, mUsrR, "CRM")
+        If Not LogoutDone Then Call LoginLogInsert_Out(LoginAuto, mUsrR, "CRM")
     End Sub
 
     Private Sub frmCrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -107,8 +108,10 @@ Public Class frmCrmMain
 
         ButtonText = ""
 
-        For Each obj As Object In pnl.Controls
+        For i As Integer = pnl.Controls.Count - 1 To 0 Step -1
+            Dim obj As Control = pnl.Controls(i)
             pnl.Controls.Remove(obj)
+            obj.Dispose()
         Next
 
     End Sub
@@ -169,6 +172,7 @@ Public Class frmCrmMain
     Private Sub btnSMSAutosend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSMSAutosend.Click
         frmSMSSetup_AutoSend = New frmSMSSetup_AutoSend(Me)
         frmSMSSetup_AutoSend.ShowDialog()
+        frmSMSSetup_AutoSend.Dispose()
     End Sub
 
     Private Sub btnSMSMessage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSMSMessage.Click
@@ -177,6 +181,7 @@ Public Class frmCrmMain
             .ShowDialog()
 
             If frmSMSSend IsNot Nothing Then frmSMSSend.txtMessage.Text = .aMessage
+            .Dispose()
         End With
     End Sub
 
@@ -242,7 +247,7 @@ Public Class frmCrmMain
         Dim strBuff() As String
 
         strBuff = Split(WSREC.Setup223, ",")
-        If UBound(strBuff) < 0 Then
+        If UBound(strBuff) < 0 OrElse Trim(strBuff(0)) = "" Then
             MsgBox("환경설정(서버 162번 'ITI&T SMS URL')을 확인하세요.!!", MsgBoxStyle.Information, "샘플상사 (주)")
             Return False
         Else
@@ -259,7 +264,7 @@ Public Class frmCrmMain
 
             msg = ws.ItintSMS(itint_sms_site_num)
 
-            If Len(msg) > 3 Then
+            If Len(msg) > 3 AndAlso InStr(1, msg, ",") > 0 Then
                 id_txt = Mid(msg, 1, InStr(1, msg, ",") - 1)
                 password_txt = Mid(msg, InStr(1, msg, ",") + 1)
             End If
@@ -535,6 +540,7 @@ Public Class frmCrmMain
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         LoginLogInsert_Out(LoginAuto, mUsrR, "CRM")
+        LogoutDone = True
         Me.Close()
     End Sub
 
@@ -596,7 +602,7 @@ Public Class frmCrmMain
         Dim FileName As String = ""
         Dim Dates As String = ""
 
-        Dates = Format(Date.Now, "yyyyMMddhhmm")
+        Dates = Format(Date.Now, "yyyyMMddHHmm")
 
         If frmSMSSend.stcSMSlist.SelectedTabIndex <> 0 Then
             If frmSMSSend.sprWaitList.Sheets(0).RowCount = 0 Then
@@ -612,6 +618,7 @@ Public Class frmCrmMain
                 dlg.InitialDirectory = BasePath & BasicXlsFile & "\"
                 dlg.Filter = "xlsx files (*.xlsx)|*.xlsx|xls files (*.xls)|*.xls|csv files(*.csv)|*.csv|All files (*.*)|*.*"
                 dlg.FileName = Trim(WKSREC(1).SangHo) & "sms자료_" & Dates & ".xlsx"
+                If dlg.ShowDialog() <> DialogResult.OK Then Exit Sub
                 savefilename = dlg.FileName
                 Dim fp As New FarPoint.Win.Spread.FpSpread
                 Dim defaultSheet As New FarPoint.Win.Spread.SheetView
@@ -637,7 +644,7 @@ Public Class frmCrmMain
                     .Protect = False
                 End With
 
-                fp.SaveExcel(BasePath & "\smslist\" & savefilename, CType(156, FarPoint.Excel.ExcelSaveFlags))
+                fp.SaveExcel(savefilename, CType(156, FarPoint.Excel.ExcelSaveFlags))
 
                 Msg("엑셀로 저장되었습니다.", MessageBoxButtons.OK, 1, "")
             End If
@@ -660,7 +667,7 @@ Public Class frmCrmMain
             Dim OpenFile As New OpenFileDialog
             OpenFile.Filter = "xlsx files (*.xlsx)|*.xlsx|xls files (*.xls)|*.xls|csv files(*.csv)|*.csv|All files (*.*)|*.*"
 
-            OpenFile.ShowDialog()
+            If OpenFile.ShowDialog() <> DialogResult.OK Then Exit Sub
             Try
                 Dim fp As New FarPoint.Win.Spread.FpSpread
                 Dim defaultSheet As New FarPoint.Win.Spread.SheetView
@@ -717,7 +724,7 @@ Public Class frmCrmMain
                     Dim NObject As New List(Of Integer)
                     Do
                         If intRCnt > 0 Then
-                            If intRCnt >= .RowCount - 1 Then
+                            If intRCnt >= .RowCount Then
                                 Exit Do
                             End If
                         End If

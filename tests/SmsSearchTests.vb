@@ -283,9 +283,10 @@ Public Class SmsSearchTests
             .Cells(0, .Columns("ment01").Index).Value = "M1"
             .Cells(0, .Columns("ment02").Index).Value = "M2"
         End With
-        Dim seen = Answering(DialogResult.OK, Sub() InvokeOn(crm, "btnExcelSave_Click", EventArgs.Empty))
+        Dim xlsx = IO.Path.Combine(IO.Path.GetTempPath(), "문자_대기.xlsx")
+        IO.File.Delete(xlsx)
+        Dim seen = Answering(DialogResult.OK, Sub() InvokeOn(crm, "btnExcelSave_Click", EventArgs.Empty), FileDialog(xlsx, "Save"))
         Assert.Contains(seen, Function(t) t.Contains("엑셀로 저장되었습니다"))
-        Dim xlsx = IO.Directory.GetFiles(IO.Path.Combine(modCommon.BasePath, "smslist"), "*sms자료_*.xlsx").OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last()
         sms.sprWaitList.Sheets(0).RowCount = 0
         Answering(DialogResult.OK, Sub() InvokeOn(crm, "btnExcelOpen_Click", EventArgs.Empty),
                   FileDialog(xlsx, "Open"))
