@@ -364,12 +364,14 @@ Partial Public Class frmDMreference
         PTR.PTSearch(WSREC, myCon, "코드", Gcode, "", "", seekname, GJuso, "", GBunji, "")
 
 
-        ' These fields are assigned even when the search returns nothing, so a cancelled search
-        ' clears the home address. The name and address parts are joined with no separator.
-        TxtHomePost.Text = Gcode
-        TxtHJuso.Text = seekname & GJuso
-        TxtHbunji.Text = GBunji
-        TxtHJuso.Enabled = True
+        ' These fields are assigned only when the search returns a code, so a cancelled search
+        ' keeps the home address. The name and address parts are joined with no separator.
+        If Trim(Gcode) <> "" Then
+            TxtHomePost.Text = Gcode
+            TxtHJuso.Text = seekname & GJuso
+            TxtHbunji.Text = GBunji
+            TxtHJuso.Enabled = True
+        End If
 
     End Sub
 
@@ -384,11 +386,13 @@ Partial Public Class frmDMreference
 
         PTR.PTSearch(WSREC, myCon, "코드", Gcode, "", "", seekname, GJuso, "", GBunji, "")
 
-        ' As with the home address, a cancelled search clears these fields.
-        TxtJikPost.Text = Gcode
-        TxtJJuso.Text = seekname & GJuso
-        TxtJbunji.Text = GBunji
-        TxtJJuso.Enabled = True
+        ' As with the home address, a cancelled search keeps these fields.
+        If Trim(Gcode) <> "" Then
+            TxtJikPost.Text = Gcode
+            TxtJJuso.Text = seekname & GJuso
+            TxtJbunji.Text = GBunji
+            TxtJJuso.Enabled = True
+        End If
 
     End Sub
 #End Region
