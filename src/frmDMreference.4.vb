@@ -188,9 +188,13 @@ Partial Public Class frmDMreference
                 _result = _result & "DELETE FROM dm WHERE dm_code= '" & SqlEscape(Strings.Mid(CmbDm.Text, 1, 2) & Strings.Trim(TxtCode.Text)) & "' "
                 Call modCommon.My_EXECUTE(myCon, _result, WSREC.DBDir)
 
-                ' The database row is deleted first. The grid then loses its active row and the
-                ' entry boxes are cleared.
-                spr_dmRegistration_Sheet1.RemoveRows(spr_dmRegistration_Sheet1.ActiveRowIndex, 1)
+                ' The database row is deleted first. The grid then loses the row holding that code
+                ' and the entry boxes are cleared.
+                With spr_dmRegistration_Sheet1
+                    For nRow As System.Int32 = .RowCount - 1 To 0 Step -1
+                        If TxtCode.Text = .Cells(nRow, 0).Value Then .RemoveRows(nRow, 1)
+                    Next nRow
+                End With
                 Call boxClear()
                 Exit Sub
             End If
