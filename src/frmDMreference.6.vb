@@ -121,6 +121,7 @@ Partial Public Class frmDMreference
                         ' seventh. For example, "850101" with "1" gives "19850101", with "3" gives
                         ' "20850101", and with "9" gives "18850101". The result is compared with
                         ' SBirth..EBirth as yyyyMMdd text.
+                        Birth = ""
                         If Mid(vJumin, 7, 1) = "1" Or Mid(vJumin, 7, 1) = "2" Or Mid(vJumin, 7, 1) = "5" Or Mid(vJumin, 7, 1) = "6" Then
                             Birth = "19" & Mid(vJumin, 1, 6)
                         ElseIf Mid(vJumin, 7, 1) = "3" Or Mid(vJumin, 7, 1) = "4" Or Mid(vJumin, 7, 1) = "7" Or Mid(vJumin, 7, 1) = "8" Then
@@ -146,6 +147,7 @@ Partial Public Class frmDMreference
                         Sql &= " FROM bh a, wj b "
                         Sql &= " WHERE b.wj_chart = a.bh_chart AND b.wj_chart = '" & EscapeSqlValue(vChart) & "' "
                         Ds2 = modCommon.My_SELECT(modCommon.myCon, Sql, modCommon.WSREC.DBDir)
+                        vYuhyung = ""
                         If Ds2.Rows.Count > 0 Then
                             vYuhyung = Ds2.Rows(0).Item("bh_yuhyung")
                         End If
@@ -160,6 +162,7 @@ Partial Public Class frmDMreference
                     End If
 
                     If chk3 And chk1 And chk2 And chk1_1 Then
+                        vJuso = ""
                         If Not Trim(vPost) = "" Then
                             Sql = "SELECT pt_myung"
                             Sql &= " FROM pt"
@@ -303,6 +306,7 @@ Partial Public Class frmDMreference
                         vLastTel = Trim(vTel)
                         vJuso = ""
                         If Not Trim(sDay) = "0" Then
+                            Birth = ""
                             If Mid(vJumin, 7, 1) = "1" Or Mid(vJumin, 7, 1) = "2" Or Mid(vJumin, 7, 1) = "5" Or Mid(vJumin, 7, 1) = "6" Then
                                 Birth = "19" & Mid(vJumin, 1, 6)
                             ElseIf Mid(vJumin, 7, 1) = "3" Or Mid(vJumin, 7, 1) = "4" Or Mid(vJumin, 7, 1) = "7" Or Mid(vJumin, 7, 1) = "8" Then
