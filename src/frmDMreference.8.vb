@@ -50,7 +50,7 @@ Partial Public Class frmDMreference
         strFont2 = "/fn""돋움""/fz""10""/fb1/fi0/fu0/fk0"
         strTitle = "/c" & strFont1 & " <     D       M       명     단     > " & " /n /n"
         ' "/l" and "/r" align left and right. "/p" is the page number and "/pc" the page count.
-        strHeader = "/l" & strFont2 & "출력일자 : " & strYmd & "/rPage: /pc//" & "/p"
+        strHeader = "/l" & strFont2 & "출력일자 : " & strYmd & "/rPage: /p//" & "/pc"
 
         With Me.sprDm.Sheets(0).PrintInfo
             .Header = strTitle & strHeader
@@ -546,9 +546,9 @@ Partial Public Class frmDMreference
 
     Private Sub TxtCode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtCode.KeyPress
         '입력가능한 문자를 구분
-        If Not (e.KeyChar = Convert.ToChar(Keys.Back) Or Len(TxtCode.Text) <= 8 Or e.KeyChar = Convert.ToChar(46)) Then
-            ' Any key passes while the text is 8 characters or fewer, so a ninth character can
-            ' still be typed. After that only backspace and "." are accepted.
+        If Not (e.KeyChar = Convert.ToChar(Keys.Back) Or Len(TxtCode.Text) - TxtCode.SelectionLength < 8 Or e.KeyChar = Convert.ToChar(46)) Then
+            ' Any key passes while the text, less the selected part the key replaces, is shorter
+            ' than 8 characters. After that only backspace and "." are accepted.
             e.Handled = True
         End If
 
