@@ -105,7 +105,7 @@ Partial Public Class frmDMreference
         ' wj_post 's_post
         ' bh_etc1 'hoching...
 
-        SqlStr = " SELECT w.wj_suname, w.wj_birthday, w.wj_tel, w.wj_hptel, w.wj_post, s.bh_etc1, w.wj_bunji "
+        SqlStr = " SELECT w.wj_suname, w.wj_birthday, w.wj_tel, w.wj_hptel, w.wj_post, s.bh_etc1, w.wj_bunji, w.wj_juso "
         SqlStr &= " FROM wj as w join bh as s on w.wj_chart = s.bh_chart"
         ' Backslashes and single quotes are doubled so that MySQL reads them as literal characters
         ' inside the quoted value.
@@ -134,11 +134,12 @@ Partial Public Class frmDMreference
                 TxtHTel.Text = str2
                 TxtHp.Text = str3
                 TxtHomePost.Text = str4
-                TxtHJuso.Text = str5
+                TxtHJuso.Text = Trim(r("wj_juso") & "")
                 TxtHbunji.Text = str6
 
                 ' This query returns no workplace, e-mail or note data, so those fields are
-                ' blanked and both combos reset to their first entry.
+                ' blanked. The form-of-address combo follows bh_etc1 (code 02 is its second
+                ' entry) and the send-location combo resets to its first entry.
                 TxtJMyung.Text = ""
                 TxtJTel.Text = ""
                 TxtFax.Text = ""
@@ -147,7 +148,12 @@ Partial Public Class frmDMreference
                 TxtJbunji.Text = ""
                 TxtEmail.Text = ""
                 TxtChamgo.Text = ""
-                CmbEtcHoching.SelectedIndex = 0
+                Select Case str5
+                    Case "02"
+                        CmbEtcHoching.SelectedIndex = 1
+                    Case Else
+                        CmbEtcHoching.SelectedIndex = 0
+                End Select
                 CmbWhere.SelectedIndex = 0
             Next
         End If
