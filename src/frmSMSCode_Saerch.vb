@@ -70,6 +70,9 @@ Public Class frmSMSCode_Saerch
     Private Sub spr_Search_CellDoubleClick(sender As Object, e As CellClickEventArgs) Handles spr_Search.CellDoubleClick
         ' A code already in the send screen's list is refused. Only column 0 (the code) is
         ' compared.
+        If _frmSMSSend Is Nothing Then
+            Exit Sub
+        End If
         If _frmSMSSend.SprCode_Sheet1.RowCount <> 0 Then
             For i As Integer = 0 To _frmSMSSend.SprCode_Sheet1.RowCount - 1
                 If _frmSMSSend.SprCode_Sheet1.Cells(i, 0).Value = Me.spr_Search_Sheet1.Cells(e.Row, 0).Value Then
@@ -96,6 +99,7 @@ Public Class frmSMSCode_Saerch
     Public Sub Search()
         Dim Code_Gubn As String = ""
         Dim DtSearch As New DataTable
+        SQL = ""
 
         ' The first two characters of the selected item pick the code table. For example,
         ' "02.상병코드" gives "02", and the blank item gives "".
@@ -144,6 +148,10 @@ Public Class frmSMSCode_Saerch
                     SQL += " ORDER BY sk_code ASC"
                 End If
         End Select
+        If SQL = "" Then
+            Me.spr_Search_Sheet1.RowCount = 0
+            Exit Sub
+        End If
         DtSearch = My_SELECT(myCon, SQL, WSREC.DBDir)
 
         ' Sizing the grid to the result count drops rows left from the last search. With zero rows
