@@ -770,7 +770,7 @@ Partial Class frmSMSMessage
         Me.FpS_Message_Sheet1.Cells.Get(51, 3).Value = "⑼"
         Me.FpS_Message_Sheet1.Cells.Get(51, 4).Value = "⑽"
         Me.FpS_Message_Sheet1.Cells.Get(51, 5).Value = "⑾"
-        Me.FpS_Message_Sheet1.Cells.Get(51, 6).Value = "⑾"
+        Me.FpS_Message_Sheet1.Cells.Get(51, 6).Value = "⑿"
         Me.FpS_Message_Sheet1.Cells.Get(51, 7).Value = "⒀"
         Me.FpS_Message_Sheet1.Cells.Get(51, 8).Value = "⒁"
         Me.FpS_Message_Sheet1.Cells.Get(51, 9).Value = "⒂"
