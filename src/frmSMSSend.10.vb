@@ -82,9 +82,9 @@ Partial Public Class frmSMSSend
             End If
             Dim Dir = WSREC.JinryoDir & Saup
             Dim TabName = "jr" & Strings.Left(Day, 6)
-            ' The method returns at the first month whose table is absent. Later months and the
-            ' grid fill below are not reached.
-            If Not TableExists(Dir, TabName) Then Exit Sub
+            ' A month whose table is absent is skipped, and the search goes on with the next
+            ' month.
+            If Not TableExists(Dir, TabName) Then GoTo nextmonth
             SQL = " Select DISTINCT jr_chart As Chart, jr_dd, wj_suname, " & Decryptsql("wj_jumin", "wj_jumin") & ", wj_email, wj_hptel, wj_enctype, "
             ' The guardian number is used only when bohojalist has bo_sms = '1'. Otherwise the
             ' column is '0', which the row loop treats the same as empty, falling back to
@@ -112,6 +112,7 @@ Partial Public Class frmSMSSend
                     For Each dr As DataRow In dok.Rows
                         TD = dok.Rows.Count
                         Birth = DecryptValue(Trim(dr("wj_jumin") & ""), Trim(dr("wj_enctype") & ""))
+                        If Not IsNumeric(Strings.Left(Birth, 2)) Then GoTo nextit
                         If AgeKind <> SearchKindOfAge.전체 Then AgeGineung.OddorEvenCheck(CInt(Strings.Left(Birth, 2)), CInt(AgeKind))
                         ' DoEvents lets the cancel flag set from the main form be seen mid-loop.
                         ' On cancel the grid is trimmed and the method returns before codelist is
@@ -172,7 +173,7 @@ Partial Public Class frmSMSSend
                                 End If
                             End If
                         End If
-                        ' CInt throws if the first two characters of Birth are not numeric.
+                        ' The first two characters of Birth were checked to be numeric above.
                         AgeNum = CInt(Strings.Left(Birth, 2))
                         If AgeGineung.OddorEvenCheck(AgeNum, CInt(AgeKind)) = True Then
                             If AgeGineung.GetAgeRange(Birth, SBirth, EBirth) = True Then
@@ -196,11 +197,9 @@ Partial Public Class frmSMSSend
                             And Trim(Tel1) <> "017" And Trim(Tel1) <> "018" And Trim(Tel1) <> "019")) Or Trim(Tel2) = "" Or Not IsNumeric(Tel2) _
                             Or Trim(Tel3) = "" Or Not IsNumeric(Tel3) Then
                                     Else
-                                        ' CInt drops leading zeros from the middle part, so
-                                        ' 01001234567 is stored as 010-1234-567 split as
-                                        ' 010-123-4567 only if the middle reads 0123, which
-                                        ' becomes 123.
-                                        Tel = Tel1 & "-" & CInt(Tel2) & "-" & Tel3
+                                        ' The middle part is kept as text, so leading zeros
+                                        ' stay, for example 01001234567 to 010-0123-4567.
+                                        Tel = Tel1 & "-" & Tel2 & "-" & Tel3
                                         SQL = " REPLACE INTO codelist VALUES ( "
                                         SQL = SQL & " '" & MySqlHelper.EscapeString(Chart) & "', '" & MySqlHelper.EscapeString(Name) & "', "
                                         SQL = SQL & " '" & MySqlHelper.EscapeString(Email) & "', '" & MySqlHelper.EscapeString(Tel) & "', '" & MySqlHelper.EscapeString(Age) & "','" & MySqlHelper.EscapeString(Ji) & "') "
@@ -220,6 +219,7 @@ nextit:
                     Next
                 End With
             End If
+nextmonth:
             dok = Nothing
             sMon += 1
             If sMon > 12 Then
@@ -287,7 +287,7 @@ nextnext:
         Dim mypath As String
         With OFD_list
             .InitialDirectory = BasePath & "\smslist\"
-            .ShowDialog()
+            If .ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
             mypath = .FileName
         End With
 

@@ -101,11 +101,6 @@ Public Class SmsSearchTests
                End Sub
     End Function
 
-    ' A file dialog is confirmed (OK) with the name set before it opened.
-    Private Shared Sub FileOk(f As Form)
-        If f.GetType().FullName.StartsWith("System.Windows.Forms.CommonDialog") Then f.DialogResult = DialogResult.OK
-    End Sub
-
     <Fact>
     Public Sub S1_open_fills_sender_default_message_and_conditions()
         Assert.Equal("샘플의원", sms.txtSendName.Text)
@@ -144,8 +139,7 @@ Public Class SmsSearchTests
             .Cells(2, 0).Value = "문자엑셀2" : .Cells(2, 1).Value = "010-5555-0204"
         End With
         fp.SaveExcel(file)
-        sms.OFD_list.FileName = file
-        Dim seen = Answering(DialogResult.Yes, Sub() crm.btnSearch.PerformClick(), AddressOf FileOk)
+        Dim seen = Answering(DialogResult.Yes, Sub() crm.btnSearch.PerformClick(), FileDialog(file, "Open"))
         Assert.Contains(seen, Function(s) s.Contains("엑셀파일로"))
         Assert.Equal({"문자엑셀", "010-5555-0203"}, {sms.spr_Search.Sheets(0).Cells(0, 2).Value, sms.spr_Search.Sheets(0).Cells(0, 3).Value})
         Assert.Equal(2, sms.spr_Search.Sheets(0).RowCount)
