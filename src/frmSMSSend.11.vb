@@ -6,6 +6,8 @@ Imports pelnodexModComSpread.modComSpread
 Partial Public Class frmSMSSend
     Inherits DevComponents.DotNetBar.OfficeForm
 
+    Private smsSendFailed As Boolean
+
     Public Sub savetoExcel()
         Dim SectionPath As String
         Dim saveFilename As String
@@ -13,7 +15,7 @@ Partial Public Class frmSMSSend
 
         SectionPath = BasePath & "\smslist"
 
-        saveFilename = Format(Date.Now, "yyyyMMddhhmm")
+        saveFilename = Format(Date.Now, "yyyyMMddHHmm")
         Dim sfd As New SaveFileDialog
 
         If Len(Dir(SectionPath, vbDirectory)) = 0 Then
@@ -291,7 +293,11 @@ Partial Public Class frmSMSSend
             sheet = Nothing
         End If
         SMSSendData(upd)
-        Call modCommon.Msg("메세지 전송이 완료되었습니다.!!", MessageBoxButtons.OK, 1, "")
+        If smsSendFailed Then
+            Call modCommon.Msg("SMS 서버에 연결할 수 없어 메세지를 전송하지 못했습니다.", MessageBoxButtons.OK, 1, "")
+        Else
+            Call modCommon.Msg("메세지 전송이 완료되었습니다.!!", MessageBoxButtons.OK, 1, "")
+        End If
         probStat.Visible = False
 
         Return True
@@ -307,6 +313,7 @@ Partial Public Class frmSMSSend
         Dim dT As DataTable
 
         Dim chkAry() As String
+        smsSendFailed = False
 
         ' Server2 접속 생성
         chkAry = Split(WSREC.Setup222, ",")
@@ -320,12 +327,15 @@ Partial Public Class frmSMSSend
 
         ' Server2와 연결한다 -------
         If Server2Con(svsmsCon) = False Then
+            smsSendFailed = True
             svsmsCon = Nothing
             Exit Sub
         End If
 
         If MSSQLConnection2(scCon, WSREC.Setup220, Trim(WSREC.Setup221), scIp, scPort) = False Then
             scCon = Nothing
+            If svsmsCon.State = ConnectionState.Open Then svsmsCon.Close()
+            svsmsCon = Nothing
             Exit Sub
         End If
 
