@@ -460,6 +460,7 @@ Partial Public Class frmSMSSend
         Dim dt As DataTable
         Dim rd As DataRow
 
+        cmbJupjong.Items.Clear()
         cmbJupjong.Items.Add("00" & " " & "전" & "   " & "체")
 
         ' The range bounds are string comparisons that keep codes starting "13". Characters 3 and
