@@ -116,15 +116,17 @@ Partial Public Class frmSMSSend
                 If Trim(Jinchal) <> "00" Then strsql += " AND js_jinchal = '" & MySqlHelper.EscapeString(Jinchal & "") & "' "
 
                 '수가코드조회조건
-                strsql += " AND ( "
-                For i As Integer = 0 To UBound(codes)
-                    If i <> UBound(codes) Then
-                        strsql += " js_skcode = '" & MySqlHelper.EscapeString(codes(i) & "") & "' OR "
-                    Else
-                        strsql += " js_skcode = '" & MySqlHelper.EscapeString(codes(i) & "") & "' "
-                    End If
-                Next
-                strsql += " ) "
+                If codes.Count > 0 Then
+                    strsql += " AND ( "
+                    For i As Integer = 0 To UBound(codes)
+                        If i <> UBound(codes) Then
+                            strsql += " js_skcode = '" & MySqlHelper.EscapeString(codes(i) & "") & "' OR "
+                        Else
+                            strsql += " js_skcode = '" & MySqlHelper.EscapeString(codes(i) & "") & "' "
+                        End If
+                    Next
+                    strsql += " ) "
+                End If
 
                 strsql += " AND js_dd >= '" & MySqlHelper.EscapeString(Fd & "") & "' "
                 strsql += " AND js_dd <= '" & MySqlHelper.EscapeString(Ld & "") & "' "
@@ -199,9 +201,9 @@ Partial Public Class frmSMSSend
                                 ' Only the mobile prefixes 010, 011, 016, 017, 018 and 019 are
                                 ' kept, with numeric middle and last parts.
                                 If Not (Trim(szJmno1) = "" Or Not IsNumeric(szJmno1) Or Not (Trim(szJmno1) = "010" Or Trim(szJmno1) = "011" Or Trim(szJmno1) = "016" Or Trim(szJmno1) = "017" Or Trim(szJmno1) = "018" Or Trim(szJmno1) = "019")) And Not (Trim(szJmno2) = "" Or Not IsNumeric(szJmno2)) And Not (Trim(szTel) = "" Or Not IsNumeric(szTel)) Then
-                                    ' CInt drops leading zeros from the middle part, so 010, 0123
-                                    ' and 4567 are stored as 010-123-4567.
-                                    szTel = szJmno1 & "-" & CInt(szJmno2) & "-" & szTel
+                                    ' The middle part is kept as text, so 010, 0123 and 4567 are
+                                    ' stored as 010-0123-4567.
+                                    szTel = szJmno1 & "-" & szJmno2 & "-" & szTel
 
                                     strSmsEntry = " REPLACE INTO codelist VALUES ( "
                                     strSmsEntry += " '" & MySqlHelper.EscapeString(szChart) & "', '" & MySqlHelper.EscapeString(szName) & "', "
