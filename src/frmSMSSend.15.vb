@@ -59,6 +59,7 @@ Partial Public Class frmSMSSend
                     For Each Rw_Rec As DataRow In Tmp_Rec.Rows
                         tmpSheet.cells(Rowcnt - 1, 0).value = Code
                         tmpSheet.cells(Rowcnt - 1, 1).value = Trim(Rw_Rec("jk_kormyung") & "")
+                        Exit For
                     Next
                 Next
             End If
@@ -109,6 +110,7 @@ Partial Public Class frmSMSSend
                     For Each Rw_Rec As DataRow In Tmp_Rec.Rows
                         tmpSheet.cells(Rowcnt - 1, 0).value = Code
                         tmpSheet.cells(Rowcnt - 1, 1).value = Trim(Rw_Rec("sk_kormyung") & "")
+                        Exit For
                     Next
                 Next
             End If
@@ -153,7 +155,9 @@ Partial Public Class frmSMSSend
             ' Delete always removes the last row, whatever cell is selected.
             Case Keys.Delete
                 tmpRowCount = SprCode.Sheets(0)
-                tmpRowCount.RowCount = tmpRowCount.RowCount - 1
+                If tmpRowCount.RowCount > 0 Then
+                    tmpRowCount.RowCount = tmpRowCount.RowCount - 1
+                End If
 
         End Select
 
@@ -194,11 +198,13 @@ Partial Public Class frmSMSSend
     End Sub
     ''' <summary>
     ''' Both lists get the same 16 items in the same order, each a two-digit number and a name, such
-    ''' as "01 서울특별시". The same index therefore means the same province in both lists. Items are
-    ''' appended without clearing the lists first.
+    ''' as "01 서울특별시". The same index therefore means the same province in both lists. Both lists
+    ''' are cleared first.
     ''' </summary>
     Public Sub SiDoAdd(ByVal cmbSSiDo As System.Windows.Forms.ComboBox, ByVal cmbESiDo As System.Windows.Forms.ComboBox)
         Dim I As Integer = 0
+        cmbSSiDo.Items.Clear()
+        cmbESiDo.Items.Clear()
         For I = 1 To 16
             Select Case I
                 Case 1
