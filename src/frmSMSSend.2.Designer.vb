@@ -370,7 +370,7 @@ Partial Class frmSMSSend
         Me.spr_Message_Sheet1.Cells.Get(51, 3).Value = "⑼"
         Me.spr_Message_Sheet1.Cells.Get(51, 4).Value = "⑽"
         Me.spr_Message_Sheet1.Cells.Get(51, 5).Value = "⑾"
-        Me.spr_Message_Sheet1.Cells.Get(51, 6).Value = "⑾"
+        Me.spr_Message_Sheet1.Cells.Get(51, 6).Value = "⑿"
         Me.spr_Message_Sheet1.Cells.Get(51, 7).Value = "⒀"
         Me.spr_Message_Sheet1.Cells.Get(51, 8).Value = "⒁"
         Me.spr_Message_Sheet1.Cells.Get(51, 9).Value = "⒂"
