@@ -157,6 +157,9 @@ Partial Public Class frmSMSSend
         cmb_agee_YY.Text = ""
         cmb_agee_MM.Text = ""
         cmb_agee_DD.Text = ""
+        OPtIb.Enabled = True
+        OptWeib.Enabled = True
+        OptWE.Enabled = True
         Select Case mok_code
             ' These codes leave cmbJogun1 untouched, unlike Case Else.
             Case "10", "11", "12", "13"
