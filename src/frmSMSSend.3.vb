@@ -120,7 +120,7 @@ Partial Public Class frmSMSSend
         ' Mid is 1-based while SelectionStart is 0-based, so Mid(text, 1, caret) is everything
         ' before the caret. For example, with "ABCD" and the caret at 2, the result is "AB" +
         ' phrase + "CD".
-        Me.txtMessage.Text = Mid(TempMessage, 1, tmpSelectionStart) & tmpstr & Mid(TempMessage, tmpSelectionStart + 1, 100)
+        Me.txtMessage.Text = Mid(TempMessage, 1, tmpSelectionStart) & tmpstr & Mid(TempMessage, tmpSelectionStart + 1)
         ' The caret goes to the end of the whole message, not to the end of the inserted phrase.
         Me.txtMessage.SelectionStart = Me.txtMessage.Text.Length
     End Sub
@@ -134,7 +134,7 @@ Partial Public Class frmSMSSend
 
         ' Same caret-based insertion as the phrase grid. Each lab_SMS_Ment label inserts its own
         ' caption text.
-        Me.txtMessage.Text = Mid(TempMessage, 1, tmpSelectionStart) & lab_SMS_Ment1.Text & Mid(TempMessage, tmpSelectionStart + 1, 100)
+        Me.txtMessage.Text = Mid(TempMessage, 1, tmpSelectionStart) & lab_SMS_Ment1.Text & Mid(TempMessage, tmpSelectionStart + 1)
         Me.txtMessage.SelectionStart = Me.txtMessage.Text.Length
 
     End Sub
@@ -146,7 +146,7 @@ Partial Public Class frmSMSSend
         tmpSelectionStart = Me.txtMessage.SelectionStart
         TempMessage = Me.txtMessage.Text
 
-        Me.txtMessage.Text = Mid(TempMessage, 1, tmpSelectionStart) & lab_SMS_Ment2.Text & Mid(TempMessage, tmpSelectionStart + 1, 100)
+        Me.txtMessage.Text = Mid(TempMessage, 1, tmpSelectionStart) & lab_SMS_Ment2.Text & Mid(TempMessage, tmpSelectionStart + 1)
         Me.txtMessage.SelectionStart = Me.txtMessage.Text.Length
 
     End Sub
@@ -158,7 +158,7 @@ Partial Public Class frmSMSSend
         tmpSelectionStart = Me.txtMessage.SelectionStart
         TempMessage = Me.txtMessage.Text
 
-        Me.txtMessage.Text = Mid(TempMessage, 1, tmpSelectionStart) & lab_SMS_Ment3.Text & Mid(TempMessage, tmpSelectionStart + 1, 100)
+        Me.txtMessage.Text = Mid(TempMessage, 1, tmpSelectionStart) & lab_SMS_Ment3.Text & Mid(TempMessage, tmpSelectionStart + 1)
         Me.txtMessage.SelectionStart = Me.txtMessage.Text.Length
     End Sub
 
@@ -169,7 +169,7 @@ Partial Public Class frmSMSSend
         tmpSelectionStart = Me.txtMessage.SelectionStart
         TempMessage = Me.txtMessage.Text
 
-        Me.txtMessage.Text = Mid(TempMessage, 1, tmpSelectionStart) & lab_SMS_Ment4.Text & Mid(TempMessage, tmpSelectionStart + 1, 100)
+        Me.txtMessage.Text = Mid(TempMessage, 1, tmpSelectionStart) & lab_SMS_Ment4.Text & Mid(TempMessage, tmpSelectionStart + 1)
         Me.txtMessage.SelectionStart = Me.txtMessage.Text.Length
     End Sub
 
@@ -180,7 +180,7 @@ Partial Public Class frmSMSSend
         tmpSelectionStart = Me.txtMessage.SelectionStart
         TempMessage = Me.txtMessage.Text
 
-        Me.txtMessage.Text = Mid(TempMessage, 1, tmpSelectionStart) & lab_SMS_Ment5.Text & Mid(TempMessage, tmpSelectionStart + 1, 100)
+        Me.txtMessage.Text = Mid(TempMessage, 1, tmpSelectionStart) & lab_SMS_Ment5.Text & Mid(TempMessage, tmpSelectionStart + 1)
         Me.txtMessage.SelectionStart = Me.txtMessage.Text.Length
     End Sub
 
@@ -191,7 +191,7 @@ Partial Public Class frmSMSSend
         tmpSelectionStart = Me.txtMessage.SelectionStart
         TempMessage = Me.txtMessage.Text
 
-        Me.txtMessage.Text = Mid(TempMessage, 1, tmpSelectionStart) & lab_SMS_Ment6.Text & Mid(TempMessage, tmpSelectionStart + 1, 100)
+        Me.txtMessage.Text = Mid(TempMessage, 1, tmpSelectionStart) & lab_SMS_Ment6.Text & Mid(TempMessage, tmpSelectionStart + 1)
         Me.txtMessage.SelectionStart = Me.txtMessage.Text.Length
     End Sub
 
@@ -202,7 +202,7 @@ Partial Public Class frmSMSSend
         tmpSelectionStart = Me.txtMessage.SelectionStart
         TempMessage = Me.txtMessage.Text
 
-        Me.txtMessage.Text = Mid(TempMessage, 1, tmpSelectionStart) & lab_SMS_Ment7.Text & Mid(TempMessage, tmpSelectionStart + 1, 100)
+        Me.txtMessage.Text = Mid(TempMessage, 1, tmpSelectionStart) & lab_SMS_Ment7.Text & Mid(TempMessage, tmpSelectionStart + 1)
         Me.txtMessage.SelectionStart = Me.txtMessage.Text.Length
     End Sub
 
@@ -213,7 +213,7 @@ Partial Public Class frmSMSSend
         tmpSelectionStart = Me.txtMessage.SelectionStart
         TempMessage = Me.txtMessage.Text
 
-        Me.txtMessage.Text = Mid(TempMessage, 1, tmpSelectionStart) & lab_SMS_Ment8.Text & Mid(TempMessage, tmpSelectionStart + 1, 100)
+        Me.txtMessage.Text = Mid(TempMessage, 1, tmpSelectionStart) & lab_SMS_Ment8.Text & Mid(TempMessage, tmpSelectionStart + 1)
         Me.txtMessage.SelectionStart = Me.txtMessage.Text.Length
     End Sub
 
