@@ -380,6 +380,18 @@ Partial Public Class frmSMSSend
                 Dim ages As String = txt_ages_YY.Text
                 Dim agee As String = txt_agee_YY.Text
 
+                If ages <> "" And Not IsNumeric(ages) Then
+                    modCommon.Msg("시작나이를 숫자로 입력하세요.!!", MessageBoxButtons.OK, 1, "")
+                    txt_ages_YY.Focus()
+                    Return
+                End If
+
+                If agee <> "" And Not IsNumeric(agee) Then
+                    modCommon.Msg("종료나이를 숫자로 입력하세요.!!", MessageBoxButtons.OK, 1, "")
+                    txt_agee_YY.Focus()
+                    Return
+                End If
+
                 Dim strSBirth As String
                 Dim strEBirth As String
 
