@@ -89,7 +89,7 @@ Partial Public Class frmSMSSend
                     mHPTelList = Trim(r("wj_hptel") & "")
                 End If
                 If mHPTelList = "" Then
-                    If r("wj_tel") <> "" Then
+                    If Trim(r("wj_tel") & "") <> "" Then
                         Dim numTel As String = Replace(r("wj_tel"), "-", "")
                         numTel = RemoveNonNumericChar(numTel)
                         ' The landline field is used only if it looks like a mobile: at least 10
@@ -249,7 +249,7 @@ Partial Public Class frmSMSSend
             End If
 
             If mHPTelList = "" Then
-                If r("wj_tel") <> "" Then
+                If Trim(r("wj_tel") & "") <> "" Then
                     Dim numTel As String = Replace(r("wj_tel"), "-", "")
                     numTel = RemoveNonNumericChar(numTel)
                     If Len(numTel) >= 10 And Mid(numTel, 2, 1) = "1" Then mHPTelList = numTel
