@@ -68,7 +68,7 @@ Partial Public Class frmSMSSend
             Exit Sub
         End If
 
-        sprList.sheets(0).RowCount = rs.Rows.Count + irow
+        sprList.sheets(0).RowCount = rs.Rows.Count + i
         With sprList.Sheets(0)
             Dim ii As Integer = rs.Rows.Count
             ' Reserves one row per result. Skipped patients leave blank rows, which the trim after
@@ -95,8 +95,8 @@ Partial Public Class frmSMSSend
 
                 '휴대전화번호 없는데 전화번호란에 번호가 정상적으로 있는 경우
                 If tel = "" Then
-                    If ROW.Item("wj_tel") <> "" Then
-                        Dim strTel As String = CStr(Replace(ROW.Item("wj_tel"), "-", ""))
+                    If Trim(ROW.Item("wj_tel") & "") <> "" Then
+                        Dim strTel As String = CStr(Replace(ROW.Item("wj_tel") & "", "-", ""))
                         strTel = RemoveNonNumericChar(strTel)
                         ' The landline field is used only if it has at least 10 digits and its
                         ' second digit is 1, as in 01012345678.
@@ -249,13 +249,14 @@ Partial Public Class frmSMSSend
             YebangFind = False
         Else
 
-            ' Rows come back in ascending ye_chasu order by string, so the values from the last
+            ' Rows come back in ascending ye_chasu order by string, so the values from the first
             ' row are the ones used.
             For Each ROW As DataRow In rs.Rows
                 Sterm = CLng(Trim(ROW.Item("ye_sterm") & ""))
                 Eterm = CLng(Trim(ROW.Item("ye_eterm") & ""))
                 Danwi = Trim(ROW.Item("ye_danwi") & "")
                 NextChasu = Trim(ROW.Item("ye_chasu") & "")
+                Exit For
             Next
 
             If Trim(Danwi) = "주" Then
@@ -264,23 +265,23 @@ Partial Public Class frmSMSSend
                 Sterm = Sterm / 7
                 Eterm = Eterm / 7
                 ' Format turns 20050315 into 2005-03-15 so that DateAdd can read it as a date.
-                fromYmd = DateAdd("ww", Sterm, Format(i1Ymd, "0000-00-00"))
-                toYmd = DateAdd("ww", Eterm, Format(i1Ymd, "0000-00-00"))
+                fromYmd = DateAdd("ww", Sterm, Format(CLng(i1Ymd), "0000-00-00"))
+                toYmd = DateAdd("ww", Eterm, Format(CLng(i1Ymd), "0000-00-00"))
             ElseIf Trim(Danwi) = "개월" Then
                 Sterm = Sterm / 30
                 Eterm = Eterm / 30
-                fromYmd = DateAdd("m", Sterm, Format(i1Ymd, "0000-00-00"))
-                toYmd = DateAdd("m", Eterm, Format(i1Ymd, "0000-00-00"))
+                fromYmd = DateAdd("m", Sterm, Format(CLng(i1Ymd), "0000-00-00"))
+                toYmd = DateAdd("m", Eterm, Format(CLng(i1Ymd), "0000-00-00"))
             Else
                 Sterm = Sterm / 365
                 Eterm = Eterm / 365
-                fromYmd = DateAdd("yyyy", Sterm, Format(i1Ymd, "0000-00-00"))
-                toYmd = DateAdd("yyyy", Eterm, Format(i1Ymd, "0000-00-00"))
+                fromYmd = DateAdd("yyyy", Sterm, Format(CLng(i1Ymd), "0000-00-00"))
+                toYmd = DateAdd("yyyy", Eterm, Format(CLng(i1Ymd), "0000-00-00"))
             End If
 
             ' The yyyyMMdd form makes the string comparisons below order like dates.
-            fromYmd = Format(fromYmd, "yyyyMMdd")
-            toYmd = Format(toYmd, "yyyyMMdd")
+            fromYmd = Format(CDate(fromYmd), "yyyyMMdd")
+            toYmd = Format(CDate(toYmd), "yyyyMMdd")
             ' When both terms are equal, the due date itself must fall inside Symd–Eymd.
             If Sterm = Eterm Then
                 If Trim(fromYmd) >= Trim(Symd) And Trim(fromYmd) <= Trim(Eymd) Then
@@ -290,10 +291,10 @@ Partial Public Class frmSMSSend
                     YebangFind = False
                 End If
             Else
-                ' Otherwise it is a match if either end of the search range falls inside the due
-                ' window.
-                If (Trim(Symd) >= Trim(fromYmd) And Trim(Symd) <= Trim(toYmd)) _
-                Or (Trim(Eymd) >= Trim(fromYmd) And Trim(Eymd) <= Trim(toYmd)) Then
+                ' Otherwise it is a match if the search range and the due
+                ' window overlap.
+                If (Trim(fromYmd) <= Trim(Eymd)) _
+                And (Trim(toYmd) >= Trim(Symd)) Then
                     Ymd = toYmd
                     YebangFind = True
                 Else
