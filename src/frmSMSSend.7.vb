@@ -95,7 +95,7 @@ Partial Public Class frmSMSSend
                 vTel = Trim(tDr("wj_hptel") & "")
             End If
             If vTel = "" Then
-                If tDr("wj_tel") <> "" Then
+                If Trim(tDr("wj_tel") & "") <> "" Then
                     Dim vTel2 As String = Replace(tDr("wj_tel"), "-", "")
                     vTel2 = RemoveNonNumericChar(vTel2)
                     ' A landline value is accepted only if it has at least 10 digits and its
