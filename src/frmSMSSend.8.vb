@@ -96,7 +96,7 @@ Partial Public Class frmSMSSend
                         ItemPhone = Trim(pitem("wj_hptel") & "")
                     End If
                     If ItemPhone = "" Then
-                        If pitem("wj_tel") <> "" Then
+                        If Trim(pitem("wj_tel") & "") <> "" Then
                             Dim ltel As String = Replace(pitem("wj_tel"), "-", "")
                             ltel = RemoveNonNumericChar(ltel)
 
@@ -228,7 +228,7 @@ Partial Public Class frmSMSSend
                     ItemPhone = Trim(pitem("wj_hptel") & "")
                 End If
                 If ItemPhone = "" Then
-                    If pitem("wj_tel") <> "" Then
+                    If Trim(pitem("wj_tel") & "") <> "" Then
                         Dim ltel As String = Replace(pitem("wj_tel"), "-", "")
                         ltel = RemoveNonNumericChar(ltel)
 
