@@ -339,7 +339,7 @@ Partial Public Class frmSMSSend
                     End If
 
                     If Hptel = "" Then
-                        If DtRow("wj_tel") <> "" Then
+                        If Trim(DtRow("wj_tel") & "") <> "" Then
                             Dim tele As String = Replace(DtRow("wj_tel"), "-", "")
                             tele = modCommon.RemoveNonNumericChar(tele)
                             If Len(tele) >= 10 And Mid(tele, 2, 1) = "1" Then
