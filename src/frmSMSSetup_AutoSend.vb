@@ -38,14 +38,14 @@ Public Class frmSMSSetup_AutoSend
             cmbSaup.Enabled = False
             Exit Sub
         Else
-            With dt.Rows(0)
-                cmbSaup.Items.Add(.Item("doctor_saup") & " 사업자")
-            End With
+            For Each tRow As DataRow In dt.Rows
+                cmbSaup.Items.Add(tRow.Item("doctor_saup") & " 사업자")
+            Next
 
             dt = Nothing
             cmbSaup.SelectedIndex = 0
 
-            If cmbSaup.SelectedIndex < 1 Then
+            If cmbSaup.Items.Count < 2 Then
                 cmbSaup.Enabled = False
             End If
             ' The combo text begins with the two-character business code, so "01 사업자" gives "01".
@@ -119,9 +119,9 @@ Public Class frmSMSSetup_AutoSend
                 .RowCount += 1
                 .Cells(RowCnt, 0).Value = RowCnt + 1
                 .Cells(RowCnt, 1).Value = saup
-                ' Column 2 shows the sender currently in txtSender, not the row's stored
-                ' sas_sender. A double-click copies this text back into txtSender.
-                .Cells(RowCnt, 2).Value = txtSender.Text
+                ' Column 2 shows the row's stored sas_sender. A double-click copies this text
+                ' back into txtSender.
+                .Cells(RowCnt, 2).Value = Trim(tRow.Item("sas_sender") & "")
                 .Cells(RowCnt, 3).Value = JogunNameSeek(JoGun)
                 If Trim(JoGun) = "06" Then
                     .Cells(RowCnt, 4).Value = YeyakNameSeek(JoGun1)
@@ -248,13 +248,13 @@ Public Class frmSMSSetup_AutoSend
         End If
 
         Term_day = 0
-        ' Text that is not numeric but not empty, such as "abc", passes the check below and is
-        ' saved as 0.
+        ' Text that is not numeric, such as "abc" or an empty field, is refused by the check
+        ' below.
         If IsNumeric(txtTermDay.Text) Then
             Term_day = txtTermDay.Text
         End If
 
-        If txtTermDay.Text = "" Then
+        If Not IsNumeric(txtTermDay.Text) Then
             Msg("일수를 입력하세요.!!", MessageBoxButtons.OK, 1, "")
             txtTermDay.Focus()
             Exit Sub
@@ -363,9 +363,9 @@ Public Class frmSMSSetup_AutoSend
         If Msg("선택한 자동전송 설정을 삭제하시겠습니까?", MessageBoxButtons.YesNo, 1, "") = Windows.Forms.DialogResult.Yes Then
             tSql += "DELETE FROM smsautosend WHERE sas_auto = '" & SqlText(Trim(Aacode.Text)) & "' "
             My_EXECUTE(myCon, tSql, WSREC.DBDir)
-            ' The sheet's active row is removed rather than reloading, so it must still be the row
-            ' that was double-clicked.
-            sprList_Sheet1.RemoveRows(sprList_Sheet1.ActiveRowIndex, 1)
+            ' The sheet is emptied and reloaded so the list matches the stored rows.
+            sprList.Sheets(0).RowCount = 0
+            ListLoad()
             clearSAS()
         Else
             clearSAS()
@@ -502,6 +502,7 @@ Public Class frmSMSSetup_AutoSend
         With frmSMSMessage
             .ShowDialog()
             TxtMessage.Text = .aMessage
+            .Dispose()
         End With
     End Sub
 
@@ -510,6 +511,7 @@ Public Class frmSMSSetup_AutoSend
         With frmSMSMessage
             .ShowDialog()
             TxtMessage.Text = .aMessage
+            .Dispose()
         End With
     End Sub
 End Class
