@@ -106,6 +106,10 @@ Public Class frmSMSSetup_Code
         If MsgBox("저장하시겠습니까?", vbOKCancel, "샘 플 회 사 (주)") = vbCancel Then
             Exit Sub
         End If
+        If Txt_UserCode.Text = "" Then
+            MsgBox("코드를 입력하세요", vbOKOnly, "샘 플 회 사 (주)")
+            Exit Sub
+        End If
 
         sSql = ""
         sSql &= " SELECT sms_yscode, sms_myung, sms_hcode, sms_mcode"
