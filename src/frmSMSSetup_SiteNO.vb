@@ -29,6 +29,7 @@ Public Class frmSMSSetup_SiteNO
         pdtitmp = Split(WSREC.Setup223, ",")
         If UBound(pdtitmp) < 0 Then
             MsgBox("환경설정(서버 162번 'ITI&I SMS URL')을 확인하세요.!!", vbOKOnly, "샘 플 시 스 템 (주)")
+            SMSWebSrv.Dispose()
             Exit Sub
         End If
         If Site_View(SiteNo) = True Then
@@ -36,6 +37,7 @@ Public Class frmSMSSetup_SiteNO
             Dim WSite = pdtitmp(0)
             pdtitmp = Split(WSREC.Setup219, ",")
             If UBound(pdtitmp) < 2 Then
+                SMSWebSrv.Dispose()
                 SMSWebSrv = Nothing
                 Exit Sub
             End If
@@ -44,7 +46,7 @@ Public Class frmSMSSetup_SiteNO
             Dim str As String
             str = SMSWebSrv.ItintSMS(SiteNo)
 
-            If Len(str) > 3 Then
+            If Len(str) > 3 AndAlso InStr(1, str, ",") > 0 Then
                 SMSID = Mid(str, 1, InStr(1, str, ",") - 1)
                 SMSPassword = Mid(str, InStr(1, str, ",") + 1)
             End If
@@ -53,6 +55,7 @@ Public Class frmSMSSetup_SiteNO
             Txt_Password.Text = SMSPassword
 
         End If
+        SMSWebSrv.Dispose()
 
     End Sub
 
@@ -99,6 +102,7 @@ Public Class frmSMSSetup_SiteNO
         Dim pdtitmp() As String
         Dim str As String
         str = SMSWebSrv.ItintSMS(SiteNo)
+        SMSWebSrv.Dispose()
         If Len(str) > 3 Then
             Site_View = True
         Else
