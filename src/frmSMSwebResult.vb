@@ -24,7 +24,7 @@ Public Class frmSMSwebResult
         Dim wsite As String = ""
 
         tmp = Split(WSREC.Setup223, ",")
-        If UBound(tmp) < 0 Then
+        If UBound(tmp) < 0 OrElse Trim(tmp(0)) = "" Then
             MsgBox("환경설정(서버 162번 'ITI&T SMS URL')을 확인하세요.!!", vbInformation + vbOKOnly, "샘 플 시 스 템 (주)")
             Exit Sub
         End If
@@ -39,7 +39,7 @@ Public Class frmSMSwebResult
 
         str = kr.ItintSMS(SiteNo)
 
-        If Len(str) > 3 Then
+        If Len(str) > 3 AndAlso InStr(1, str, ",") > 0 Then
             SMSID = Mid(str, 1, InStr(1, str, ",") - 1)
             SMSPassword = Mid(str, InStr(1, str, ",") + 1)
         End If
