@@ -111,7 +111,7 @@ Partial Public Class frmSMSSend
         sh = spr_Search.Sheets(0)
 
         ' This extra row is scanned with the rest and trimmed back by the GetLastNonEmptyRow
-        ' resets below. The no-phone exits return before those resets.
+        ' resets below. The no-phone exits trim it before returning.
         sh.RowCount += 1                                '예약고객때문에 행추가한것... 행삭제 가능... 아래 For문 행수..
         For Row = 0 To sh.RowCount - 1
 
@@ -128,6 +128,9 @@ Partial Public Class frmSMSSend
                 ' before it stay in the queue, and the count, tab switch and button swap below are
                 ' skipped.
                 If Trim(txtPhone) = "" Then
+                    _frmCrmMain.btnSearch.Enabled = True
+                    _frmCrmMain.btnPrint.Enabled = False
+                    sh.RowCount = sh.GetLastNonEmptyRow(NonEmptyItemFlag.Data) + 1
                     If MsgDisp = True Then
                         MsgBox("휴대폰번호가 없습니다.!!", MsgBoxStyle.Information, "한 빛 메 디 (주)")
                         Exit Sub
@@ -296,6 +299,7 @@ Exit0:
                 txtMessage.Text = .aMessage
             End If
 
+            .Dispose()
         End With
     End Sub
 
@@ -424,10 +428,10 @@ Exit0:
         If data.Rows.Count = 0 Then Exit Sub
         ' Falls back to the patient's mobile when tel is empty, such as when the matched guardian
         ' has no number.
-        If data.Rows(0)("tel") <> "" Then
+        If data.Rows(0)("tel").ToString() <> "" Then
             retPhone = data.Rows(0)("tel")
         Else
-            retPhone = data.Rows(0)("wj_hptel")
+            retPhone = data.Rows(0)("wj_hptel").ToString()
         End If
 
         retName = data.Rows(0)("wj_suname")
