@@ -215,7 +215,7 @@ Public Class kakaoBizTempManager
                 .AddContent = txtBuga.Text
                 .ADmsg = txtAd.Text
 
-                btnNum = cmbBtnNum.SelectedItem
+                If cmbBtnNum.SelectedItem Is Nothing AndAlso (Trim(txtBtnTitle.Text) <> "" OrElse Trim(txtBtnLink.Text) <> "") Then btnNum = "1" Else btnNum = cmbBtnNum.SelectedItem
                 ' Only the button slot chosen in cmbBtnNum is filled on the model; the other four
                 ' slots stay at the fresh model's defaults.
                 Select Case btnNum
