@@ -57,7 +57,7 @@ Module modNewSMS
 
         JinRyo_Rs = Nothing
 
-        Dim CurYM As Date = Start_YM
+        Dim CurYM As Date = New Date(Start_YM.Year, Start_YM.Month, 1)
 
         Do While CurYM <= End_YM
             YYYYMM = Mid(Mtrim(CurYM), 1, 6)
@@ -91,9 +91,9 @@ Module modNewSMS
 
             Sql = Sql & " ORDER BY jr_chart ASC"
 
-            JinRyoDt = My_SELECT(myCon, Sql, WSREC.JinryoDir & Saup)
+            JinRyoDt.Merge(My_SELECT(myCon, Sql, WSREC.JinryoDir & Saup))
 
-            CurYM = CurYM.AddYears(1)
+            CurYM = CurYM.AddMonths(1)
         Loop
 
         ' The returned table is re-sorted by chart through its default view.
@@ -116,7 +116,7 @@ Module modNewSMS
 
         JinRyo_jy = Nothing
 
-        Dim CurYM As Date = Start_YM
+        Dim CurYM As Date = New Date(Start_YM.Year, Start_YM.Month, 1)
 
         Do While CurYM <= End_YM
             YYYYMM = Mid(Mtrim(CurYM), 1, 6)
@@ -144,7 +144,7 @@ Module modNewSMS
 
             Sql = Sql & " ORDER BY jr_chart ASC"
 
-            JinRyoDt = My_SELECT(myCon, Sql, WSREC.JinryoDir & Saup)
+            JinRyoDt.Merge(My_SELECT(myCon, Sql, WSREC.JinryoDir & Saup))
 
             CurYM = CurYM.AddMonths(1)
         Loop
@@ -169,7 +169,7 @@ Module modNewSMS
 
         JinRyo_GA = Nothing
 
-        Dim CurYM As Date = Start_YM
+        Dim CurYM As Date = New Date(Start_YM.Year, Start_YM.Month, 1)
 
         Do While CurYM <= End_YM
             YYYYMM = Mid(Mtrim(CurYM), 1, 6)
@@ -194,7 +194,7 @@ Module modNewSMS
 
             Sql = Sql & " ORDER BY jr_chart ASC"
 
-            JinRyoDt = My_SELECT(myCon, Sql, WSREC.JinryoDir & Saup)
+            JinRyoDt.Merge(My_SELECT(myCon, Sql, WSREC.JinryoDir & Saup))
 
             CurYM = CurYM.AddMonths(1)
         Loop
@@ -217,7 +217,7 @@ Module modNewSMS
 
         JinRyo_yscode = Nothing
 
-        Dim CurYM As Date = Start_YM
+        Dim CurYM As Date = New Date(Start_YM.Year, Start_YM.Month, 1)
 
         Do While CurYM <= End_YM
             YYYYMM = Mid(Mtrim(CurYM), 1, 6)
@@ -245,7 +245,7 @@ Module modNewSMS
 
             Sql = Sql & " ORDER BY jr_chart ASC"
 
-            JinRyoDt = My_SELECT(myCon, Sql, WSREC.JinryoDir & Saup)
+            JinRyoDt.Merge(My_SELECT(myCon, Sql, WSREC.JinryoDir & Saup))
 
             CurYM = CurYM.AddMonths(1)
         Loop
@@ -268,7 +268,7 @@ Module modNewSMS
 
         JinRyo_js = Nothing
 
-        Dim CurYM As Date = Start_YM
+        Dim CurYM As Date = New Date(Start_YM.Year, Start_YM.Month, 1)
 
         Do While CurYM <= End_YM
             YYYYMM = Mid(Mtrim(CurYM), 1, 6)
@@ -297,7 +297,7 @@ Module modNewSMS
 
             Sql = Sql & " ORDER BY js_chart ASC"
 
-            JinRyoDt = My_SELECT(myCon, Sql, WSREC.JinryoDir & Saup)
+            JinRyoDt.Merge(My_SELECT(myCon, Sql, WSREC.JinryoDir & Saup))
 
             CurYM = CurYM.AddMonths(1)
         Loop
@@ -423,7 +423,7 @@ Module modNewSMS
 
         ' A time equal to now plus ten minutes is rejected too: at 14:00 the earliest accepted
         ' time is 1411. A later day passes without any time check.
-        If Ymd = Format(Now, "yyyyMMdd") And time <= Format(nowtime, "HHmm") Then
+        If Ymd = Format(Now, "yyyyMMdd") And Ymd & time <= Format(nowtime, "yyyyMMddHHmm") Then
             Msg("예약발송은 현재시간의 10분 후로 가능합니다", MessageBoxButtons.OK, MsgBoxStyle.OkCancel, "")
             YmdCheck = False
             Exit Function
