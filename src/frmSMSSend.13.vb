@@ -155,9 +155,9 @@ SkipChk:
                                 ' Accepts only the 010, 011 and 016 to 019 prefixes, with all
                                 ' three parts numeric.
                                 If Not (Trim(mHp1) = "" Or IsNumeric(mHp1) = False Or Not (Trim(mHp1) = "010" Or Trim(mHp1) = "011" Or Trim(mHp1) = "016" Or Trim(mHp1) = "017" Or Trim(mHp1) = "018" Or Trim(mHp1) = "019")) And Not (Trim(mHp2) = "" Or IsNumeric(mHp2) = False) And Not (Trim(mHp3) = "" Or IsNumeric(mHp3) = False) Then
-                                    ' CInt drops leading zeros in the middle part, e.g.
-                                    ' 01001234567 becomes "010-123-4567".
-                                    mTel1 = mHp1 & "-" & CInt(mHp2) & "-" & mHp3
+                                    ' The middle part is kept as text, e.g. 01001234567
+                                    ' becomes "010-0123-4567".
+                                    mTel1 = mHp1 & "-" & mHp2 & "-" & mHp3
                                     mSpinfo = strSname
                                     ' A name and number pair already in the grid is not written
                                     ' again.

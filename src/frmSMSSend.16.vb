@@ -157,7 +157,7 @@ Partial Public Class frmSMSSend
                     End If
 
                     If Itel = "" Then
-                        If dr0("wj_tel") <> "" Then
+                        If Trim(dr0("wj_tel") & "") <> "" Then
                             Dim arrStr = Replace(dr0("wj_tel"), "-", "")
                             arrStr = RemoveNonNumericChar(arrStr)
                             '1599-9999 같은 경우 체크하고 넘어가....
@@ -191,9 +191,9 @@ Partial Public Class frmSMSSend
                             ElseIf Trim(Optd) = "" Or IsNumeric(Optd) = False Then
                             ElseIf Trim(Otel) = "" Or IsNumeric(Otel) = False Then
                             Else
-                                ' CInt strips leading zeros from the middle part. For 01001234567
-                                ' the result is "010-123-4567".
-                                Itel = Opt & "-" & CInt(Optd) & "-" & Otel
+                                ' The middle part is kept as text. For 01001234567 the result is
+                                ' "010-0123-4567".
+                                Itel = Opt & "-" & Optd & "-" & Otel
                                 ' cl_chart is the primary key, so REPLACE keeps one row per chart.
                                 ' When a patient appears in several months, the later month's row
                                 ' wins.

@@ -132,7 +132,7 @@ Partial Public Class frmSMSSend
                         End If
 
                         If sTel = "" Then
-                            If ROW.Item("wj_tel") <> "" Then
+                            If Trim(ROW.Item("wj_tel") & "") <> "" Then
                                 sTemp1 = Replace(ROW.Item("wj_tel"), "-", "") : sTemp1 = RemoveNonNumericChar(sTemp1)
                                 ' A landline field is used only if it has at least 10 digits and
                                 ' its second digit is 1, as in 010...
@@ -171,7 +171,7 @@ Partial Public Class frmSMSSend
                                    (Trim(sNum(1)) = "" Or Not IsNumeric(sNum(1))) Or
                                    (Trim(sNum(2)) = "" Or Not IsNumeric(sNum(2)))) Then
 
-                                    sTel = sNum(0) & "-" & CInt(sNum(1)) & "-" & sNum(2)
+                                    sTel = sNum(0) & "-" & sNum(1) & "-" & sNum(2)
 
                                     StrSql = " REPLACE INTO codelist VALUES ( "
                                     StrSql = StrSql & " '" & MySqlHelper.EscapeString(sChart) & "', '" & MySqlHelper.EscapeString(sName) & "', "
