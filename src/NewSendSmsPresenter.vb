@@ -205,6 +205,7 @@ SELECT * FROM brsmslist WHERE sms_auto = {smsAuto} "
         End If
         If MSSQLConnection2(msCon, WSREC.Setup220, Trim(WSREC.Setup221), Dither1, Dither2) = False Then
             msCon = Nothing
+            If oCon.State = ConnectionState.Open Then oCon.Close()
             Return False
         End If
 

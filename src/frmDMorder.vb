@@ -157,7 +157,7 @@ Public Class frmDMorder
             strFont1 = "/fn""돋움""/fz""18""/fb1/fi0/fu0/fk0"
             strFont2 = "/fn""돋움""/fz""10""/fb1/fi0/fu0/fk0"
             strTitle = "/c" & strFont1 & " <     D       M       명     단     > " & " /n /n"
-            strHeader = "/l" & strFont2 & "출력일자 : " & Format(Date.Now, "yyyy-MM-dd") & "   (" & (sRow + 1) & " ~ " & (eRow + 1) & ")" & "/rPage: /pc//" & "/p"
+            strHeader = "/l" & strFont2 & "출력일자 : " & Format(Date.Now, "yyyy-MM-dd") & "   (" & (sRow + 1) & " ~ " & (eRow + 1) & ")" & "/rPage: /p//" & "/pc"
 
             With .PrintInfo
                 .Header = strTitle & strHeader
