@@ -256,10 +256,14 @@ Public Class DmTests
     ' D8: 사용자등록: add by 저장, update, save the grid, delete.
     <Fact>
     Public Sub D8_register_update_save_grid_and_delete_a_recipient()
+        Sql("UPDATE wj SET wj_juso = '서울 강남구' WHERE wj_chart = '00000101'")
+        Sql("UPDATE bh SET bh_etc1 = '02' WHERE bh_chart = '00000101'")
         ClickOnStrip(Dm.SuperTabItem2)   ' the 사용자등록 tab
         Enter(Dm.TxtCode, "101")   ' padded, then filled from wj
         Assert.Equal("00000101", Dm.TxtCode.Text)
         Assert.Equal("디엠가", Dm.TxtName.Text)
+        Assert.Equal("서울 강남구", Dm.TxtHJuso.Text)
+        Assert.Equal(1, Dm.CmbEtcHoching.SelectedIndex)   ' 호칭 02
         Dm.TxtEmail.Text = "dm@x.kr"
         Answering(DialogResult.OK, Sub() Press(crm.btnSave))
         Assert.Equal("dm@x.kr", Scalar("SELECT dm_email FROM dm WHERE dm_code = '0300000101'"))

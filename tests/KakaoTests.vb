@@ -316,6 +316,8 @@ Public Class KakaoTests
     Public Sub K9_Template_manager_new_list_edit_save_delete()
         Sql("DELETE FROM kakaobiztemplate WHERE kbt_code LIKE 'T9%'")
         Template("T905", "카톡수정전", "수정전")
+        Template("00000_98", "카톡중지", "중지")   ' a stopped template still holds its code
+        Sql("UPDATE kakaobiztemplate SET kbt_use = 'N' WHERE kbt_code = '00000_98'")
         Dim form = OpenKakao()
         Dim newCode = "", listed = False, edited = ""
         Manager(form, Sub(d)
@@ -332,7 +334,7 @@ Public Class KakaoTests
                           d.sprTemp.ActiveSheet.SetActiveCell(Row(d, "T905"), 0)
                           Yes(Sub() d.삭제ToolStripMenuItem.PerformClick())
                       End Sub)
-        Assert.StartsWith("00000_", newCode)
+        Assert.Equal("00000_99", newCode)
         Assert.True(listed)
         Assert.Equal("카톡수정전|수정전|예약확인|전화", edited)
         Dim saved = Sql("SELECT * FROM kakaobiztemplate WHERE kbt_code = 'T906'").Rows(0)

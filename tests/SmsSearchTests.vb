@@ -115,14 +115,14 @@ Public Class SmsSearchTests
     <InlineData(6)> <InlineData(7)> <InlineData(8)> <InlineData(9)> <InlineData(10)>
     <InlineData(11)> <InlineData(12)> <InlineData(13)> <InlineData(14)> <InlineData(15)>
     Public Sub S2_search_lists_our_patient_under_each_condition(n As Integer)
-        Patient("00000201", "문자일")
+        Patient("00000201", "문자일", hp:="010-0555-0201")   ' a middle part that begins with 0 keeps it
         Visit("00000201")
         Dim seen = SearchBy(n)
         Dim row = Assert.Single(RowsOf("00000201"))
         Assert.Empty(seen)
         Dim f = row.Split("|"c)
         Assert.Equal("문자일", f(1))
-        Assert.Equal("01055550201", f(2).Replace("-", ""))
+        Assert.Equal("01005550201", f(2).Replace("-", ""))
         If n = 6 Then Assert.Equal({"", Today, "103000"}, {f(4), f(5), f(6)}) ' 성별 stays empty
         If n = 12 OrElse n = 15 Then Assert.Equal({"46", "F"}, {f(3), f(4)})
     End Sub
@@ -255,6 +255,10 @@ Public Class SmsSearchTests
         Invoke("txt_Receive_Tel_KeyDown", New KeyEventArgs(Keys.Enter))
         sms.btnGunsuChk.PerformClick()
         Assert.Equal({"1", "1"}, {sms.txtSendCount1.Text, sms.txtSendCount2.Text})
+        ' A phrase put before a long message keeps all of the message.
+        sms.txtMessage.Text = New String("나"c, 120) : sms.txtMessage.SelectionStart = 0
+        InvokeOn(sms, "lab_SMS_Ment1_Click", EventArgs.Empty)
+        Assert.Equal(sms.lab_SMS_Ment1.Text & New String("나"c, 120), sms.txtMessage.Text)
     End Sub
 
     <Fact>

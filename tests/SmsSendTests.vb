@@ -75,6 +75,24 @@ Public Class SmsSendTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub S7_a_send_the_SMS_center_refuses_is_not_reported_as_sent()
+        Dim crm As frmCrmMain = Nothing
+        Dim frm = OpenSmsSend(crm)
+        gardeBex.My.MySettings.Default("SmsCenterServer") = "127.0.0.2"   ' nothing listens there
+        Try
+            WaitList(frm, "00000304|전송라|010-3010-0304")
+            frm.txtMessage.Text = "S7-" & Now.Ticks
+            frm.optnow.Checked = True
+            Dim seen = Answering(DialogResult.OK, Sub() frm.cmdSendAdd.PerformClick())
+            Assert.DoesNotContain(seen, Function(t) t.Contains("전송이 완료"))
+            Assert.Contains(seen, Function(t) t.Contains("전송하지 못했습니다"))
+        Finally
+            gardeBex.My.MySettings.Default("SmsCenterServer") = "127.0.0.1"
+            crm.Close()
+        End Try
+    End Sub
+
     <Theory, InlineData(False), InlineData(True)>
     Public Sub S8_single_message_from_the_host_reaches_the_three_places(reserved As Boolean)
         Dim stamp = "S8-" & Now.Ticks
