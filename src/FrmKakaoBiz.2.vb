@@ -9,7 +9,7 @@ Partial Public Class FrmKakaoBiz
     ''' Keeps at most one template checked and loads the text of the clicked template's Tag into
     ''' txtMessage.
     ''' </summary>
-    Private Sub chkTempList_itemCheckint(sender As Object, e As ItemCheckingEventArgs) Handles chkTempList.ItemChecking
+    Private Sub chkTempList_ItemChecking(sender As Object, e As ItemCheckingEventArgs) Handles chkTempList.ItemChecking
         Dim currentIndex = e.Index
         If Not isHandlingCheckEvent Then
             isHandlingCheckEvent = True

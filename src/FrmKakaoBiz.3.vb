@@ -463,10 +463,10 @@ Partial Public Class FrmKakaoBiz
 
         Dim Con As New SqlClient.SqlConnection
         Dim strDataSource As String
-        Dim strUserName As String
+        Dim strPort As String
 
 
-        ' Setup222 must hold at least "data source,user name". An empty setting splits to one
+        ' Setup222 must hold at least "data source,port". An empty setting splits to one
         ' element, and UBound 0 fails this check.
         Dim Setup222 As String() = Split(WSREC.Setup222, ",")
 
@@ -475,7 +475,7 @@ Partial Public Class FrmKakaoBiz
             Exit Sub
         Else
             strDataSource = Setup222(0)
-            strUserName = Setup222(1)
+            strPort = Setup222(1)
         End If
 
         ' The profile key is checked before any connection is opened, so a missing key costs no
@@ -487,7 +487,7 @@ Partial Public Class FrmKakaoBiz
 
         ' The database name comes from Setup220 and the trimmed password-side value from Setup221.
         ' On failure nothing is saved and the connection is dropped.
-        If MSSQLConnection2(Con, WSREC.Setup220, Trim(WSREC.Setup221), strDataSource, strUserName) = False Then
+        If MSSQLConnection2(Con, WSREC.Setup220, Trim(WSREC.Setup221), strDataSource, strPort) = False Then
             Con = Nothing
             Exit Sub
         End If

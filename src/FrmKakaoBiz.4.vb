@@ -210,8 +210,8 @@ Partial Class FrmKakaoBiz
 #End Region
 #Region "Control Function..."
     Public Sub ListPrint()
-        Dim tPri As PrintInfo
-        Dim objMarge As PrintMargin
+        Dim oPrintInfo As PrintInfo
+        Dim oPrintMargin As PrintMargin
         Dim Header As String = ""
         Dim Footer As String = ""
         Dim DateFont As String = ""
@@ -224,8 +224,8 @@ Partial Class FrmKakaoBiz
         End If
 
         With SV
-            tPri = New PrintInfo
-            objMarge = New PrintMargin
+            oPrintInfo = New PrintInfo
+            oPrintMargin = New PrintMargin
 
             If SV.RowCount = 0 Then
                 modCommon.Msg("인쇄할 데이터가 존재하지 않습니다.!!", MessageBoxButtons.OK, 1, "")

@@ -38,9 +38,9 @@ AND B.it_jinchal = {0}", Val(Jinchal))
         ' Any other enum value applies no sex filter.
         Select Case sexkind
             Case SearchKindOfSex.남자, SearchKindOfSex.여자
-                Dim stexStr As String
-                If sexkind = SearchKindOfSex.남자 Then stexStr = "M" Else stexStr = "F"
-                SQL = SQL & String.Format(" AND A.wj_sex = '{0}' ", stexStr)
+                Dim sexCode As String
+                If sexkind = SearchKindOfSex.남자 Then sexCode = "M" Else sexCode = "F"
+                SQL = SQL & String.Format(" AND A.wj_sex = '{0}' ", sexCode)
         End Select
 
         Return modCommon.My_SELECT(myCon, SQL, "")

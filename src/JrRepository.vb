@@ -41,9 +41,9 @@ WHERE C.jr_saup = '{5}' AND C.jr_dd >= '{6}' AND C.jr_dd <= '{7}' AND wj_etc5 <>
 
         Select Case sexkind
             Case SearchKindOfSex.남자, SearchKindOfSex.여자
-                Dim stexStr As String
-                If sexkind = SearchKindOfSex.남자 Then stexStr = "M" Else stexStr = "F"
-                mQuery = mQuery & String.Format(" AND A.wj_sex = '{0}' ", stexStr)
+                Dim sexCode As String
+                If sexkind = SearchKindOfSex.남자 Then sexCode = "M" Else sexCode = "F"
+                mQuery = mQuery & String.Format(" AND A.wj_sex = '{0}' ", sexCode)
         End Select
 
         Dim iRS As DataTable

@@ -192,18 +192,18 @@ SELECT * FROM brsmslist WHERE sms_auto = {smsAuto} "
         Dim msCon As New SqlClient.SqlConnection
         Dim SQL, S1 As String
         Dim DataID As Double
-        Dim Dither As String() = Split(WSREC.Setup222, ",")
-        If UBound(Dither) < 1 Then
+        Dim gatewayParts As String() = Split(WSREC.Setup222, ",")
+        If UBound(gatewayParts) < 1 Then
             Msg("SMS관련 설정(ServerSetup 159번)을 확인하세요", MessageBoxButtons.OK, 1, "")
             Return False
         End If
-        Dim Dither1 As String = Dither(0)
-        Dim Dither2 As String = Dither(1)
+        Dim scIp As String = gatewayParts(0)
+        Dim scPort As String = gatewayParts(1)
         If Server2Con(oCon) = False Then
             oCon = Nothing
             Return False
         End If
-        If MSSQLConnection2(msCon, WSREC.Setup220, Trim(WSREC.Setup221), Dither1, Dither2) = False Then
+        If MSSQLConnection2(msCon, WSREC.Setup220, Trim(WSREC.Setup221), scIp, scPort) = False Then
             msCon = Nothing
             If oCon.State = ConnectionState.Open Then oCon.Close()
             Return False
@@ -288,11 +288,11 @@ SELECT * FROM brsmslist WHERE sms_auto = {smsAuto} "
             ElseIf dR("sms_reserve") = "2" Then 'sms_reserve Y일경우 sms_sendymd 값 읽어서 sms 예약전송훈다.
                 reserved = "Y"
             End If
-            Dim Dither = Split(WSREC.Setup219, ",")
-            If UBound(Dither) < 2 Then
+            Dim siteParts = Split(WSREC.Setup219, ",")
+            If UBound(siteParts) < 2 Then
                 Return False
             End If
-            Dim branchNo As String = Dither(2) '단축번호
+            Dim branchNo As String = siteParts(2) '단축번호
             If sdDate.Length = 8 Then
                 sdDate += "120000"   '정시
             ElseIf sdDate.Length <> 14 And sdDate.Length <> 8 Then 'sms상대

@@ -5,7 +5,7 @@ Public Class SelectGubun
     ''' Compares as numbers, so an empty start counts as 0 and passes. It only warns and returns
     ''' nothing, so the caller carries on either way.
     ''' </summary>
-    Public Shared Sub StrartEbdAgeSize(startAge As String, endAge As String)
+    Public Shared Sub StartEndAgeSize(startAge As String, endAge As String)
         If Val(Trim(startAge)) > Val(Trim(endAge)) Then
             modCommon.Msg("시작생년월일이 종료생년월일보다 더 큽니다.!!", MessageBoxButtons.OK, 1, "")
         End If

@@ -114,14 +114,14 @@ Public Class SmsSeekController : Implements IsmsSeek
 
                         If mobile = "" Then
                             If (dtr1("wj_tel") & "") <> "" Then
-                                Dim Pbxused As String = Replace(dtr1("wj_tel"), "-", "")
-                                Pbxused = Replace(Pbxused, ".", "")
-                                Pbxused = Replace(Pbxused, "/", "")
-                                Pbxused = Replace(Pbxused, ",", "")
-                                Pbxused = Replace(Pbxused, " ", "")
+                                Dim ltel As String = Replace(dtr1("wj_tel"), "-", "")
+                                ltel = Replace(ltel, ".", "")
+                                ltel = Replace(ltel, "/", "")
+                                ltel = Replace(ltel, ",", "")
+                                ltel = Replace(ltel, " ", "")
 
-                                If Len(Pbxused) >= 10 And Mid(Pbxused, 2, 1) = "1" Then
-                                    mobile = Pbxused
+                                If Len(ltel) >= 10 And Mid(ltel, 2, 1) = "1" Then
+                                    mobile = ltel
                                 End If
                             End If
                         End If

@@ -56,9 +56,9 @@ ANd wj_birthday <= '{1}'", MySqlHelper.EscapeString(startBirth), MySqlHelper.Esc
 
         Select Case sexkind
             Case SearchKindOfSex.남자, SearchKindOfSex.여자
-                Dim stexStr As String
-                If sexkind = SearchKindOfSex.남자 Then stexStr = "M" Else stexStr = "F"
-                SQL = SQL & String.Format(" And wj_sex = '{0}' ", stexStr)
+                Dim sexCode As String
+                If sexkind = SearchKindOfSex.남자 Then sexCode = "M" Else sexCode = "F"
+                SQL = SQL & String.Format(" And wj_sex = '{0}' ", sexCode)
         End Select
 
         SQL = SQL & " ORDER BY wj_chart "

@@ -721,7 +721,7 @@ Public Class frmCrmMain
                     '제외시킴
                     '##################################################################
                     Dim intRCnt As Integer = 0
-                    Dim NObject As New List(Of Integer)
+                    Dim emptyRows As New List(Of Integer)
                     Do
                         If intRCnt > 0 Then
                             If intRCnt >= .RowCount Then
@@ -736,13 +736,13 @@ Public Class frmCrmMain
                         If Trim(CStr(.Cells(intRCnt, .Columns("name").Index).Value)) = "" Or
                            Trim(CStr(.Cells(intRCnt, .Columns("phone").Index).Value)) = "" Then
 
-                            NObject.Add(intRCnt)
+                            emptyRows.Add(intRCnt)
                         End If
 
                         intRCnt += 1
                     Loop
-                    For i As Integer = 0 To NObject.Count - 1
-                        .Rows(NObject(i)).Visible = False
+                    For i As Integer = 0 To emptyRows.Count - 1
+                        .Rows(emptyRows(i)).Visible = False
                     Next
                     .RowCount = .GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data) + 1
                     frmSMSSend.lblGunsu.Text = CStr(.RowCount)

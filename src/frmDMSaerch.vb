@@ -2,12 +2,12 @@ Imports FarPoint.Win.Spread
 Imports pelnodexModCommon.modCommon
 
 Public Class frmDMSaerch
-    Private _frmDMreferencet As frmDMreference ' 전역 변수 선언
+    Private _frmDMreference As frmDMreference ' 전역 변수 선언
 
     ' 생성자
     Public Sub New(frmDMreference As frmDMreference)
         Me.InitializeComponent()
-        _frmDMreferencet = frmDMreference
+        _frmDMreference = frmDMreference
     End Sub
 
     Private Sub txt_chartnum_KeyDown(sender As Object, e As KeyEventArgs) Handles txt_code.KeyDown
@@ -25,13 +25,13 @@ Public Class frmDMSaerch
 
 
     Private Sub spr_Search_CellDoubleClick(sender As Object, e As CellClickEventArgs) Handles spr_Search.CellDoubleClick
-        _frmDMreferencet.TxtCode.Text = spr_Search_Sheet1.Cells(e.Row, 1).Value
-        _frmDMreferencet.TxtName.Text = spr_Search_Sheet1.Cells(e.Row, 3).Value
+        _frmDMreference.TxtCode.Text = spr_Search_Sheet1.Cells(e.Row, 1).Value
+        _frmDMreference.TxtName.Text = spr_Search_Sheet1.Cells(e.Row, 3).Value
         ' The hidden column holds the birth date as yyyyMMdd, for example "19850312" gives 1985,
         ' 03 and 12.
-        _frmDMreferencet.CmbYear.Text = Mid$(spr_Search_Sheet1.Cells(e.Row, 4).Value, 1, 4)
-        _frmDMreferencet.cmbMonth.Text = Mid$(spr_Search_Sheet1.Cells(e.Row, 4).Value, 5, 2)
-        _frmDMreferencet.cmbDay.Text = Mid$(spr_Search_Sheet1.Cells(e.Row, 4).Value, 7, 2)
+        _frmDMreference.CmbYear.Text = Mid$(spr_Search_Sheet1.Cells(e.Row, 4).Value, 1, 4)
+        _frmDMreference.cmbMonth.Text = Mid$(spr_Search_Sheet1.Cells(e.Row, 4).Value, 5, 2)
+        _frmDMreference.cmbDay.Text = Mid$(spr_Search_Sheet1.Cells(e.Row, 4).Value, 7, 2)
 
 
         ' 작업 완료후 폼 닫기

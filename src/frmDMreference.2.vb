@@ -54,11 +54,10 @@ Partial Public Class frmDMreference
 
     Private Sub txt_Schart_ButtonCustomClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSchart.ButtonCustomClick
         Dim strChartNo As String = ""
-        Dim frm As Object
-        frm = New Object
-        frm = DllReflection("cspSeek.dll", "clsSeek")
+        Dim ObjSeek As Object
+        ObjSeek = DllReflection("cspSeek.dll", "clsSeek")
         ' This call is late-bound on an Object, which compiles only because Option Strict is Off.
-        frm.InjukSearch(WSREC, myCon, "차트번호", strChartNo, "") '//clsSeek
+        ObjSeek.InjukSearch(WSREC, myCon, "차트번호", strChartNo, "") '//clsSeek
 
         ' A blank or all-space result leaves the current start chart number unchanged.
         If Trim(strChartNo) <> "" Then
@@ -73,10 +72,9 @@ Partial Public Class frmDMreference
     ''' </summary>
     Private Sub txt_Echart_ButtonCustomClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEchart.ButtonCustomClick
         Dim strChartNo As String = ""
-        Dim frm As Object
-        frm = New Object
-        frm = DllReflection("cspSeek.dll", "clsSeek")
-        frm.InjukSearch(WSREC, myCon, "차트번호", strChartNo, "") '//clsSeek
+        Dim ObjSeek As Object
+        ObjSeek = DllReflection("cspSeek.dll", "clsSeek")
+        ObjSeek.InjukSearch(WSREC, myCon, "차트번호", strChartNo, "") '//clsSeek
 
         ' A blank or all-space result leaves the current end chart number unchanged.
         If Trim(strChartNo) <> "" Then

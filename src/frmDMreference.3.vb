@@ -216,24 +216,24 @@ Partial Public Class frmDMreference
         Dim code As String = ""
         Dim seekname As String = ""
 
-        Dim pgmID = DllReflection("pelnodexSeek.dll", "clsSeek")
+        Dim ObjSeek = DllReflection("pelnodexSeek.dll", "clsSeek")
 
         ' The first two characters of the business selection are used as an index into WKSREC. An
         ' index outside that array raises the exception caught below, and the search is abandoned.
-        Dim ssa As String = Microsoft.VisualBasic.Left(com_Saup.Text, 2)
+        Dim saup As String = Microsoft.VisualBasic.Left(com_Saup.Text, 2)
 
         Dim pgm As String = "Y"
 
-        If Val(ssa) > 0 Then
+        If Val(saup) > 0 Then
             Try
-                If WKSREC(Val(ssa)).kSetup11 = "Y" Then pgm = "H"
+                If WKSREC(Val(saup)).kSetup11 = "Y" Then pgm = "H"
             Catch ex As Exception
                 Msg("사업자를 확인해주세요.", MessageBoxButtons.OK, 1, "")
                 Exit Sub
             End Try
         End If
 
-        pgmID.SkSearch(WSREC, myCon, pgm, code, seekname)
+        ObjSeek.SkSearch(WSREC, myCon, pgm, code, seekname)
 
         ' An empty code means nothing was chosen in the search.
         If Trim(code) <> "" Then
@@ -258,9 +258,9 @@ Partial Public Class frmDMreference
         Dim code As String = ""
         Dim seekymd As String = ""
 
-        Dim pgmID = DllReflection("pelnodexSeek.dll", "clsSeek")
+        Dim ObjSeek = DllReflection("pelnodexSeek.dll", "clsSeek")
 
-        Dim ssa As String = Microsoft.VisualBasic.Left(com_Saup.Text, 2)
+        Dim saup As String = Microsoft.VisualBasic.Left(com_Saup.Text, 2)
 
         Dim pgm As String = "Y"
 
@@ -268,15 +268,15 @@ Partial Public Class frmDMreference
         ' date.
         seekymd = Replace(dt_ymd.Text, "-", "")
 
-        If Val(ssa) > 0 Then
+        If Val(saup) > 0 Then
             Try
-                If WKSREC(Val(ssa)).kSetup11 = "Y" Then pgm = "H"
+                If WKSREC(Val(saup)).kSetup11 = "Y" Then pgm = "H"
             Catch ex As Exception
                 Msg("사업자를 확인해주세요.", MessageBoxButtons.OK, 1, "")
                 Exit Sub
             End Try
         End If
-        pgmID.YsSearch(WSREC, myCon, "", "", code, pgm)
+        ObjSeek.YsSearch(WSREC, myCon, "", "", code, pgm)
 
         If Trim(code) <> "" Then
             Dim sp As SheetView = SprCode.Sheets(0)
@@ -334,10 +334,10 @@ Partial Public Class frmDMreference
     Private Sub btn_chart_Click(sender As Object, e As EventArgs) Handles CmdChart.Click
         Dim Gcode As String = ""
 
-        Dim PTR As New Object
-        PTR = DllReflection("pelnodexSeek.dll", "clsSeek")
+        Dim ObjSeek As Object
+        ObjSeek = DllReflection("pelnodexSeek.dll", "clsSeek")
 
-        PTR.InjukSearch(WSREC, myCon, "수진자명", Gcode, "")
+        ObjSeek.InjukSearch(WSREC, myCon, "수진자명", Gcode, "")
 
         If Trim(Gcode) <> "" Then
 
@@ -358,10 +358,10 @@ Partial Public Class frmDMreference
         Dim GJuso As String = ""
         Dim GBunji As String = ""
 
-        Dim PTR As New Object
-        PTR = DllReflection("pelnodexSeek.dll", "clsSeek")
+        Dim ObjSeek As Object
+        ObjSeek = DllReflection("pelnodexSeek.dll", "clsSeek")
 
-        PTR.PTSearch(WSREC, myCon, "코드", Gcode, "", "", seekname, GJuso, "", GBunji, "")
+        ObjSeek.PTSearch(WSREC, myCon, "코드", Gcode, "", "", seekname, GJuso, "", GBunji, "")
 
 
         ' These fields are assigned only when the search returns a code, so a cancelled search
@@ -381,10 +381,10 @@ Partial Public Class frmDMreference
         Dim GJuso As String = ""
         Dim GBunji As String = ""
 
-        Dim PTR As New Object
-        PTR = DllReflection("pelnodexSeek.dll", "clsSeek")
+        Dim ObjSeek As Object
+        ObjSeek = DllReflection("pelnodexSeek.dll", "clsSeek")
 
-        PTR.PTSearch(WSREC, myCon, "코드", Gcode, "", "", seekname, GJuso, "", GBunji, "")
+        ObjSeek.PTSearch(WSREC, myCon, "코드", Gcode, "", "", seekname, GJuso, "", GBunji, "")
 
         ' As with the home address, a cancelled search keeps these fields.
         If Trim(Gcode) <> "" Then
@@ -405,26 +405,26 @@ Partial Public Class frmDMreference
     Private Sub txt_SName_ButtonCustomClick(sender As Object, e As EventArgs) Handles txt_SName.ButtonCustomClick, txt_EName.ButtonCustomClick
 
         Dim Gcode As String = ""
-        Dim PTR As Object = DllReflection("pelnodexSeek.dll", "clsSeek")
+        Dim ObjSeek As Object = DllReflection("pelnodexSeek.dll", "clsSeek")
         ' Index 0 searches by patient name and 1 by insured person's name. Any other index,
         ' including no selection, does nothing.
         Select Case com_Namegubun.SelectedIndex
 
             Case 0 ' 수진자명
-                PTR.InjukSearch(WSREC, myCon, "수진자명", Gcode, "")
+                ObjSeek.InjukSearch(WSREC, myCon, "수진자명", Gcode, "")
 
                 If Trim(Gcode) <> "" Then
                     sender.Text = Mid(Gcode, 11)
                 End If
 
             Case 1
-                PTR.InjukSearch(WSREC, myCon, "피보험자성명", Gcode, "")
+                ObjSeek.InjukSearch(WSREC, myCon, "피보험자성명", Gcode, "")
                 If Trim(Gcode) <> "" Then
                     sender.Text = Mid(Gcode, 11)
                 End If
 
         End Select
-        PTR = Nothing
+        ObjSeek = Nothing
 
     End Sub
 #End Region

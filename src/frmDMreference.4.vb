@@ -210,7 +210,7 @@ Partial Public Class frmDMreference
     ''' <summary>
     ''' The month list is enabled and filled only after a year is chosen.
     ''' </summary>
-    Private Sub cmb_ages_YY_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbYear.SelectedIndexChanged
+    Private Sub CmbYear_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbYear.SelectedIndexChanged
 
         If CmbYear.Text <> "" Then
             cmbMonth.Enabled = True
@@ -218,7 +218,7 @@ Partial Public Class frmDMreference
         End If
 
     End Sub
-    Private Sub cmb_ages_MM_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbMonth.SelectedValueChanged
+    Private Sub cmbMonth_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbMonth.SelectedValueChanged
 
 
         If cmbMonth.Text <> "" Then

@@ -327,9 +327,9 @@ Partial Public Class frmDMreference
         Return blnRtn
     End Function
     Private Sub txt_sLocal_ButtonCustomClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_sLocal.ButtonCustomClick
-        Dim rtn As Object = DllReflection("pelnodexSeek.dll", "clsSeek")
+        Dim ObjSeek As Object = DllReflection("pelnodexSeek.dll", "clsSeek")
         Dim DBCode As String = ""
-        Call rtn.PTSearch(WSREC, myCon, "", DBCode)
+        Call ObjSeek.PTSearch(WSREC, myCon, "", DBCode)
         ' DBCode is filled by the lookup call. When it stays empty, the box is left unchanged.
         If DBCode <> "" Then
             If Len(DBCode) = 5 Then
@@ -345,9 +345,9 @@ Partial Public Class frmDMreference
     End Sub
 
     Private Sub txt_eLocal_ButtonCustomClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_eLocal.ButtonCustomClick
-        Dim rtn As Object = DllReflection("pelnodexSeek.dll", "clsSeek")
+        Dim ObjSeek As Object = DllReflection("pelnodexSeek.dll", "clsSeek")
         Dim DBCode As String = ""
-        Call rtn.PTSearch(WSREC, myCon, "", DBCode)
+        Call ObjSeek.PTSearch(WSREC, myCon, "", DBCode)
         If DBCode <> "" Then
             If Len(DBCode) = 5 Then
                 txt_eLocal.Text = DBCode

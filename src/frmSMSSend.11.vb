@@ -64,7 +64,7 @@ Partial Public Class frmSMSSend
 
         Dim txt As String = ""
         Dim sendName As String = ""
-        Dim sbj As String = ""
+        Dim reserveYmdTime As String = ""
         Dim reserveymd As Date
         Dim chk_Count As Integer
 
@@ -80,7 +80,7 @@ Partial Public Class frmSMSSend
         Dim ValidPhone As New List(Of String)
         Dim ValidChartNo As New List(Of String)
         Dim Validsname As New List(Of String)
-        Dim ValidDaysv As New List(Of String)
+        Dim UniquePhone As New List(Of String)
         Dim ValidReserveHour As New List(Of String)
         Dim ValidReserveDays As New List(Of String)
         Dim Validment01 As New List(Of String)
@@ -152,7 +152,7 @@ Partial Public Class frmSMSSend
 
             For Each i As String In ValidPhone
                 If xh.Add(i) Then
-                    ValidDaysv.Add(i)
+                    UniquePhone.Add(i)
                     ValidChartNo.Add(ChartNo(sChk))
                     Validsname.Add(sName(sChk))
                     Validment01.Add(ment01(sChk))
@@ -172,13 +172,13 @@ Partial Public Class frmSMSSend
 
             'display to spread
             If chkNotDuplicate.Checked = True Then
-                chk_Count = ValidDaysv.Count - 1
+                chk_Count = UniquePhone.Count - 1
                 With sprWaitList.Sheets(0)
                     .RowCount = 0
                     .RowCount = chk_Count + 1
                     For ii As Integer = 0 To chk_Count
                         CellX(sprWaitList.Sheets(0), ii, "name").Value = Validsname(ii)
-                        CellX(sprWaitList.Sheets(0), ii, "phone").Value = ValidDaysv(ii)
+                        CellX(sprWaitList.Sheets(0), ii, "phone").Value = UniquePhone(ii)
                         CellX(sprWaitList.Sheets(0), ii, "ment01").Value = Validment01(ii)
                         CellX(sprWaitList.Sheets(0), ii, "ment02").Value = Validment02(ii)
                         CellX(sprWaitList.Sheets(0), ii, "예약날짜").Value = ValidReserveDays(ii)
@@ -222,7 +222,7 @@ Partial Public Class frmSMSSend
                     Continue For
                 End If
 
-                sbj = CellX(sheet, ii, "예약날짜").Value & CellX(sheet, ii, "예약시간").Value
+                reserveYmdTime = CellX(sheet, ii, "예약날짜").Value & CellX(sheet, ii, "예약시간").Value
 
                 txt = Replace(txtMessage.Text, "[NAME]", sheet.Cells(ii, sheet.Columns("name").Index).Value)
                 txt = Replace(txt, "[송신자]", txtSendName.Text)
@@ -230,9 +230,9 @@ Partial Public Class frmSMSSend
                 txt = Replace(txt, "[멘트2]", sheet.Cells(ii, sheet.Columns("ment02").Index).Value)
                 txt = Replace(txt, "[광고]", "(광고)")
                 txt = Replace(txt, "[무료수신거부]", "무료수신거부 : 0800000000")
-                txt = Replace(txt, "[예약날짜]", Strings.Left(sbj, 4) & "년 " & Mid(sbj, 5, 2) & "월 " & Mid(sbj, 7, 2) & "일")
+                txt = Replace(txt, "[예약날짜]", Strings.Left(reserveYmdTime, 4) & "년 " & Mid(reserveYmdTime, 5, 2) & "월 " & Mid(reserveYmdTime, 7, 2) & "일")
 
-                txt = Replace(txt, "[예약시간]", Mid(sbj, 9, 2) & "시 " & Mid(sbj, 11, 2) & "분")
+                txt = Replace(txt, "[예약시간]", Mid(reserveYmdTime, 9, 2) & "시 " & Mid(reserveYmdTime, 11, 2) & "분")
 
                 sendName = txtSendName.Text
 

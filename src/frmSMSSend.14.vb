@@ -169,11 +169,11 @@ Partial Public Class frmSMSSend
                         End If
 
                         If szTel = "" AndAlso rows.Item("wj_tel") <> "" Then
-                            Dim astr As String
+                            Dim ltel As String
 
-                            astr = Replace(rows.Item("wj_tel"), "-", "")
-                            astr = RemoveNonNumericChar(astr)
-                            If (Len(astr) >= 10) And (Mid(astr, 2, 1) = "1") Then szTel = astr
+                            ltel = Replace(rows.Item("wj_tel"), "-", "")
+                            ltel = RemoveNonNumericChar(ltel)
+                            If (Len(ltel) >= 10) And (Mid(ltel, 2, 1) = "1") Then szTel = ltel
                         End If
 
                         Dim szName As String = Trim(rows.Item("wj_suname") & "")

@@ -18,7 +18,7 @@ Partial Public Class frmSMSSend
     Public Sub YsSeek(ByVal Code As String, ByVal Ymd As String, ByVal SprCode As Object, ByVal Hanbang As Boolean)
 
         Dim Tmp_Rec As DataTable
-        Dim SqlQry, Tmp_File As String
+        Dim SqlQry, tableName As String
 
         Dim Rowcnt As Long
         Dim tmpSheet As Object
@@ -26,12 +26,12 @@ Partial Public Class frmSMSSend
 
         ' Only these two fixed names ever reach the table name in the query text.
         If Hanbang = True Then
-            Tmp_File = "hjk"
+            tableName = "hjk"
         Else
-            Tmp_File = "jk"
+            tableName = "jk"
         End If
 
-        SqlQry = $" SELECT jk_kormyung FROM {Tmp_File} "
+        SqlQry = $" SELECT jk_kormyung FROM {tableName} "
         ' Appending "" turns a Nothing code or date into an empty string before escaping.
         SqlQry += " WHERE  jk_code = '" & MySqlHelper.EscapeString(Code & "") & "'  "
         ' Only rows dated on or before Ymd are read, newest first.

@@ -38,64 +38,64 @@ Partial Public Class frmSMSSend
 
         Dim Query0 As String
         Dim Dt0 As DataTable
-        Dim Scd As String
-        Dim Ecd As String
+        Dim sDD As String
+        Dim eDD As String
         Dim chart As String
         Dim jhang As Integer
         Dim cnt As Integer
         Dim cnt2 As Integer
-        Dim Hphone As String
+        Dim yearMonth As String
         Dim Itel As String
-        Dim Opt As String
-        Dim Optd As String
-        Dim Otel As String
-        Dim Stnd As String
-        Dim Csd As Integer
-        Dim Ced As Integer
-        Dim Job As String
+        Dim hp1 As String
+        Dim hp2 As String
+        Dim hp3 As String
+        Dim curYmd As String
+        Dim curYear As Integer
+        Dim curMonth As Integer
+        Dim jrTable As String
         Dim Email As String
         Dim Suname As String
         Dim esc As Func(Of String, String) = Function(v) MySqlHelper.EscapeString(v & "")
         
         Dim strCodeJumin As String
         Dim sthan As Boolean = GetHanbangBySaup(Saup)
-        Stnd = Symd
+        curYmd = Symd
         
         ' Comparing the first six characters as strings works only while both dates are
         ' fixed-width YYYYMMDD digits.
-        Do Until Strings.Left(Stnd, 6) > Strings.Left(Eymd, 6)
+        Do Until Strings.Left(curYmd, 6) > Strings.Left(Eymd, 6)
             
 
-            Csd = CInt(Strings.Left(Stnd, 4))
-            Ced = CInt(Mid(Stnd, 5, 2))
+            curYear = CInt(Strings.Left(curYmd, 4))
+            curMonth = CInt(Mid(curYmd, 5, 2))
 
             ' Only the first month starts at the day from Symd and only the last month stops at
             ' the day from Eymd. Middle months take 01 to 31. For 20240115 to 20240310 this gives
             ' Jan 15-31, Feb 01-31 and Mar 01-10.
-            If Strings.Left(Stnd, 6) = Strings.Left(Symd, 6) Then
-                Scd = Mid(Symd, 7, 2)
-                If Strings.Left(Stnd, 6) = Strings.Left(Eymd, 6) Then
-                    Ecd = Mid(Eymd, 7, 2)
+            If Strings.Left(curYmd, 6) = Strings.Left(Symd, 6) Then
+                sDD = Mid(Symd, 7, 2)
+                If Strings.Left(curYmd, 6) = Strings.Left(Eymd, 6) Then
+                    eDD = Mid(Eymd, 7, 2)
                 Else
-                    Ecd = "31"
+                    eDD = "31"
                 End If
 
-            ElseIf Strings.Left(Stnd, 6) = Strings.Left(Eymd, 6) Then
-                Scd = "01"
-                Ecd = Mid(Eymd, 7, 2)
+            ElseIf Strings.Left(curYmd, 6) = Strings.Left(Eymd, 6) Then
+                sDD = "01"
+                eDD = Mid(Eymd, 7, 2)
             Else
-                Scd = "01"
-                Ecd = "31"
+                sDD = "01"
+                eDD = "31"
             End If
             
             ' Visits are stored in one table per month, named "jr" plus YYYYMM, so the search runs
             ' one query per month in the range.
-            Job = "jr" & Strings.Left(Stnd, 6)
+            jrTable = "jr" & Strings.Left(curYmd, 6)
             ' The guardian's phone replaces the patient's mobile only when a bohojalist row has
             ' bo_sms = '1'.
             Query0 = " SELECT DISTINCT jr_chart AS chart, wj_suname, wj_email, wj_hptel, wj_tel, " & Decryptsql("wj_jumin", "wj_jumin") & ", wj_enctype,
               (case when wj_chart = bo_chart and bo_sms = '1' then bo_tel else wj_hptel end) as tel "
-            Query0 &= " FROM " & Job & ", " & WSREC.DBDir & "." & String.Format("wj left join {0}.bohojalist on wj_chart = bo_chart and bo_sms = '1' ", WSREC.DBDir) & " "
+            Query0 &= " FROM " & jrTable & ", " & WSREC.DBDir & "." & String.Format("wj left join {0}.bohojalist on wj_chart = bo_chart and bo_sms = '1' ", WSREC.DBDir) & " "
             Query0 &= " WHERE jr_chart = wj_chart " & "" & " AND wj_etc5 <> '1' "
 
             Query0 &= " AND jr_saup = '" & esc(Saup) & "' "
@@ -105,8 +105,8 @@ Partial Public Class frmSMSSend
             If Trim(Weibgu) <> "0" Then Query0 &= " AND jr_weibgu = '" & esc(Weibgu) & "' "
             If Trim(Jinchal) <> "00" Then Query0 &= " AND jr_jinchal = '" & esc(Jinchal) & "' "
 
-            Query0 &= " AND jr_dd >= '" & esc(Scd) & "' "
-            Query0 &= " AND jr_dd <= '" & esc(Ecd) & "' "
+            Query0 &= " AND jr_dd >= '" & esc(sDD) & "' "
+            Query0 &= " AND jr_dd <= '" & esc(eDD) & "' "
 
             ' With Stat "1", only the first three postcode characters are compared, and chkPostAll
             ' removes the postcode filter. Otherwise the full postcode is compared.
@@ -158,11 +158,11 @@ Partial Public Class frmSMSSend
 
                     If Itel = "" Then
                         If Trim(dr0("wj_tel") & "") <> "" Then
-                            Dim arrStr = Replace(dr0("wj_tel"), "-", "")
-                            arrStr = RemoveNonNumericChar(arrStr)
+                            Dim ltel = Replace(dr0("wj_tel"), "-", "")
+                            ltel = RemoveNonNumericChar(ltel)
                             '1599-9999 같은 경우 체크하고 넘어가....
-                            If Len(arrStr) >= 10 And Mid(arrStr, 2, 1) = "1" Then
-                                Itel = arrStr
+                            If Len(ltel) >= 10 And Mid(ltel, 2, 1) = "1" Then
+                                Itel = ltel
                             End If
                         End If
                     End If
@@ -176,24 +176,24 @@ Partial Public Class frmSMSSend
                             ' Ten digits split 3-3-4 and anything else splits 3-4-4. For
                             ' 0101234567 this gives 010, 123, 4567.
                             If Len(Itel) = 10 Then
-                                Opt = Strings.Left(Itel, 3)
-                                Optd = Mid(Itel, 4, 3)
-                                Otel = Mid(Itel, 7, 4)
+                                hp1 = Strings.Left(Itel, 3)
+                                hp2 = Mid(Itel, 4, 3)
+                                hp3 = Mid(Itel, 7, 4)
                             Else
-                                Opt = Strings.Left(Itel, 3)
-                                Optd = Mid(Itel, 4, 4)
-                                Otel = Mid(Itel, 8, 4)
+                                hp1 = Strings.Left(Itel, 3)
+                                hp2 = Mid(Itel, 4, 4)
+                                hp3 = Mid(Itel, 8, 4)
                             End If
             
                             ' The empty branches drop the number. Only the listed mobile prefixes
                             ' with numeric parts reach codelist.
-                            If Trim(Opt) = "" Or IsNumeric(Opt) = False Or Not (Trim(Opt) = "010" Or Trim(Opt) = "011" Or Trim(Opt) = "016" Or Trim(Opt) = "017" Or Trim(Opt) = "018" Or Trim(Opt) = "019") Then
-                            ElseIf Trim(Optd) = "" Or IsNumeric(Optd) = False Then
-                            ElseIf Trim(Otel) = "" Or IsNumeric(Otel) = False Then
+                            If Trim(hp1) = "" Or IsNumeric(hp1) = False Or Not (Trim(hp1) = "010" Or Trim(hp1) = "011" Or Trim(hp1) = "016" Or Trim(hp1) = "017" Or Trim(hp1) = "018" Or Trim(hp1) = "019") Then
+                            ElseIf Trim(hp2) = "" Or IsNumeric(hp2) = False Then
+                            ElseIf Trim(hp3) = "" Or IsNumeric(hp3) = False Then
                             Else
                                 ' The middle part is kept as text. For 01001234567 the result is
                                 ' "010-0123-4567".
-                                Itel = Opt & "-" & Optd & "-" & Otel
+                                Itel = hp1 & "-" & hp2 & "-" & hp3
                                 ' cl_chart is the primary key, so REPLACE keeps one row per chart.
                                 ' When a patient appears in several months, the later month's row
                                 ' wins.
@@ -209,8 +209,8 @@ Partial Public Class frmSMSSend
                     jhang = jhang + 1
                     ' Progress restarts at 0 for each month.
                     probStat.Value = jhang / cnt2 * 100
-                    Hphone = CStr(Csd) & "년" & CStr(Ced)
-                    probStat.text = Hphone & "월 검색중"
+                    yearMonth = CStr(curYear) & "년" & CStr(curMonth)
+                    probStat.text = yearMonth & "월 검색중"
 
                 Next
             End With
@@ -219,15 +219,15 @@ Nextj1:
             Dt0 = Nothing
             
         
-            Ced = Ced + 1
-            If Ced > 12 Then
-                Csd = Csd + 1
-                Ced = 1
+            curMonth = curMonth + 1
+            If curMonth > 12 Then
+                curYear = curYear + 1
+                curMonth = 1
             End If
             
             ' Every month after the first starts at day 01. Month 12 rolls over to January of the
             ' next year.
-            Stnd = Format(Csd, "0000") & Format(Ced, "00") & "01"
+            curYmd = Format(curYear, "0000") & Format(curMonth, "00") & "01"
         Loop
 
         ' New rows are added after the rows already in the grid.

@@ -21,7 +21,7 @@ Partial Public Class frmSMSSend
     ''' </summary>
     Public Sub YebangSeek(ByVal Symd As String, ByVal Eymd As String, ByVal Jupjong As String, ByVal sprList As Object, ByVal probStat As Object)
         Dim i As Integer
-        Dim aa As String = ""
+        Dim chartNo As String = ""
         Dim tel As String = ""
         Dim nm As String = ""
         Dim JucminNo As String = ""
@@ -85,7 +85,7 @@ Partial Public Class frmSMSSend
                     Exit Sub
                 End If
 
-                aa = Trim(ROW.Item("Chart") & "")
+                chartNo = Trim(ROW.Item("Chart") & "")
                 If Trim(ROW.Item("tel") & "") <> "" And Trim(ROW.Item("tel") & "") <> "0" Then
                     tel = Trim(ROW.Item("tel") & "")
                 Else
@@ -146,7 +146,7 @@ Partial Public Class frmSMSSend
                                 ' The duplicate check uses the formatted number. When it matches,
                                 ' i does not advance and no row is written.
                                 If SmsDuplicate(sprList, nm, tel) = False Then
-                                    .cells(i, 1).value = aa
+                                    .cells(i, 1).value = chartNo
                                     .cells(i, 2).value = nm
                                     .cells(i, 3).value = tel
                                     i = i + 1

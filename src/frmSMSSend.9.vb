@@ -222,7 +222,7 @@ Partial Public Class frmSMSSend
 
         Dim DtTable As DataTable
         Dim SQL As String
-        Dim g_Millenium As String
+        Dim patientAge As String
 
         Dim Jdate As String
         Dim iSYear, iSMonth As Integer
@@ -365,13 +365,13 @@ Partial Public Class frmSMSSend
 
                     ' Age is taken from the first 8 characters of the decrypted jumin against
                     ' today as yyyyMMdd.
-                    g_Millenium = AgeGineung.GetAgeCalculate(Strings.Left(jumin, 8), CurrentDay)
+                    patientAge = AgeGineung.GetAgeCalculate(Strings.Left(jumin, 8), CurrentDay)
 
                     Select Case AgeKind
                         Case SearchKindOfAge.전체
                             If modCommon.BaseListR.개인정보동의.서면수취 OrElse UCase(modCommon.WSREC.Setup137) <> "Y" OrElse keys.Contains(Juminback) Then
 
-                                AgeGineung.InsertTestHpPhone(codeStorage, Hptel, Chart, SName, wjEmail, g_Millenium, nameSex)
+                                AgeGineung.InsertTestHpPhone(codeStorage, Hptel, Chart, SName, wjEmail, patientAge, nameSex)
 
 
                             End If
@@ -381,7 +381,7 @@ Partial Public Class frmSMSSend
                             If AgeGineung.OddOrEvenCheckFromBirthday(SDate_MMDD, AgeKind) Then
                                 If modCommon.BaseListR.개인정보동의.서면수취 OrElse UCase(modCommon.WSREC.Setup137) <> "Y" OrElse keys.Contains(Juminback) Then
 
-                                    AgeGineung.InsertTestHpPhone(codeStorage, Hptel, Chart, SName, wjEmail, g_Millenium, nameSex)
+                                    AgeGineung.InsertTestHpPhone(codeStorage, Hptel, Chart, SName, wjEmail, patientAge, nameSex)
 
                                 End If
                             End If

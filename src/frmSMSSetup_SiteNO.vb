@@ -25,23 +25,23 @@ Public Class frmSMSSetup_SiteNO
 
     Public Sub Saerch()
         Dim SMSWebSrv As New kr.co.itsms.www.WebService
-        Dim pdtitmp() As String
-        pdtitmp = Split(WSREC.Setup223, ",")
-        If UBound(pdtitmp) < 0 Then
+        Dim setupParts() As String
+        setupParts = Split(WSREC.Setup223, ",")
+        If UBound(setupParts) < 0 Then
             MsgBox("환경설정(서버 162번 'ITI&I SMS URL')을 확인하세요.!!", vbOKOnly, "샘 플 시 스 템 (주)")
             SMSWebSrv.Dispose()
             Exit Sub
         End If
         If Site_View(SiteNo) = True Then
 
-            Dim WSite = pdtitmp(0)
-            pdtitmp = Split(WSREC.Setup219, ",")
-            If UBound(pdtitmp) < 2 Then
+            Dim WSite = setupParts(0)
+            setupParts = Split(WSREC.Setup219, ",")
+            If UBound(setupParts) < 2 Then
                 SMSWebSrv.Dispose()
                 SMSWebSrv = Nothing
                 Exit Sub
             End If
-            SiteNo = pdtitmp(2)
+            SiteNo = setupParts(2)
 
             Dim str As String
             str = SMSWebSrv.ItintSMS(SiteNo)
@@ -99,7 +99,7 @@ Public Class frmSMSSetup_SiteNO
 
     Private Function Site_View(ByVal SiteNo As String) As Boolean
         Dim SMSWebSrv As New kr.co.itsms.www.WebService
-        Dim pdtitmp() As String
+        Dim setupParts() As String
         Dim str As String
         str = SMSWebSrv.ItintSMS(SiteNo)
         SMSWebSrv.Dispose()

@@ -18,7 +18,7 @@ Public Class frmSMSwebResult
     End Sub
 
     Private Sub Web_Show(ByVal gubun As String)
-        Dim kr As New kr.co.itsms.www.WebService
+        Dim SMSWebSrv As New kr.co.itsms.www.WebService
         Dim tmp() As String
         Dim str As String = ""
         Dim wsite As String = ""
@@ -32,12 +32,12 @@ Public Class frmSMSwebResult
 
         tmp = Split(WSREC.Setup219, ",")
         If UBound(tmp) < 2 Then
-            kr = Nothing
+            SMSWebSrv = Nothing
             Exit Sub
         End If
         SiteNo = tmp(2)
 
-        str = kr.ItintSMS(SiteNo)
+        str = SMSWebSrv.ItintSMS(SiteNo)
 
         If Len(str) > 3 AndAlso InStr(1, str, ",") > 0 Then
             SMSID = Mid(str, 1, InStr(1, str, ",") - 1)
@@ -49,7 +49,7 @@ Public Class frmSMSwebResult
         ElseIf gubun = 2 Then
             WebBrowser1.Navigate("http://" & wsite & "/Login00.aspx?id=" & SMSID & "&pw=" & SMSPassword & "&pages=SMSTSend")  '사이트 주소
         End If
-        kr = Nothing
+        SMSWebSrv = Nothing
     End Sub
 
     Dim SQL As String
