@@ -46,9 +46,7 @@ WHERE C.jr_saup = '{5}' AND C.jr_dd >= '{6}' AND C.jr_dd <= '{7}' AND wj_etc5 <>
                 mQuery = mQuery & String.Format(" AND A.wj_sex = '{0}' ", sexCode)
         End Select
 
-        Dim iRS As DataTable
         ' Runs against jinDb, not WSREC.DBDir.
-        iRS = modCommon.My_SELECT(myCon, mQuery, jinDb)
-        Return iRS
+        Return modCommon.My_SELECT(myCon, mQuery, jinDb)
     End Function
 End Class

@@ -203,7 +203,7 @@ Partial Public Class frmDMreference
             CmbDm.Focus()
             Exit Sub
         ElseIf TxtCode.Text = "" And Mid(CmbDm.Text, 1, 2) <> "" Then
-            MsgBox("삭제할 라인을 더블클릭 해 주세요!!", 16, "샘 플 회 사 (주)")
+            MsgBox("삭제할 라인을 더블클릭 해 주세요!!", MsgBoxStyle.Critical, "샘 플 회 사 (주)")
             Exit Sub
         End If
     End Sub

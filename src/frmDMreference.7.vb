@@ -484,7 +484,7 @@ Partial Public Class frmDMreference
                         ' still enables print and Excel. 0 checks rb_Cover and re-queries and
                         ' redraws from the first row. Any other value falls through and
                         ' overwrites.
-                        Select Case CInt(Ms.ButtonIndex)
+                        Select Case Ms.ButtonIndex
                             Case 2
                                 GoTo NextRow
                             Case 3

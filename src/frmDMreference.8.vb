@@ -546,7 +546,7 @@ Partial Public Class frmDMreference
 
     Private Sub TxtCode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TxtCode.KeyPress
         '입력가능한 문자를 구분
-        If Not (e.KeyChar = Convert.ToChar(Keys.Back) Or Len(TxtCode.Text) - TxtCode.SelectionLength < 8 Or e.KeyChar = Convert.ToChar(46)) Then
+        If Not (e.KeyChar = Convert.ToChar(Keys.Back) Or Len(TxtCode.Text) - TxtCode.SelectionLength < 8 Or e.KeyChar = "."c) Then
             ' Any key passes while the text, less the selected part the key replaces, is shorter
             ' than 8 characters. After that only backspace and "." are accepted.
             e.Handled = True

@@ -109,7 +109,7 @@ Partial Public Class frmSMSSend
                         If dt2.Rows.Count <> 0 Then
                             strEmail = Trim(dt2.Rows(0)("wj_email") & "")
                             ' A tel of "0" counts as no number.
-                            If Trim(CStr(dt2.Rows(0)("tel") & "")) <> "" And Trim(CStr(dt2.Rows(0)("tel") & "")) <> "0" Then
+                            If Trim(dt2.Rows(0)("tel") & "") <> "" And Trim(dt2.Rows(0)("tel") & "") <> "0" Then
                                 mTel1 = Trim((dt2.Rows(0)("tel") & ""))
                             Else
                                 mTel1 = Trim((dt2.Rows(0)("wj_hptel") & ""))

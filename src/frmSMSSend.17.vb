@@ -215,7 +215,7 @@ Partial Public Class frmSMSSend
         With sprList.sheets(0)
             ' Room is made for every codelist row, then trimmed at the end because duplicates
             ' leave rows unused.
-            .RowCount = CInt(DT.Rows.Count + nRowPos)
+            .RowCount = DT.Rows.Count + nRowPos
 
             For Each ROW As DataRow In DT.Rows
                 System.Windows.Forms.Application.DoEvents()

@@ -158,7 +158,7 @@ Partial Public Class frmSMSSend
 
                 ' Index 0 sends "00". Any other item sends its first eight characters, so items
                 ' need their code in those positions.
-                If CType(cmbJogun1, System.Windows.Forms.ComboBox).SelectedIndex <> 0 Then
+                If cmbJogun1.SelectedIndex <> 0 Then
                     strGunmmunGubun = Microsoft.VisualBasic.Left(cmbJogun1.Text, 8)
                 Else
                     strGunmmunGubun = "00"
@@ -206,7 +206,7 @@ Partial Public Class frmSMSSend
                     Return
                 End If
 
-                If CType(cmbJogun1, System.Windows.Forms.ComboBox).SelectedIndex <> 0 Then
+                If cmbJogun1.SelectedIndex <> 0 Then
                     strGunmmunGubun = Microsoft.VisualBasic.Left(cmbJogun1.Text, 8)
                 Else
                     strGunmmunGubun = "00"
@@ -238,7 +238,7 @@ Partial Public Class frmSMSSend
 
                 ' SelectedIndex is converted to text, so the third item gives "2". Unlike types 03
                 ' and 04, no code is cut from the item text here.
-                strGunmmunGubun = CType(cmbJogun1, System.Windows.Forms.ComboBox).SelectedIndex
+                strGunmmunGubun = cmbJogun1.SelectedIndex
 
                 Call YeyakSeek(strJinchal, sSdate, sEdate, strSHospital, strEHospital, strGunmmunGubun, spr_Search, probStat)
             Case "07"

@@ -96,7 +96,7 @@ Partial Public Class frmSMSSend
                 '휴대전화번호 없는데 전화번호란에 번호가 정상적으로 있는 경우
                 If tel = "" Then
                     If Trim(ROW.Item("wj_tel") & "") <> "" Then
-                        Dim strTel As String = CStr(Replace(ROW.Item("wj_tel") & "", "-", ""))
+                        Dim strTel As String = Replace(ROW.Item("wj_tel") & "", "-", "")
                         strTel = RemoveNonNumericChar(strTel)
                         ' The landline field is used only if it has at least 10 digits and its
                         ' second digit is 1, as in 01012345678.
@@ -114,7 +114,7 @@ Partial Public Class frmSMSSend
 
                 If BaseListR.개인정보동의.서면수취 = False AndAlso UCase(WSREC.Setup137) = "Y" _
                        AndAlso PersonInformationCheck(JucminNo) = False Then
-                    '20230103-GARDEBEX-76-개인정보동의서 대상자만 전화번호 표시
+                    '개인정보동의서 대상자만 전화번호 표시
 
                 ElseIf Trim(tel) <> "" Then
 
@@ -226,7 +226,7 @@ Partial Public Class frmSMSSend
             Case "3", "4", "7", "8"     '2000년대
                 Jum1 = "20" & Jum1
             Case "0", "9"
-                Jum1 = "18" & Jum1      '1800년대 --> PELNODEX20230015-1900년 이전 주민등록번호 생성
+                Jum1 = "18" & Jum1      '1800년대 --> 1900년 이전 주민등록번호 생성
         End Select
 
         Nalsu = NalsuGaesan(Jum1 & Jum2)

@@ -13,7 +13,7 @@ Partial Public Class frmSMSSend
     Private Sub txtHpPhone_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtHpPhone.KeyPress, txt_agee_YY.KeyPress, txt_ages_YY.KeyPress
         ' Only backspace (character 8) and the digits between '/' and ':' get through. The same
         ' filter serves the phone box and both age boxes.
-        If Not (e.KeyChar = Convert.ToChar(8) Or e.KeyChar > "/"c And e.KeyChar < ":"c) Then
+        If Not (e.KeyChar = Convert.ToChar(Keys.Back) Or e.KeyChar > "/"c And e.KeyChar < ":"c) Then
             e.Handled = True
         End If
     End Sub
