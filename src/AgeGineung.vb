@@ -18,8 +18,6 @@ Public Class AgeGineung
     ''' checked, the text shows the year and month being searched instead of the percent.
     ''' </summary>
     Public Shared Sub GetProbStatBar(probStat As Object, cCnt As Integer, rCnt As Integer, cyy As String, cmm As String, SBirth As String, EBirth As String, OPtIb As RadioButton, OptWE As RadioButton)
-        Dim SYear As String = Left(SBirth, 4)
-        Dim EYear As String = Left(EBirth, 4)
         probStat.Value = Int(cCnt / rCnt * 100)
         If OPtIb.Checked Or OptWE.Checked Then
             Dim ttt As String = cyy & "년" & cmm

@@ -60,8 +60,6 @@ Partial Public Class FrmKakaoBiz
     ''' </summary>
     Private Sub TemplateSetting()
         Dim num As Integer = _KakaoBizController.TemplateNum()
-        Dim chktemp(num - 1) As DevExpress.XtraEditors.CheckEdit
-        Dim chk01 As DevExpress.XtraEditors.CheckEdit
         Dim TempCode As List(Of String) = New List(Of String)
         TempCode = _KakaoBizController.TempCode()
         chkTempList.Items.Clear()
@@ -84,8 +82,6 @@ Partial Public Class FrmKakaoBiz
 
 
     Private Sub Environment_Setting()
-        Dim TempList As List(Of String) = New List(Of String)
-        Dim TempList2 As List(Of String) = New List(Of String)
 
         Call cmbSaup.Properties.Items.Clear()
         Call cmbJinchal.Properties.Items.Clear()

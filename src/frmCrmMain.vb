@@ -765,8 +765,6 @@ Public Class frmCrmMain
         Dim Hphone As String = ""
         Dim spread As FarPoint.Win.Spread.SheetView = tmpSpread.Sheets(0)
         Dim haNum As HashSet(Of String) = New HashSet(Of String)() '중복피하기 핵심 <--
-        Dim ListPhone As New List(Of String)
-        Dim ListName As New List(Of String)
         Dim ListNumber As New List(Of String)
         Dim ListPrtLine As New List(Of String)
 

@@ -10,11 +10,8 @@ Partial Public Class frmDMreference
 #Region "인쇄관련"
     Private Sub PrintDM(Optional ByVal Preview As Boolean = False, Optional ByVal ShowPrtDialog As Boolean = False)
 
-        Dim oPrintInfo As New FarPoint.Win.Spread.PrintInfo
-        Dim oPrintMargin As New FarPoint.Win.Spread.PrintMargin
 
         Dim strHeader As String = ""
-        Dim strFooter As String = ""
         Dim strTitle As String = ""
         Dim strTitle1 As String = ""
         Dim strFont1 As String = ""

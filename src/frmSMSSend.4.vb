@@ -4,7 +4,6 @@ Partial Public Class frmSMSSend
     Inherits DevComponents.DotNetBar.OfficeForm
 
     Public Sub Search()
-        Dim dt As DataTable = New DataTable()
 
         Dim strYYYY As String = ""
 

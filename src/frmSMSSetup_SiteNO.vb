@@ -34,7 +34,6 @@ Public Class frmSMSSetup_SiteNO
         End If
         If Site_View(SiteNo) = True Then
 
-            Dim WSite = setupParts(0)
             setupParts = Split(WSREC.Setup219, ",")
             If UBound(setupParts) < 2 Then
                 SMSWebSrv.Dispose()
@@ -99,7 +98,6 @@ Public Class frmSMSSetup_SiteNO
 
     Private Function Site_View(ByVal SiteNo As String) As Boolean
         Dim SMSWebSrv As New kr.co.itsms.www.WebService
-        Dim setupParts() As String
         Dim str As String
         str = SMSWebSrv.ItintSMS(SiteNo)
         SMSWebSrv.Dispose()

@@ -218,8 +218,6 @@ Exit0:
     End Sub
 
     Private Sub SLPShow(Optional ByVal preview As Boolean = False, Optional ByVal ShowPrtDialog As Boolean = False)
-        Dim mybox As New FarPoint.Win.Spread.PrintInfo
-        Dim myMargin As New FarPoint.Win.Spread.PrintMargin
 
         Dim strheader1 As String = ""
         Dim strheader2 As String = ""

@@ -387,12 +387,9 @@ Module modNewSMS
     ''' </summary>
     Friend Function PersonInformationCheck(ByVal Jumin As String) As Boolean
 
-        Dim Saup117 As Boolean = False
-        Dim Sauptang117 As String
         Dim Sql As String
         Dim PiDt As DataTable
 
-        Sauptang117 = UCase(WSREC.Setup237)
         PersonInformationCheck = True
 
         Sql = " SELECT pi_ymd FROM piinformation "
