@@ -13,7 +13,7 @@ LOG="$RUN/mysqld.log"
 PORT=3108
 DB_PASSWORD="${DB_PASSWORD:-gardebex}"
 # The two passwords the SMS center login (Server2Con) names in src/:
-#   frmSMSSend.11.vb   ConPWD = "YOUR_DB_PASSWORD"
+#   frmSMSSend.Send.vb   ConPWD = "YOUR_DB_PASSWORD"
 #   NewSendSmsPresenter.vb   strPwd = "<DB_PASSWORD>"
 SRC_PW1='YOUR_DB_PASSWORD'
 SRC_PW2='<DB_PASSWORD>'

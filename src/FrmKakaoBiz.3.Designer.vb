@@ -1,4 +1,0 @@
-Partial Class FrmKakaoBiz
-  Inherits System.Windows.Forms.Form
-
-End Class
