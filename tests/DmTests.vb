@@ -1,4 +1,4 @@
-' D1-D10: the DM jobs, run from the CRM window as the host opens it. Own rows: charts 00000101-00000199,
+' The DM jobs, run from the CRM window as the host opens it. Own rows: charts 00000101-00000199,
 ' names starting "디엠".
 Imports System.IO
 Imports System.Reflection
@@ -83,9 +83,9 @@ Public Class DmTests
         Dm.txtEchart.Text = e
     End Sub
 
-    ' D1: 조회 on the 인적사항 tab builds dmlist from wj/bh with the filters and writes '03'+chart to dm.
+    ' 조회 on the 인적사항 tab builds dmlist from wj/bh with the filters and writes '03'+chart to dm.
     <Fact>
-    Public Sub D1_patient_master_build_fills_the_grid_and_dm()
+    Public Sub Patient_master_build_fills_the_grid_and_dm()
         ChartRange("101", "199")
         Dm.CmbsYuhyung.SelectedIndex = 1 : Dm.CmbEYuhyung.SelectedIndex = 1   ' 04 보험 only
         Answering(DialogResult.OK, Sub() Press(crm.btnSearch))
@@ -96,13 +96,13 @@ Public Class DmTests
         Assert.Equal(0L, Convert.ToInt64(Scalar("SELECT COUNT(*) FROM dm WHERE dm_code = '0300000103'")))
     End Sub
 
-    ' Rules of D1: the duplicate prompt's answers, the chart padding, filters left empty, postcode filter.
+    ' Rules of the 인적사항 build: the duplicate prompt's answers, the chart padding, filters left empty, postcode filter.
     <Theory>
     <InlineData("btnNo", "옛이름", 2)>
     <InlineData("btnYes", "디엠가", 2)>
     <InlineData("btnAllYes", "디엠가", 1)>
     <InlineData("btnCancel", "옛이름", 1)>
-    Public Sub D1_duplicate_prompt_answers(button As String, expectedName As String, prompts As Integer)
+    Public Sub Duplicate_prompt_answers(button As String, expectedName As String, prompts As Integer)
         ChartRange("101", "102")
         Answering(DialogResult.OK, Sub() Press(crm.btnSearch))
         Sql("UPDATE dm SET dm_name = '옛이름' WHERE dm_code IN ('0300000101', '0300000102')")
@@ -119,7 +119,7 @@ Public Class DmTests
     End Sub
 
     <Fact>
-    Public Sub D1_rules_padding_empty_filters_postcode_range()
+    Public Sub Rules_padding_empty_filters_postcode_range()
         Press(Dm.chk_chart)   ' ticking the chart filter opens its boxes
         Assert.True(Dm.chk_chart.Checked AndAlso Dm.txtSchart.Enabled)
         Dm.txtSchart.Text = "101"
@@ -138,7 +138,7 @@ Public Class DmTests
         Assert.Equal({"00000102"}, Column(Dm.sprDm.Sheets(0), 0))
     End Sub
 
-    ' D2: 진료내역 tab: diagnosis codes and visit counts over the monthly tables of jinryo01.
+    ' 진료내역 tab: diagnosis codes and visit counts over the monthly tables of jinryo01.
     Private Shared Sub Visits()
         For Each ym In {"202001", "202002"}
             For Each k In {"jr", "js", "jy"}
@@ -162,7 +162,7 @@ Public Class DmTests
     End Sub
 
     <Fact>
-    Public Sub D2_treatment_history_build_counts_visits_of_the_coded_patients()
+    Public Sub Treatment_history_build_counts_visits_of_the_coded_patients()
         Visits()
         JinryoTab()
         Enter(Dm.TXT_SK, "M545")   ' code entry by Enter (SKKormyung)
@@ -177,7 +177,7 @@ Public Class DmTests
     <InlineData("", "", "1", "1", "00000102")>            ' no codes: every visiting patient, visit range 1..1
     <InlineData("", "L0001", "", "", "00000102")>         ' fee code (jkKormyung by Enter)
     <InlineData("", "", "2", "5", "00000101")>
-    Public Sub D2_rules_codes_and_visit_range(sk As String, ys As String, sIn As String, eIn As String, expected As String)
+    Public Sub Rules_codes_and_visit_range(sk As String, ys As String, sIn As String, eIn As String, expected As String)
         Visits()
         JinryoTab()
         If ys <> "" Then
@@ -190,9 +190,9 @@ Public Class DmTests
         Assert.Equal({expected}, Column(Dm.sprDm.Sheets(0), 0))
     End Sub
 
-    ' D3: the pickers (clsSeek dialogs) fill the DM screen.
+    ' The pickers (clsSeek dialogs) fill the DM screen.
     <Fact>
-    Public Sub D3_lookups_fill_chart_name_postcode_and_code_lists()
+    Public Sub Lookups_fill_chart_name_postcode_and_code_lists()
         Answering(DialogResult.OK, Sub() SideButton(Dm.txtSchart), Seek("00000102"))
         Assert.Equal("00000102", Dm.txtSchart.Text)
         Dm.com_Namegubun.SelectedIndex = 1
@@ -208,18 +208,18 @@ Public Class DmTests
         Assert.Equal("부산 해운대구 우동", Dm.TxtHJuso.Text)
     End Sub
 
-    ' D4: 출력 prints sprDm.
+    ' 출력 prints sprDm.
     <Fact>
-    Public Sub D4_print_prints_the_dm_list()
+    Public Sub Print_prints_the_dm_list()
         ChartRange("101", "102")
         Answering(DialogResult.OK, Sub() Press(crm.btnSearch))
         Dim pdf = NewPdf(Sub() Answering(DialogResult.OK, Sub() Press(crm.btnPrint)))
         Assert.InRange(TableWidth(pdf), 0.95, 1)   ' landscape: to the last column, 직장명 (a portrait width ends at 0.71)
     End Sub
 
-    ' D5: Excel saves sprDm to the file the user names.
+    ' Excel saves sprDm to the file the user names.
     <Fact>
-    Public Sub D5_excel_saves_the_dm_list()
+    Public Sub Excel_saves_the_dm_list()
         ChartRange("101", "102")
         Answering(DialogResult.OK, Sub() Press(crm.btnSearch))
         Dim file = Path.Combine(Path.GetTempPath(), "dm-d5.xlsx")
@@ -230,9 +230,9 @@ Public Class DmTests
         Assert.Contains("디엠나", Enumerable.Range(0, back.Sheets(0).RowCount).Select(Function(r) CStr(back.Sheets(0).Cells(r, 1).Value & "")))
     End Sub
 
-    ' D6: 취소 stops the build and empties the list.
+    ' 취소 stops the build and empties the list.
     <Fact>
-    Public Sub D6_cancel_empties_the_list_and_raises_SearchCancel()
+    Public Sub Cancel_empties_the_list_and_raises_SearchCancel()
         ChartRange("101", "102")
         Answering(DialogResult.OK, Sub() Press(crm.btnSearch))
         Press(crm.btnCancel)
@@ -241,9 +241,9 @@ Public Class DmTests
         Assert.True(crm.btnSearch.Enabled)
     End Sub
 
-    ' D7: 초기화 deletes the '03' rows only.
+    ' 초기화 deletes the '03' rows only.
     <Fact>
-    Public Sub D7_reset_deletes_the_03_rows()
+    Public Sub Reset_deletes_the_03_rows()
         ChartRange("101", "102")
         Answering(DialogResult.OK, Sub() Press(crm.btnSearch))
         Sql("INSERT INTO dm (dm_code, dm_name) VALUES ('0100000190', '디엠거래처')")
@@ -253,9 +253,9 @@ Public Class DmTests
         Assert.Equal(0, Dm.sprDm.Sheets(0).RowCount)
     End Sub
 
-    ' D8: 사용자등록: add by 저장, update, save the grid, delete.
+    ' 사용자등록: add by 저장, update, save the grid, delete.
     <Fact>
-    Public Sub D8_register_update_save_grid_and_delete_a_recipient()
+    Public Sub Register_update_save_grid_and_delete_a_recipient()
         Sql("UPDATE wj SET wj_juso = '서울 강남구' WHERE wj_chart = '00000101'")
         Sql("UPDATE bh SET bh_etc1 = '02' WHERE bh_chart = '00000101'")
         ClickOnStrip(Dm.SuperTabItem2)   ' the 사용자등록 tab
@@ -290,9 +290,9 @@ Public Class DmTests
         Assert.DoesNotContain("00000101", Column(sheet, 0))
     End Sub
 
-    ' D9: DM조회 on 사용자등록 opens frmDMSaerch; it finds a recipient by code and by name and hands it back.
+    ' DM조회 on 사용자등록 opens frmDMSaerch; it finds a recipient by code and by name and hands it back.
     <Fact>
-    Public Sub D9_search_finds_a_recipient_and_hands_it_back()
+    Public Sub Search_finds_a_recipient_and_hands_it_back()
         Sql("INSERT INTO dm (dm_code, dm_name, dm_birth) VALUES ('0300000160', '디엠검색', '19900704')")
         ClickOnStrip(Dm.SuperTabItem2)   ' the 사용자등록 tab
         Dim button = Dm.btn_DMSearch   ' whole on screen, and a hidden button takes no click
@@ -310,9 +310,9 @@ Public Class DmTests
         Assert.True(search.IsDisposed)
     End Sub
 
-    ' D10: DM명단출력 lists dm, prints a row range, saves Excel, clears.
+    ' DM명단출력 lists dm, prints a row range, saves Excel, clears.
     <Fact>
-    Public Sub D10_name_list_lists_prints_a_range_and_exports()
+    Public Sub Name_list_lists_prints_a_range_and_exports()
         Sql("INSERT INTO dm (dm_code, dm_name, dm_homepost, dm_homejuso) VALUES
              ('0300000171', '디엠일', '135080', '서울'), ('0300000172', '디엠이', '', ''), ('0300000173', '디엠삼', '', '')")
         Press(crm.btnDMOrder)
@@ -337,7 +337,7 @@ Public Class DmTests
     End Sub
 
     <Fact>
-    Public Sub D10_range_outside_the_list_is_refused()
+    Public Sub Range_outside_the_list_is_refused()
         Sql("INSERT INTO dm (dm_code, dm_name) VALUES ('0300000174', '디엠사')")
         Press(crm.btnDMOrder)
         Dim order = crm.pnlBody.Controls.OfType(Of frmDMorder)().First()

@@ -1,4 +1,4 @@
-' K1-K9: the KakaoTalk business message screen (FrmKakaoBiz) and its template dialog, opened from
+' The KakaoTalk business message screen (FrmKakaoBiz) and its template dialog, opened from
 ' the CRM window's SMS tab as a person would. Own rows: charts 00000401-00000499 ("카톡…"),
 ' template codes T9….
 Imports System.IO
@@ -96,7 +96,7 @@ Public Class KakaoTests
     End Sub
 
     <Fact>
-    Public Sub K1_Open_creates_the_tables_lists_the_templates_and_fills_the_combos()
+    Public Sub Open_creates_the_tables_lists_the_templates_and_fills_the_combos()
         Sql("DROP TABLE IF EXISTS kakaobizmsglist")
         Template("T901", "카톡예약안내", "#{성명}님 #{예약시간} 예약입니다.")
         Dim form = OpenKakao()
@@ -116,7 +116,7 @@ Public Class KakaoTests
     <InlineData("day", "20270310", "", "00000401")>
     <InlineData("from", "20270311", "", "00000402,00000403")>
     <InlineData("range", "20270310", "20270311", "00000401,00000402")>
-    Public Sub K2_Search_booked_patients_by_day_from_day_and_range(mode As String, s As String, e As String, expected As String)
+    Public Sub Search_booked_patients_by_day_from_day_and_range(mode As String, s As String, e As String, expected As String)
         Dim form = OpenKakao()
         SetCondition(form, 0)
         Select Case mode
@@ -129,7 +129,7 @@ Public Class KakaoTests
     End Sub
 
     <Fact>
-    Public Sub K2_Search_todays_visits_keeps_consent_mobile_and_duplicate_rules()
+    Public Sub Search_todays_visits_keeps_consent_mobile_and_duplicate_rules()
         Dim form = OpenKakao()
         SetCondition(form, 2)
         form.dtpYmd.Value = Now
@@ -146,7 +146,7 @@ Public Class KakaoTests
     End Sub
 
     <Fact>
-    Public Sub K3_Postcode_pickers_fill_the_range()
+    Public Sub Postcode_pickers_fill_the_range()
         Dim form = OpenKakao()
         ' The buttons sit on the region page, which the conditions let through (01, 03) never show.
         For Each pair In {("btnSpost_Click", form.txtSpost), ("btnEpost_Click", form.txtEpost)}
@@ -161,7 +161,7 @@ Public Class KakaoTests
     End Sub
 
     <Fact>
-    Public Sub K4_K5_Pick_a_template_to_preview_and_tick_recipients()
+    Public Sub Pick_a_template_to_preview_and_tick_recipients()
         Template("T901", "카톡예약안내", "#{성명}님 #{예약시간} 예약입니다.")
         Template("T902", "카톡미리보기", "미리보기 #{성명}")
         Dim form = OpenKakao()
@@ -207,7 +207,7 @@ Public Class KakaoTests
     End Function
 
     <Fact>
-    Public Sub K6_Send_writes_the_message_row_and_the_gateway_queue_row()
+    Public Sub Send_writes_the_message_row_and_the_gateway_queue_row()
         Template("T903", "카톡발송", "#{성명}님 #{예약시간} 예약입니다.")
         Dim form = Ready("T903")
         Dim lines As String() = Nothing
@@ -229,7 +229,7 @@ Public Class KakaoTests
     End Sub
 
     <Fact>
-    Public Sub K6_Send_booked_keeps_the_booked_time()
+    Public Sub Send_booked_keeps_the_booked_time()
         Template("T904", "카톡예약발송", "#{성명}님 안내")
         Dim form = Ready("T904")
         form.chkYeyakSend.Checked = True
@@ -247,7 +247,7 @@ Public Class KakaoTests
     ' 00000401 booked twice in the range (and 00000406 with his name and number): listed once, with
     ' no blank row, so ticking every row and sending queues no message without a number.
     <Fact>
-    Public Sub K6_Send_over_a_range_with_a_patient_booked_twice_has_no_blank_row()
+    Public Sub Send_over_a_range_with_a_patient_booked_twice_has_no_blank_row()
         Template("T905", "카톡범위발송", "#{성명}님 범위")
         Sql("INSERT INTO yk (yk_chart, yk_suname, yk_ykymd, yk_yktime, yk_gubun, yk_jinchal) VALUES ('00000401','카톡일','20270311','090000','1','01'), ('00000407','카톡칠','20270311','150000','1','01')")
         Dim form = OpenKakao()
@@ -265,7 +265,7 @@ Public Class KakaoTests
     End Sub
 
     <Fact>
-    Public Sub K7_Print_the_recipient_list()
+    Public Sub Print_the_recipient_list()
         Dim form = OpenKakao()
         Assert.Contains(Answering(DialogResult.OK, Sub() crm.btnPrint.PerformClick()), Function(t) t.Contains("출력할 환자리스트가 없습니다"))
         form = Ready("")
@@ -276,7 +276,7 @@ Public Class KakaoTests
     End Sub
 
     <Fact>
-    Public Sub K8_Reset_clears_the_list_and_the_conditions()
+    Public Sub Reset_clears_the_list_and_the_conditions()
         Dim form = Ready("")
         form.txtSpost.Text = "06236"
         form.cmbJogun.SelectedIndex = 2
@@ -313,7 +313,7 @@ Public Class KakaoTests
     End Function
 
     <Fact>
-    Public Sub K9_Template_manager_new_list_edit_save_delete()
+    Public Sub Template_manager_new_list_edit_save_delete()
         Sql("DELETE FROM kakaobiztemplate WHERE kbt_code LIKE 'T9%'")
         Template("T905", "카톡수정전", "수정전")
         Template("00000_98", "카톡중지", "중지")   ' a stopped template still holds its code

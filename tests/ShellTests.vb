@@ -1,4 +1,4 @@
-' C1-C3: the CRM window as the host opens it.
+' The CRM window as the host opens it.
 Imports Xunit
 Imports pelnodexModCommon
 

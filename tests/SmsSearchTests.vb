@@ -1,4 +1,4 @@
-' S1-S6, S9, S10: the SMS관리 tab of the CRM window (frmSMSSend), opened as the host opens it,
+' The SMS관리 tab of the CRM window (frmSMSSend), opened as the host opens it,
 ' on patients 00000201-00000299 ("문자…"); then the rules the searches share.
 Imports Xunit
 Imports pelnodexModCommon
@@ -102,7 +102,7 @@ Public Class SmsSearchTests
     End Function
 
     <Fact>
-    Public Sub S1_open_fills_sender_default_message_and_conditions()
+    Public Sub Open_fills_sender_default_message_and_conditions()
         Assert.Equal("샘플의원", sms.txtSendName.Text)
         Assert.Equal("0212345678", sms.txtSendNo.Text)
         Assert.Equal(CStr(Scalar("SELECT msg_message FROM smsmsg WHERE msg_default='1'")).Trim(), sms.txtMessage.Text)
@@ -114,7 +114,7 @@ Public Class SmsSearchTests
     <InlineData(1)> <InlineData(2)> <InlineData(3)> <InlineData(4)> <InlineData(5)>
     <InlineData(6)> <InlineData(7)> <InlineData(8)> <InlineData(9)> <InlineData(10)>
     <InlineData(11)> <InlineData(12)> <InlineData(13)> <InlineData(14)> <InlineData(15)>
-    Public Sub S2_search_lists_our_patient_under_each_condition(n As Integer)
+    Public Sub Search_lists_our_patient_under_each_condition(n As Integer)
         Patient("00000201", "문자일", hp:="010-0555-0201")   ' a middle part that begins with 0 keeps it
         Visit("00000201")
         Dim seen = SearchBy(n)
@@ -128,7 +128,7 @@ Public Class SmsSearchTests
     End Sub
 
     <Fact>
-    Public Sub S3_search_without_condition_loads_names_and_phones_from_Excel()
+    Public Sub Search_without_condition_loads_names_and_phones_from_Excel()
         Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "문자_s3.xls")
         Dim fp As New FarPoint.Win.Spread.FpSpread
         fp.Sheets.Add(New FarPoint.Win.Spread.SheetView)
@@ -146,7 +146,7 @@ Public Class SmsSearchTests
     End Sub
 
     <Fact>
-    Public Sub S10_save_on_the_search_tab_writes_the_list_to_Excel()
+    Public Sub Save_on_the_search_tab_writes_the_list_to_Excel()
         Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "문자_s10.xls")
         IO.File.Delete(file)
         With sms.spr_Search.Sheets(0)
@@ -161,7 +161,7 @@ Public Class SmsSearchTests
     End Sub
 
     <Fact>
-    Public Sub S4_code_and_postcode_pickers_fill_the_conditions()
+    Public Sub Code_and_postcode_pickers_fill_the_conditions()
         Sql("REPLACE INTO jk (jk_code, jk_kormyung, jk_ymd) VALUES ('S201', '문자수술', '20000101')")
         Sql("REPLACE INTO sk (sk_code, sk_kormyung, sk_ymd) VALUES ('K201', '문자상병', '20000101')")
         Sql("REPLACE INTO pt (pt_post, pt_myung) VALUES ('062010', '문자동')")
@@ -212,7 +212,7 @@ Public Class SmsSearchTests
     End Function
 
     <Fact>
-    Public Sub S5_wait_list_takes_checked_rows_typed_and_picked_patients_and_deletes()
+    Public Sub Wait_list_takes_checked_rows_typed_and_picked_patients_and_deletes()
         Patient("00000201", "문자일")
         Patient("00000202", "문자이")
         SearchCharts("00000201", "00000201")
@@ -231,7 +231,7 @@ Public Class SmsSearchTests
     End Sub
 
     <Fact>
-    Public Sub S6_compose_takes_a_template_tokens_and_symbols_and_counts_SMS_and_LMS()
+    Public Sub Compose_takes_a_template_tokens_and_symbols_and_counts_SMS_and_LMS()
         Sql("REPLACE INTO smsmsg (msg_code, msg_myung, msg_message, msg_default) VALUES ('T201', '문자안내', '[NAME]님 [송신자]', '0')")
         Answering(DialogResult.OK, Sub() sms.btn_Message_call.PerformClick(),
                   Sub(f)
@@ -262,7 +262,7 @@ Public Class SmsSearchTests
     End Sub
 
     <Fact>
-    Public Sub S9_print_sends_the_wait_list_to_the_printer()
+    Public Sub Print_sends_the_wait_list_to_the_printer()
         sms.TxtName.Text = "문자출력" : sms.txtHpPhone.Text = "01055550206"
         Invoke("txt_Receive_Tel_KeyDown", New KeyEventArgs(Keys.Enter))
         Invoke("SuperTabItem2_Click", EventArgs.Empty)
@@ -274,7 +274,7 @@ Public Class SmsSearchTests
     End Sub
 
     <Fact>
-    Public Sub S10_wait_list_is_saved_to_Excel_and_loaded_back_with_its_comments()
+    Public Sub Wait_list_is_saved_to_Excel_and_loaded_back_with_its_comments()
         sms.TxtName.Text = "문자엑셀" : sms.txtHpPhone.Text = "01055550207"
         Invoke("txt_Receive_Tel_KeyDown", New KeyEventArgs(Keys.Enter))
         With sms.sprWaitList.Sheets(0)

@@ -1,4 +1,4 @@
-' S7, S8, S11, S12: sending SMS (wait list and single message) to brsmslist, the SMS center
+' Sending SMS (wait list and single message) to brsmslist, the SMS center
 ' (cpm.smslist) and the gateway queue; the send-result and reserved no-send lists.
 Imports Xunit
 Imports gardeBex
@@ -40,7 +40,7 @@ Public Class SmsSendTests
     End Function
 
     <Theory, InlineData(False), InlineData(True)>
-    Public Sub S7_wait_list_send_reaches_brsmslist_the_center_and_the_gateway(reserved As Boolean)
+    Public Sub Wait_list_send_reaches_brsmslist_the_center_and_the_gateway(reserved As Boolean)
         Dim crm As frmCrmMain = Nothing
         Dim frm = OpenSmsSend(crm)
         Dim stamp = "S7-" & Now.Ticks
@@ -76,7 +76,7 @@ Public Class SmsSendTests
     End Sub
 
     <Fact>
-    Public Sub S7_a_send_the_SMS_center_refuses_is_not_reported_as_sent()
+    Public Sub A_send_the_SMS_center_refuses_is_not_reported_as_sent()
         Dim crm As frmCrmMain = Nothing
         Dim frm = OpenSmsSend(crm)
         gardeBex.My.MySettings.Default("SmsCenterServer") = "127.0.0.2"   ' nothing listens there
@@ -94,7 +94,7 @@ Public Class SmsSendTests
     End Sub
 
     <Theory, InlineData(False), InlineData(True)>
-    Public Sub S8_single_message_from_the_host_reaches_the_three_places(reserved As Boolean)
+    Public Sub Single_message_from_the_host_reaches_the_three_places(reserved As Boolean)
         Dim stamp = "S8-" & Now.Ticks
         Call New clsNewSMS().SMSSendShow("01", "전송라", "00000311", If(reserved, Today.AddDays(2).ToString("yyyyMMdd"), ""), "010-3110-0311", "1030")
         Pump()
@@ -115,7 +115,7 @@ Public Class SmsSendTests
     End Sub
 
     <Fact>
-    Public Sub S11_send_result_list_shows_the_days_sent_messages()
+    Public Sub Send_result_list_shows_the_days_sent_messages()
         Sql("INSERT INTO brsmslist (sms_num, sms_sendymd, sms_reserve, sms_chart, sms_name, sms_hptel, sms_regymd, sms_click, sms_center) VALUES " &
             $"(1, '{Now:yyyyMMdd}103000', '2', '00000321', '전송바', '01032100321', NOW(), 'Y', 'Y'), (1, '{Now:yyyyMMddHHmmss}', '1', '00000322', '전송사', '01032200322', NOW(), 'E', 'E')")
         Dim crm As frmCrmMain = Nothing
@@ -139,7 +139,7 @@ Public Class SmsSendTests
     End Sub
 
     <Fact>
-    Public Sub S12_no_send_list_cancels_ticked_reservations_and_prints()
+    Public Sub No_send_list_cancels_ticked_reservations_and_prints()
         Sql("INSERT INTO brsmslist (sms_sendymd, sms_reserve, sms_chart, sms_name, sms_hptel, sms_msg, sms_regymd, sms_click, sms_center) VALUES " &
             $"('{Today.AddDays(1):yyyyMMdd}103000', '2', '00000331', '전송아', '01033100331', '예약', NOW(), 'N', 'N'), ('{Today.AddDays(1):yyyyMMdd}110000', '2', '00000332', '전송자', '01033200332', '예약', NOW(), 'N', 'N')")
         Dim crm As frmCrmMain = Nothing

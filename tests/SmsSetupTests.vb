@@ -1,4 +1,4 @@
-' S13-S17: the SMS settings (templates, auto-send rules, SMS codes, site number) and the provider's
+' The SMS settings (templates, auto-send rules, SMS codes, site number) and the provider's
 ' pages. Own rows: smsmsg codes "9…", smsyj codes "Z9…".
 Imports System.Reflection
 Imports Xunit
@@ -36,7 +36,7 @@ Public Class SmsSetupTests
         Return -1
     End Function
 
-    ' S13: 메세지등록 from the CRM window: save a template as the default, pick it, hand it to the SMS screen.
+    ' 메세지등록 from the CRM window: save a template as the default, pick it, hand it to the SMS screen.
     <Fact>
     Public Sub Template_saved_as_default_and_picked_into_the_SMS_screen()
         Sql("DELETE FROM smsmsg WHERE msg_code LIKE '9%'")
@@ -68,7 +68,7 @@ Public Class SmsSetupTests
         End Try
     End Sub
 
-    ' S13 rules: a code must be numeric and at most 5 bytes; one default only; delete asks first.
+    ' Template rules: a code must be numeric and at most 5 bytes; one default only; delete asks first.
     <Fact>
     Public Sub Template_code_checks_single_default_and_delete()
         Sql("DELETE FROM smsmsg WHERE msg_code LIKE '9%'")
@@ -100,7 +100,7 @@ Public Class SmsSetupTests
         End Try
     End Sub
 
-    ' S14: 자동전송 from the CRM window: add a rule (message from the template picker), edit the
+    ' 자동전송 from the CRM window: add a rule (message from the template picker), edit the
     ' double-clicked rule in place, delete it.
     <Fact>
     Public Sub AutoSend_rule_added_edited_in_place_and_deleted()
@@ -149,7 +149,7 @@ Public Class SmsSetupTests
         End Try
     End Sub
 
-    ' S15: the SMS code table under the host's toolbar (its public methods): the look-up fills the
+    ' The SMS code table under the host's toolbar (its public methods): the look-up fills the
     ' fields, Save adds, Save again changes, Saerch lists, Delete removes.
     <Fact>
     Public Sub Code_from_lookup_added_changed_listed_and_deleted()
@@ -184,7 +184,7 @@ Public Class SmsSetupTests
         End Try
     End Sub
 
-    ' S16: the site number under the host's toolbar: 조회 shows the provider login of WSREC's site.
+    ' The site number under the host's toolbar: 조회 shows the provider login of WSREC's site.
     <Fact>
     Public Sub Site_lookup_shows_the_provider_login()
         Dim s As New frmSMSSetup_SiteNO(Nothing)
@@ -197,7 +197,7 @@ Public Class SmsSetupTests
         End Try
     End Sub
 
-    ' S16 저장: a site the service knows is stored in setup and WSREC as the setting's last field, and
+    ' 저장 of the site number: a site the service knows is stored in setup and WSREC as the setting's last field, and
     ' 조회 then shows its login; an unknown one is refused.
     <Fact>
     Public Sub Site_save_checks_the_number_with_the_service()
@@ -220,7 +220,7 @@ Public Class SmsSetupTests
         End Try
     End Sub
 
-    ' S17: 요금조회 / 전송결과 on the SMS tab open the provider's page at the login address computed
+    ' 요금조회 / 전송결과 on the SMS tab open the provider's page at the login address computed
     ' from ItintSMS(site); an unknown site gets no login.
     <Theory>
     <InlineData("BtnSMSCharge", "01Y,1,1234567", "https://127.0.0.1:18081/Login00.aspx?id=sampleclinic&pw=smspw0701&pages=SMSMoney")>
