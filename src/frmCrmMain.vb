@@ -26,7 +26,6 @@ Public Class frmCrmMain
     Friend LoginAuto As Integer
     Friend mUsrR As pelnodexVarSetup.clsVarSetup.userRecord
     Private SMS_Admin As String = ""
-    Private LogoutDone As Boolean = False
     Public SMS_TextMessage As String = ""
     Public SearchCancel As Boolean
 
@@ -75,7 +74,7 @@ Public Class frmCrmMain
         Call mycolor()
     End Sub
     Private Sub frmCrmMain_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        If Not LogoutDone Then Call LoginLogInsert_Out(LoginAuto, mUsrR, "CRM")
+        Call LoginLogInsert_Out(LoginAuto, mUsrR, "CRM")
     End Sub
 
     Private Sub frmCrmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -539,8 +538,6 @@ Public Class frmCrmMain
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        LoginLogInsert_Out(LoginAuto, mUsrR, "CRM")
-        LogoutDone = True
         Me.Close()
     End Sub
 
