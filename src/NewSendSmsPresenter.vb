@@ -170,8 +170,8 @@ SELECT * FROM brsmslist WHERE sms_auto = {smsAuto} "
         Dim strPwd As String
         Dim strIp As String
         strport = "3108" '서버다름
-        strUid = "root" '권한 
-        strPwd = "<DB_PASSWORD>" '암호
+        strUid = My.Settings.SmsCenterUser '권한 
+        strPwd = My.Settings.SmsCenterPassword '암호
         strIp = My.Settings.SmsCenterServer
         Try
             strCon = "SERVER=" & strIp & ";"

@@ -401,8 +401,8 @@ Partial Public Class frmSMSSend
         Dim ConInf As String     ' DB 접속문자열
 
         ConPort = "3108"
-        ConID = "root"
-        ConPWD = "YOUR_DB_PASSWORD"
+        ConID = My.Settings.SmsCenterUser
+        ConPWD = My.Settings.SmsCenterPassword
         ConIP = My.Settings.SmsCenterServer
 
         Try

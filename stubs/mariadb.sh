@@ -12,11 +12,9 @@ PIDF="$RUN/mysqld.pid"
 LOG="$RUN/mysqld.log"
 PORT=3108
 DB_PASSWORD="${DB_PASSWORD:-gardebex}"
-# The two passwords the SMS center login (Server2Con) names in src/:
-#   frmSMSSend.Send.vb   ConPWD = "YOUR_DB_PASSWORD"
-#   NewSendSmsPresenter.vb   strPwd = "<DB_PASSWORD>"
+# The password example/App.config gives the clinic login and the SMS center login
+# (setting SmsCenterPassword, read by Server2Con).
 SRC_PW1='YOUR_DB_PASSWORD'
-SRC_PW2='<DB_PASSWORD>'
 
 OPTS=(--no-defaults --datadir="$DATA" --socket="$SOCK" --user=root
       --lower-case-table-names=1 --character-set-server=utf8mb4 --collation-server=utf8mb4_general_ci)
@@ -63,10 +61,10 @@ fi
 # The current month's tables and today's visits/bookings (idempotent, every start).
 "${SQL[@]}" < "$ROOT/db/today.sql"
 
-# One account for the clinic login and the SMS center login: it accepts both passwords
-# named in src/ and DB_PASSWORD.
-AUTH="mysql_native_password USING PASSWORD('$SRC_PW1') OR mysql_native_password USING PASSWORD('$SRC_PW2')"
-if [ "$DB_PASSWORD" != "$SRC_PW1" ] && [ "$DB_PASSWORD" != "$SRC_PW2" ]; then
+# One account for the clinic login and the SMS center login: it accepts that password and
+# DB_PASSWORD.
+AUTH="mysql_native_password USING PASSWORD('$SRC_PW1')"
+if [ "$DB_PASSWORD" != "$SRC_PW1" ]; then
     AUTH="$AUTH OR mysql_native_password USING PASSWORD('${DB_PASSWORD//\'/\'\'}')"
 fi
 "${SQL[@]}" -e "CREATE USER IF NOT EXISTS 'root'@'127.0.0.1';
@@ -75,6 +73,5 @@ GRANT ALL PRIVILEGES ON *.* TO 'root'@'127.0.0.1' WITH GRANT OPTION;
 FLUSH PRIVILEGES;"
 
 echo "mariadb running on 127.0.0.1:$PORT (socket $SOCK, data $DATA)"
-echo "account 'root'@'127.0.0.1' accepts: '$SRC_PW1' (use this for the clinic login too),"
-echo "  '$SRC_PW2' (the SMS center login in src names both), and DB_PASSWORD='$DB_PASSWORD'."
+echo "account 'root'@'127.0.0.1' accepts: '$SRC_PW1' (example/App.config's) and DB_PASSWORD='$DB_PASSWORD'."
 echo "databases: clinic (WSREC.DBDir), jinryo01, han01, test, cpm"

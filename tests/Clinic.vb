@@ -29,6 +29,8 @@ Public Module Clinic
         ' Tests.dll.config): the SOAP stand-in and the SMS center on this machine.
         gardeBex.My.MySettings.Default("gardeBex_kr_co_itsms_www_WebService") = "http://127.0.0.1:18081/webservice.asmx"
         gardeBex.My.MySettings.Default("SmsCenterServer") = "127.0.0.1"
+        gardeBex.My.MySettings.Default("SmsCenterUser") = "root"
+        gardeBex.My.MySettings.Default("SmsCenterPassword") = "YOUR_DB_PASSWORD"
         If modCommon.myCon Is Nothing OrElse modCommon.myCon.State <> ConnectionState.Open Then
             modCommon.myCon = New MySqlConnection(ConnectionString)
             modCommon.myCon.Open()

@@ -92,6 +92,24 @@ Namespace My
                 Return CType(Me("SmsCenterServer"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("root")>  _
+        Public ReadOnly Property SmsCenterUser() As String
+            Get
+                Return CType(Me("SmsCenterUser"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public ReadOnly Property SmsCenterPassword() As String
+            Get
+                Return CType(Me("SmsCenterPassword"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
