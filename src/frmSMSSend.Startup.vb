@@ -83,8 +83,8 @@ Partial Public Class frmSMSSend
 
         dT = Nothing
 
-        ' Needs at least one row in doctor. With an empty combo, setting index 0 throws.
-        CmbSaup.SelectedIndex = 0
+        ' With no row in doctor the combo stays empty and Saup_mok is "".
+        If CmbSaup.Items.Count > 0 Then CmbSaup.SelectedIndex = 0
         Saup_mok = Strings.Left(CmbSaup.Text, 2)
         Dim sms As New clsNewSMS
 
@@ -120,8 +120,10 @@ Partial Public Class frmSMSSend
         dt_Receive_Endday.Text = System.DateTime.Now
 
         ' CInt turns "01" into 1, which indexes WKSREC. A non-numeric prefix throws here.
-        txtSendName.Text = cspModCommon.modCommon.WKSREC(CInt(Saup_mok)).SangHo
-        txtSendNo.Text = cspModCommon.modCommon.WKSREC(CInt(Saup_mok)).TelNo
+        If Saup_mok <> "" Then
+            txtSendName.Text = cspModCommon.modCommon.WKSREC(CInt(Saup_mok)).SangHo
+            txtSendNo.Text = cspModCommon.modCommon.WKSREC(CInt(Saup_mok)).TelNo
+        End If
 
         Call KibonMsgCheck()
 

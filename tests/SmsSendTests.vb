@@ -75,6 +75,21 @@ Public Class SmsSendTests
         End Try
     End Sub
 
+    ' A new clinic with no doctor rows still opens the send screen, with no business chosen.
+    <Fact>
+    Public Sub The_send_screen_opens_with_no_doctor_rows()
+        Sql("CREATE TABLE doctor_keep AS SELECT * FROM doctor")
+        Sql("DELETE FROM doctor")
+        Dim crm As frmCrmMain = Nothing
+        Try
+            Assert.Equal(-1, OpenSmsSend(crm).CmbSaup.SelectedIndex)
+        Finally
+            Sql("INSERT INTO doctor SELECT * FROM doctor_keep")
+            Sql("DROP TABLE doctor_keep")
+            If crm IsNot Nothing Then crm.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub A_send_the_SMS_center_refuses_is_not_reported_as_sent()
         Dim crm As frmCrmMain = Nothing
