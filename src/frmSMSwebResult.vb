@@ -45,9 +45,9 @@ Public Class frmSMSwebResult
         End If
 
         If gubun = 1 Then
-            WebBrowser1.Navigate("http://" & wsite & "/Login00.aspx?id=" & SMSID & "&pw=" & SMSPassword & "&pages=SMSMoney")  '사이트 주소
+            WebBrowser1.Navigate("https://" & wsite & "/Login00.aspx?id=" & SMSID & "&pw=" & SMSPassword & "&pages=SMSMoney")  '사이트 주소
         ElseIf gubun = 2 Then
-            WebBrowser1.Navigate("http://" & wsite & "/Login00.aspx?id=" & SMSID & "&pw=" & SMSPassword & "&pages=SMSTSend")  '사이트 주소
+            WebBrowser1.Navigate("https://" & wsite & "/Login00.aspx?id=" & SMSID & "&pw=" & SMSPassword & "&pages=SMSTSend")  '사이트 주소
         End If
         SMSWebSrv = Nothing
     End Sub
