@@ -16,7 +16,7 @@ Partial Public Class frmDMreference
         sql = sql & " SELECT a.wj_suname  , a.wj_fymd ,  a.wj_lymd , " &
             Decryptsql("wj_jumin", "wj_jumin") & " , " &
             " b.bh_piboname, a.wj_enctype"
-        sql = sql & " FROM wj a, bh b"
+        sql = sql & " FROM wj a JOIN bh b ON b.bh_chart = a.wj_chart"
         ' Backslashes are doubled along with single quotes because MySQL treats a backslash as an
         ' escape character inside a quoted string literal by default.
         sql = sql & " WHERE wj_chart = '" & Replace(Replace(Code, "\", "\\"), "'", "''") & "' "
