@@ -19,8 +19,8 @@ Imports System.Web
 Module modNewSMS
 
     Public Declare Function sendMessage Lib "user32" Alias "SendMessageA" _
-          (ByVal hWnd As Long, ByVal wMsg As Long, ByVal wParam As Long, _
-           ByVal lParam As Long) As Long
+          (ByVal hWnd As IntPtr, ByVal wMsg As Integer, ByVal wParam As IntPtr, _
+           ByVal lParam As IntPtr) As IntPtr
 
     ''' <summary>
     ''' Win32 edit-control message codes, to be sent through sendMessage.
